@@ -1,0 +1,76 @@
+Namespace Calleza
+Partial Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MW_BTN_AM_Thread_IR As PictureButton
+    Friend WithEvents MW_BTN_AM_Thread_OR As PictureButton
+    Friend WithEvents MW_BTN_AM_Thread_IL As PictureButton
+    Friend WithEvents MW_BTN_AM_Thread_OL As PictureButton
+    Friend WithEvents MW_UD_Grid_X As NumericUpDownControl
+    Friend WithEvents MW_UD_Grid_Y As NumericUpDownControl
+    Friend WithEvents MW_UD_Arbeitsbereich_Y As NumericUpDownControl
+    Friend WithEvents MW_UD_Arbeitsbereich_X As NumericUpDownControl
+    Friend WithEvents MW_MNU_Layers As TipMenuItem
+    Friend WithEvents MW_CHK_SIM_G00 As ImageCheckBox
+    Friend WithEvents MW_LST_SIM As GridList
+    Friend WithEvents MW_BTN_SIM_DN As PictureButton
+    Friend WithEvents MW_BTN_SIM_L As PictureButton
+    Friend WithEvents MW_BTN_SIM_UP As PictureButton
+    Friend WithEvents MW_BTN_SIM_R As PictureButton
+    Friend WithEvents MW_BTN_SIM_Rotate As PictureButton
+    Friend WithEvents MW_BTN_SIM_OK As PictureButton
+    Friend WithEvents MW_BTN_SIM_Slower As PictureButton
+    Friend WithEvents MW_BTN_SIM_Faster As PictureButton
+    Friend WithEvents MW_BTN_SIM_Play As PictureButton
+    Friend WithEvents MW_UD_Text_Depth As NumericUpDownControl
+    Friend WithEvents MW_PNL_OP_Btns As LayoutPanel
+    Friend WithEvents MW_PNL_Objekteigenschaften As LayoutPanel
+    Friend WithEvents MW_LBL_Fasenwerkzeug As LabelControl
+    Friend WithEvents MW_LBL_Schlichtwerkzeug As LabelControl
+    Friend WithEvents MW_LBL_Tab_Height As LabelControl
+    Friend WithEvents MW_LBL_Carve_Width As LabelControl
+    Friend WithEvents MW_LBL_Start_Depth As LabelControl
+    Friend WithEvents MW_LBL_Order As LabelControl
+    Friend WithEvents MW_LBL_Pocket_Strategy As LabelControl
+    Friend WithEvents MW_LBL_Fasenbreite As LabelControl
+    Friend WithEvents MW_LBL_Allowance As LabelControl
+    Friend WithEvents MW_LBL_Tab_Length As LabelControl
+    Friend WithEvents MW_LBL_Depth As LabelControl
+    Friend WithEvents MW_LBL_Räumwerkzeug As LabelControl
+    Friend WithEvents MW_PNL_Move As LayoutPanel
+    Friend WithEvents MW_pic_T_Move_A As RenderedPicture
+    Friend WithEvents MW_pic_T_Move_Y As RenderedPicture
+    Friend WithEvents MW_pic_T_Move_X As RenderedPicture
+    Friend WithEvents MW_PNL_Scale As LayoutPanel
+    Friend WithEvents MW_LBL_T_Scale_Faktor As LabelControl
+    Friend WithEvents MW_LBL_T_Scale_Height As LabelControl
+    Friend WithEvents MW_LBL_T_Scale_Width As LabelControl
+    Friend WithEvents MW_PNL_Tile As LayoutPanel
+    Friend WithEvents MW_UD_T_Tile_AA As NumericUpDownControl
+    Friend WithEvents MW_PIC_T_Tile_R As RenderedPicture
+    Friend WithEvents MW_PIC_T_Tile_Y As RenderedPicture
+    Friend WithEvents MW_PIC_T_Tile_X As RenderedPicture
+    Friend WithEvents MW_PIC_T_Stamp_Angle As RenderedPicture
+    Friend WithEvents MW_PNL_Stamp As LayoutPanel
+    Friend WithEvents MW_PIC_Grid As RenderedPicture
+    Friend WithEvents MW_PIC_Arbeitsbereich As RenderedPicture
+    Friend WithEvents MW_PNL_LU As LayoutPanel
+    Friend WithEvents MW_PNL_LU1 As LayoutPanel
+    Friend WithEvents MW_LBL_Parametersatz As LabelControl
+    Friend WithEvents MW_PNL_Text_Btns As LayoutPanel
+    Friend WithEvents MW_PNL_Text As LayoutPanel
+    Friend WithEvents MW_LBL_Text_Depth As LabelControl
+    Friend WithEvents MW_LBL_Text_Size As LabelControl
+    Friend WithEvents MW_LBL_Text_Font As LabelControl
+    Friend WithEvents MW_PNL_SIM As LayoutPanel
+    Friend WithEvents MW_LST_Räumwerkzeug As DropDown2
+    Friend WithEvents WerkzeuglisteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MW_MNU_Tools_Setup2 As TipMenuItem
+    Friend WithEvents MW_PNL_NP As LayoutPanel
+    Friend WithEvents MW_LBL_NP_Margin As LabelControl
+    Friend WithEvents MW_UD_NP_Margin As NumericUpDownControl
+    Friend WithEvents MW_BTN_NP_Center As PictureButton
+    Friend WithEvents MW_MNU_Zoom_In As TipMenuItem
+    Friend WithEvents MW_MNU_Zoom_Out As TipMenuItem
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace Calleza
+Partial Class CncSettingsDialog
+    Inherits DialogBase
+
+    Friend WithEvents CS_CT_Info As LinkedTextView
+    Friend WithEvents CS_UD_Spindle_Min As NumericUpDownControl
+    Friend WithEvents CS_UD_Spindle_Max As NumericUpDownControl
+    Friend WithEvents CS_UD_Spindle_Delay As NumericUpDownControl
+    Friend WithEvents CS_LBL_I_Funktion As LabelControl
+    Friend WithEvents CS_LBL_I_Name As LabelControl
+    Friend WithEvents CS_CHK_Spindle_Invert As ImageCheckBox
+    Friend WithEvents CS_LST_PWM_Prescaler As DropDown2
+    Friend WithEvents CS_UD_PWM_Min As NumericUpDownControl
+    Friend WithEvents CS_UD_PWM_Max As NumericUpDownControl
+    Friend WithEvents CS_LST_Spindle_Preset As DropDown2
+    Friend WithEvents CS_CHK_Spindle_On_Off As ImageCheckBox
+    Friend WithEvents CS_CHK_Spindle_F As ImageCheckBox
+    Friend WithEvents CS_LBL_PWM_Max As LabelControl
+    Friend WithEvents CS_LBL_PWM_Min As LabelControl
+    Friend WithEvents CS_LBL_PWM_Prescaler As LabelControl
+    Friend WithEvents CS_LBL_Spindle_Delay As LabelControl
+    Friend WithEvents CS_LBL_Spindle_Max As LabelControl
+    Friend WithEvents CS_LBL_Spindle_Min As LabelControl
+    Friend WithEvents CS_LBL_Spindle_Preset As LabelControl
+    Friend WithEvents CS_LBL_I_Status As LabelControl
+    Friend WithEvents CS_LBL_I_Invertieren As LabelControl
+    Friend WithEvents CS_TAB As TabStrip
+    Friend WithEvents CS_PNL_Spindle As LayoutPanel
+    Friend WithEvents CS_PNL_Inputs As LayoutPanel
+    Friend WithEvents CS_LBL_I_Nr As LabelControl
+    Friend WithEvents CS_PNL_Outputs_A As LayoutPanel
+    Friend WithEvents CS_LBL_OK As LabelControl
+    Friend WithEvents CS_LED_OK As LedIndicator
+    Friend WithEvents CS_LBL_EB As LabelControl
+    Friend WithEvents CS_LBL_EA As LabelControl
+    Friend WithEvents CS_LED_EB As LedIndicator
+    Friend WithEvents CS_LED_EA As LedIndicator
+    Friend WithEvents CS_SLD_Joy_Z As _Slider
+    Friend WithEvents CS_SLD_Joy_Y As _Slider
+    Friend WithEvents CS_SLD_Joy_X As _Slider
+    Friend WithEvents CS_LED_S As LedIndicator
+    Friend WithEvents CS_SLD_Poti_S As _Slider
+    Friend WithEvents CS_LED_F As LedIndicator
+    Friend WithEvents CS_SLD_Poti_F As _Slider
+    Friend WithEvents CS_BTN_Joy_Calib As PictureButton
+    Friend WithEvents CS_LST_ENC_Multiplier As DropDown2
+    Friend WithEvents CS_LBL_ENC_Multiplier As LabelControl
+    Friend WithEvents CS_LBL_ENC_Dir_Change As LabelControl
+    Friend WithEvents CS_CHK_ENC_Dir_Z As ImageCheckBox
+    Friend WithEvents CS_CHK_ENC_Dir_X As ImageCheckBox
+    Friend WithEvents CS_CHK_ENC_Dir_Y As ImageCheckBox
+    Friend WithEvents CS_CHK_Poti_F As ImageCheckBox
+    Friend WithEvents CS_CHK_Poti_S As ImageCheckBox
+    Friend WithEvents CS_BTN_Poti_Calib As PictureButton
+    Friend WithEvents CS_CHK_ENC As ImageCheckBox
+    Friend WithEvents CS_LBL_Joy_Exp As LabelControl
+    Friend WithEvents CS_UD_Joy_Exp As NumericUpDownControl
+    Friend WithEvents CS_LST_Joy_Mode As DropDown2
+    Friend WithEvents CS_LBL_Joy_Mode As LabelControl
+    Friend WithEvents CS_LBL_Joy_Sens As LabelControl
+    Friend WithEvents CS_CHK_Joy As ImageCheckBox
+    Friend WithEvents CS_UD_Joy_Sens As NumericUpDownControl
+    Friend WithEvents CS_LBL_Joy_Dir_Change As LabelControl
+    Friend WithEvents CS_CHK_Joy_Dir_Z As ImageCheckBox
+    Friend WithEvents CS_CHK_Joy_Dir_X As ImageCheckBox
+    Friend WithEvents CS_CHK_Joy_Dir_Y As ImageCheckBox
+    Friend WithEvents CS_LBL_GP_Sens As LabelControl
+    Friend WithEvents CS_LBL_GP_Exp As LabelControl
+    Friend WithEvents CS_LBL_GP_F2 As LabelControl
+    Friend WithEvents CS_LBL_GP_F1 As LabelControl
+    Friend WithEvents CS_UD_GP_Exp As NumericUpDownControl
+    Friend WithEvents CS_UD_GP_Sens As NumericUpDownControl
+    Friend WithEvents CS_CHK_GP_Singleaxis As ImageCheckBox
+    Friend WithEvents CS_UD_GP_F2 As NumericUpDownControl
+    Friend WithEvents CS_UD_GP_F1 As NumericUpDownControl
+End Class
+End Namespace

@@ -1,0 +1,77 @@
+Namespace Calleza
+Partial Class CncSettingsDialog
+    Inherits DialogBase
+
+    Friend WithEvents CS_CHK_GP_ENA As ImageCheckBox
+    Friend WithEvents CS_LBL_Begrenzung_Z As LabelControl
+    Friend WithEvents CS_LBL_Begrenzung_Y As LabelControl
+    Friend WithEvents CS_LBL_Begrenzung_X As LabelControl
+    Friend WithEvents CS_LBL_Ref_Back_Off As LabelControl
+    Friend WithEvents CS_LBL_Ref_F2 As LabelControl
+    Friend WithEvents CS_LBL_Ref_F1 As LabelControl
+    Friend WithEvents CS_LBL_Ref_Z As LabelControl
+    Friend WithEvents CS_LBL_Ref_Y As LabelControl
+    Friend WithEvents CS_LBL_Ref_X As LabelControl
+    Friend WithEvents CS_UD_Ref_Back_Off As NumericUpDownControl
+    Friend WithEvents CS_CHK_Ref_Switch_Precise As ImageCheckBox
+    Friend WithEvents CS_BTN_Parkpos As PictureButton
+    Friend WithEvents CS_CHK_Park_Unterbrechung As ImageCheckBox
+    Friend WithEvents CS_CHK_Park_Ende As ImageCheckBox
+    Friend WithEvents CS_CHK_Park_Start As ImageCheckBox
+    Friend WithEvents CS_CHK_Ref_Auto As ImageCheckBox
+    Friend WithEvents CS_CHK_Park_Home As ImageCheckBox
+    Friend WithEvents CS_LST_Ref_Z As DropDown2
+    Friend WithEvents CS_LST_Ref_Y As DropDown2
+    Friend WithEvents CS_LST_Ref_X As DropDown2
+    Friend WithEvents CS_CHK_Limits_ENA As ImageCheckBox
+    Friend WithEvents CS_UD_Ref_F2 As NumericUpDownControl
+    Friend WithEvents CS_UD_Ref_F1 As NumericUpDownControl
+    Friend WithEvents CS_UD_Begrenzung_Z As NumericUpDownControl
+    Friend WithEvents CS_UD_Begrenzung_Y As NumericUpDownControl
+    Friend WithEvents CS_UD_Begrenzung_X As NumericUpDownControl
+    Friend WithEvents CS_PNL_Controls As LayoutPanel
+    Friend WithEvents CS_PNL_Gamepad As LayoutPanel
+    Friend WithEvents CS_PNL_Softlimits As LayoutPanel
+    Friend WithEvents CS_PNL_Makros_A As LayoutPanel
+    Friend WithEvents CS_TAB_Makros As TabStrip
+    Friend WithEvents CS_PNL_Makros_I As LayoutPanel
+    Friend WithEvents CS_EDT_M_Repeat As CellEditor
+    Friend WithEvents CS_EDT_M_Release As CellEditor
+    Friend WithEvents CS_EDT_M_Macro As CellEditor
+    Friend WithEvents CS_EDT_M_Description As CellEditor
+    Friend WithEvents CS_EDT_M_Hotkey As CellEditor
+    Friend WithEvents CS_EDT_M_Text As CellEditor
+    Friend WithEvents CS_BTN_M_Picture As PictureButton
+    Friend WithEvents CS_EDT_M_Name As CellEditor
+    Friend WithEvents CS_LBL_M_Repeat As LabelControl
+    Friend WithEvents CS_LBL_M_Release As LabelControl
+    Friend WithEvents CS_LBL_M_Macro As LabelControl
+    Friend WithEvents CS_LBL_M_Hotkey As LabelControl
+    Friend WithEvents CS_LBL_M_Description As LabelControl
+    Friend WithEvents CS_LBL_M_Text As LabelControl
+    Friend WithEvents CS_LBL_M_Picture As LabelControl
+    Friend WithEvents CS_LBL_M_Name As LabelControl
+    Friend WithEvents CS_PNL_TC As LayoutPanel
+    Friend WithEvents CS_CHK_TC_Pos_EN As ImageCheckBox
+    Friend WithEvents CS_BTN_TC_Pos As PictureButton
+    Friend WithEvents CS_TAB_Outputs As TabStrip
+    Friend WithEvents CS_PNL_Outputs_I As LayoutPanel
+    Friend WithEvents CS_EDT_O_Description As CellEditor
+    Friend WithEvents CS_EDT_O_Hotkey As CellEditor
+    Friend WithEvents CS_EDT_O_Text As CellEditor
+    Friend WithEvents CS_BTN_O_Picture As PictureButton
+    Friend WithEvents CS_EDT_O_Name As CellEditor
+    Friend WithEvents CS_LBL_O_Spindle_Lock As LabelControl
+    Friend WithEvents CS_LBL_O_Hotkey As LabelControl
+    Friend WithEvents CS_LBL_O_Description As LabelControl
+    Friend WithEvents CS_LBL_O_Text As LabelControl
+    Friend WithEvents CS_LBL_O_Picture As LabelControl
+    Friend WithEvents CS_LBL_O_Name As LabelControl
+    Friend WithEvents CS_UD_O_Spindle_Lock As NumericUpDownControl
+    Friend WithEvents CS_CHK_O_Autostart_Calleza As ImageCheckBox
+    Friend WithEvents CS_CHK_O_Autostop_End As ImageCheckBox
+    Friend WithEvents CS_CHK_O_Autostop_Pause As ImageCheckBox
+    Friend WithEvents CS_CHK_O_Autostart_CNC As ImageCheckBox
+    Friend WithEvents CS_PNL_TLS As LayoutPanel
+End Class
+End Namespace

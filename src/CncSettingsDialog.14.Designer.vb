@@ -1,0 +1,75 @@
+Namespace Calleza
+Partial Class CncSettingsDialog
+    Inherits DialogBase
+
+    Friend WithEvents CS_LBL_MMS_Pulse_Freq As LabelControl
+    Friend WithEvents CS_UD_MMS_Pulse_Freq As NumericUpDownControl
+    Friend WithEvents CS_EDT_MMS_Text As CellEditor
+    Friend WithEvents CS_BTN_MMS_Picture As PictureButton
+    Friend WithEvents CS_EDT_MMS_Name As CellEditor
+    Friend WithEvents CS_LBL_MMS_Text As LabelControl
+    Friend WithEvents CS_LBL_MMS_Picture As LabelControl
+    Friend WithEvents CS_LBL_MMS_Name As LabelControl
+    Friend WithEvents CS_LBL_MMS_Blow_Interval As LabelControl
+    Friend WithEvents CS_UD_MMS_Blow_Interval As NumericUpDownControl
+    Friend WithEvents CS_LBL_MMS_Out_Blow As LabelControl
+    Friend WithEvents CS_LBL_MMS_Blow_Length As LabelControl
+    Friend WithEvents CS_UD_MMS_Blow_Length As NumericUpDownControl
+    Friend WithEvents CS_LBL_Mausrad As LabelControl
+    Friend WithEvents MouseWheelUpDown2 As NumericUpDownControl
+    Friend WithEvents MouseWheelUpDown3 As NumericUpDownControl
+    Friend WithEvents MouseWheelUpDown5 As NumericUpDownControl
+    Friend WithEvents MouseWheelUpDown1 As NumericUpDownControl
+    Friend WithEvents MouseWheelUpDown4 As NumericUpDownControl
+    Friend WithEvents CS_EDT_Key_S_1 As CellEditor
+    Friend WithEvents CS_LBL_Key_OK As LabelControl
+    Friend WithEvents CS_EDT_Key_OK As CellEditor
+    Friend WithEvents CS_LBL_Key_CNC_Start As LabelControl
+    Friend WithEvents CS_EDT_Key_CNC_Start As CellEditor
+    Friend WithEvents CS_LBL_Key_Spindle_Start As LabelControl
+    Friend WithEvents CS_EDT_Key_Spindle_Start As CellEditor
+    Friend WithEvents CS_LBL_Key_WLS As LabelControl
+    Friend WithEvents CS_EDT_Key_WLS As CellEditor
+    Friend WithEvents CS_CHK_MW_Speed_LVL_Lock As ImageCheckBox
+    Friend WithEvents CS_CHK_MW_DIR As ImageCheckBox
+    Friend WithEvents CS_BTN_KEY_STD_NEW As PictureButton
+    Friend WithEvents CS_BTN_KEY_STD_OLD As PictureButton
+    Friend WithEvents GE_LST_Scale As LabelControl
+    Friend WithEvents CS_UD_Scale As NumericUpDownControl
+    Friend WithEvents CS_CHK_Tooltips As ImageCheckBox
+    Friend WithEvents CS_LBL_GP_Leer As LabelControl
+    Friend WithEvents CS_UD_GP_Leer As NumericUpDownControl
+    Friend WithEvents CS_LBL_TP_Back_Off As LabelControl
+    Friend WithEvents CS_UD_TP_Back_Off As NumericUpDownControl
+    Friend WithEvents CS_CHK_Sound As ImageCheckBox
+    Friend WithEvents CS_LBL_S_Unit As LabelControl
+    Friend WithEvents CS_EDT_S_Unit As CellEditor
+    Friend WithEvents CS_LBL_MMS_Out As LabelControl
+    Friend WithEvents CS_LST_MMS_Out_Blow As DropDown2
+    Friend WithEvents CS_CHK_MMS_Spindle_Link As ImageCheckBox
+    Friend WithEvents CS_UD_S_Raw_CA As NumericUpDownControl
+    Friend WithEvents CS_UD_S_Raw_CP As NumericUpDownControl
+    Friend WithEvents CS_LBL_S_Ignore As LabelControl
+    Friend WithEvents CS_LBL_S_Show As LabelControl
+    Friend WithEvents CS_UD_S_Value_CP As NumericUpDownControl
+    Friend WithEvents CS_UD_S_Value_CA As NumericUpDownControl
+    Friend WithEvents CS_UD_ATC_Sockets As NumericUpDownControl
+    Friend WithEvents CS_LBL_ATC_Sockets As LabelControl
+    Friend WithEvents AtcEnableCheck As ImageCheckBox
+    Friend WithEvents CS_UD_ATC_Socket_Spacing As NumericUpDownControl
+    Friend WithEvents CS_LBL_ATC_Socket_Spacing As LabelControl
+    Friend WithEvents CS_BTN_ATC_Pos As PictureButton
+    Friend WithEvents CS_LBL_ATC_Location As LabelControl
+    Friend WithEvents CS_LST_ATC_Location As DropDown2
+    Friend WithEvents CS_UD_ATC_Z_Approach As NumericUpDownControl
+    Friend WithEvents CS_LBL_ATC_Z_Approach As LabelControl
+    Friend WithEvents CS_UD_ATC_Z_Lift As NumericUpDownControl
+    Friend WithEvents CS_LBL_ATC_Z_Lift As LabelControl
+    Friend WithEvents CS_UD_ATC_Z_Clear As NumericUpDownControl
+    Friend WithEvents CS_LBL_ATC_Z_Clear As LabelControl
+    Friend WithEvents CS_UD_ATC_XY_In_Out As NumericUpDownControl
+    Friend WithEvents CS_LBL_ATC_XY_In_Out As LabelControl
+    Friend WithEvents CS_LBL_ATC_Mag_Cover_Out As LabelControl
+    Friend WithEvents CS_LST_ATC_Mag_Cover_Out As DropDown2
+End Class
+End Namespace

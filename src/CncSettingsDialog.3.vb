@@ -1,0 +1,6 @@
+Namespace Calleza
+Partial Public Class CncSettingsDialog
+    Inherits DialogBase
+
+End Class
+End Namespace

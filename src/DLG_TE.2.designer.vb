@@ -1,0 +1,80 @@
+Namespace Calleza
+    Partial Class DLG_TE
+        Inherits DialogBase
+
+        Friend WithEvents TE_V_Number As NumericUpDownControl
+        Friend WithEvents TE_B_OK As PictureButton
+        Friend WithEvents TE_V_Diameter As NumericUpDownControl
+        Friend WithEvents TE_V_R_Edge As NumericUpDownControl
+        Friend WithEvents TE_V_Angle As NumericUpDownControl
+        Friend WithEvents TE_V_Tip_Dia As NumericUpDownControl
+        Friend WithEvents TE_V_Offset As NumericUpDownControl
+        Friend WithEvents TE_V_Flutes As NumericUpDownControl
+        Friend WithEvents TE_E_Comment As TipRichTextBox
+        Friend WithEvents TE_P_Typ As RenderedPicture
+        Friend WithEvents TE_B_T_Normal As PictureButton
+        Friend WithEvents TE_B_T_Fase As PictureButton
+        Friend WithEvents TE_B_T_Gravur As PictureButton
+        Friend WithEvents TE_B_T_Kegel As PictureButton
+        Friend WithEvents TE_B_T_Kugel As PictureButton
+        Friend WithEvents TE_B_T_Radius As PictureButton
+        Friend WithEvents TE_B_T_Gewinde As PictureButton
+        Friend WithEvents TE_B_T_Profil As PictureButton
+        Friend WithEvents TE_B_T_Bohrer As PictureButton
+        Friend WithEvents TE_L_Typ As LabelControl
+        Friend WithEvents TE_V_H_Cut As NumericUpDownControl
+        Friend WithEvents TE_E_Name As CellEditor
+        Friend WithEvents TE_B_T_Laser As PictureButton
+        Friend WithEvents TE_B_Cool_Mist As PictureButton
+        Friend WithEvents TE_B_Cool_Flood As PictureButton
+        Friend WithEvents TE_B_Locked As PictureButton
+        Friend WithEvents TE_L_PS As GridList
+        Friend WithEvents TE_V_Dpp_F As NumericUpDownControl
+        Friend WithEvents TE_V_Dpp_D As NumericUpDownControl
+        Friend WithEvents TE_V_Dpp As NumericUpDownControl
+        Friend WithEvents TE_V_Plunge_Angle As NumericUpDownControl
+        Friend WithEvents TE_V_F As NumericUpDownControl
+        Friend WithEvents TE_V_F_F As NumericUpDownControl
+        Friend WithEvents TE_V_Fz As NumericUpDownControl
+        Friend WithEvents TE_V_FZ_F As NumericUpDownControl
+        Friend WithEvents TE_V_Rpm As NumericUpDownControl
+        Friend WithEvents TE_SDR_Vc_F As NumericUpDownControl
+        Friend WithEvents TE_V_Fz_D As NumericUpDownControl
+        Friend WithEvents TE_V_Stepover As NumericUpDownControl
+        Friend WithEvents TE_SDR_Vc_D As NumericUpDownControl
+        Friend WithEvents TE_V_Rpm_F As NumericUpDownControl
+        Friend WithEvents TE_V_Rpm_D As NumericUpDownControl
+        Friend WithEvents TE_SDR_Vc As NumericUpDownControl
+        Friend WithEvents TE_SDR_SD_D As NumericUpDownControl
+        Friend WithEvents TE_SDR_SD_F As NumericUpDownControl
+        Friend WithEvents TE_L_Default As LabelControl
+        Friend WithEvents TE_L_Finishing As LabelControl
+        Friend WithEvents TE_L_Drilling As LabelControl
+        Friend WithEvents TE_SDR_SD As NumericUpDownControl
+        Friend WithEvents TE_V_Step_Height As NumericUpDownControl
+        Friend WithEvents TE_V_T_Stepover As NumericUpDownControl
+        Friend WithEvents TE_V_T_Width As NumericUpDownControl
+        Friend WithEvents TE_V_T_Osc As NumericUpDownControl
+        Friend WithEvents TE_P_Preview As RenderedPicture
+        Friend WithEvents TE_V_Pitch As NumericUpDownControl
+        Friend WithEvents TE_V_IT_D1 As NumericUpDownControl
+        Friend WithEvents TE_V_OT_D1 As NumericUpDownControl
+        Friend WithEvents TE_V_IT_D2 As NumericUpDownControl
+        Friend WithEvents TE_V_OT_D2 As NumericUpDownControl
+        Friend WithEvents TE_G_BL As LayoutPanel
+        Friend WithEvents TE_G_SD As LayoutPanel
+        Friend WithEvents TE_G_BR As LayoutPanel
+        Friend WithEvents TE_G_M As LayoutPanel
+        Friend WithEvents TE_G_LU As LayoutPanel
+        Friend WithEvents TE_L_Flutes As LabelControl
+        Friend WithEvents TE_L_Diameter As LabelControl
+        Friend WithEvents TE_L_Tip_Dia As LabelControl
+        Friend WithEvents TE_L_H_Cut As LabelControl
+        Friend WithEvents TE_L_Offset As LabelControl
+        Friend WithEvents TE_L_R_Edge As LabelControl
+        Friend WithEvents TE_L_Angle As LabelControl
+        Friend WithEvents TE_L_IT_D2 As LabelControl
+        Friend WithEvents TE_L_OT_D1 As LabelControl
+
+    End Class
+End Namespace

@@ -1,0 +1,96 @@
+Namespace Calleza
+Module Hilfsfunktionen
+    ''' <summary>
+    ''' Once set, this flag is never cleared here, so a single file error stops settings from being
+    ''' saved at program exit for the rest of the session.
+    ''' </summary>
+    Public Dont_Save As Boolean = False
+    Public Sub Dontsave(ByVal Datei As String)
+        Dont_Save = True
+        If Not Prog_Is_Closing Then
+            MsgBox("Beim öffnen oder speichern der Datei " + Datei + " ist ein Fehler aufgetreten..." + vbCrLf + "Du kannst zwar erst mal weiterarbeiten, Calleza wird am Programmende allerdings keine Einstellungsänderungen speichern um beschädigte Einstellungsdateien zu vermeiden...")
+        End If
+    End Sub
+    ''' <summary>
+    ''' Pumps the message loop between sleeps of at most 10 ms, e.g. Zeit = 25 sleeps 10, 10 and 5
+    ''' ms with four DoEvents calls. Zeit &lt;= 0 gives a single DoEvents.
+    ''' </summary>
+    Public Sub DoEvents_Sleep(Optional ByVal Zeit As Integer = 10)
+        Application.DoEvents()
+        Do While Zeit > 0
+            Sleep(Min(Zeit, 10))
+            Zeit -= 10
+            Application.DoEvents()
+        Loop
+    End Sub
+    Public Sub Sleep(Optional ByVal Zeit As Integer = 10)
+        System.Threading.Thread.Sleep(Zeit)
+    End Sub
+    ''' <summary>
+    ''' Returns "" both for a missing key and for any read failure, so callers cannot tell the two
+    ''' apart.
+    ''' </summary>
+    Public Function Get_Reg_Key(ByVal Key As String) As String
+        Try
+            Return GetSetting("Calleza", "V12", Key, "")
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+    Public Sub Set_Reg_Key(ByVal Key As String, ByVal S As String)
+        Try : SaveSetting("Calleza", "V12", Key, S) : Catch ex As Exception : End Try
+    End Sub
+    Public Sub Check_Registry()
+        ' The stored counter is read and merged before writing it back, so the registry value
+        ' takes part instead of being overwritten blindly.
+        SetHigher(Lizenz.Prog_Counter, ParseInteger(Get_Reg_Key("PC12"), 0))
+        Set_Reg_Key("PC12", Lizenz.Prog_Counter)
+    End Sub
+    Public Function CNC_Process_Count() As Integer
+        Return Process.GetProcesses.Count(Function(x) x.ProcessName = "Calleza12_CNC")
+    End Function
+    Public Sub CNC_Process_Start(D As String)
+        Try
+            ' The autoload file is written even when the companion program is already running. In
+            ' that case no process is started and the arguments below go unused.
+            If D <> "" Then Textfiles.Write_Textdatei(AppPaths.Datei.CNC_Autoload, D, TextEncoding.UTF8)
+            If AppPaths.Profile <> "" Then D = "Profile=""" + AppPaths.Profile + """ """ + D + """" Else D = """" + D + """"
+            If CNC_Process_Count() = 0 Then
+                Process.Start(New ProcessStartInfo(PickString(False, "C:\Program Files (x86)\Calleza12\Calleza12_CNC.exe", AppPaths.Dir.Exec + "Calleza12_CNC.exe"), D) With {.WindowStyle = ProcessWindowStyle.Normal})
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Looks in the FTDIBUS enumeration for the device whose PortName equals CNC.Port. Returns True
+    ''' only if its LatencyTimer reads 2 at the end. It returns False when there is no FTDIBUS key,
+    ''' no matching port or any exception.
+    ''' </summary>
+    Public Function SET_FTDI_Latency() As Boolean
+        Try
+            Dim RK = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Enum")
+            If Not RK.GetSubKeyNames.Contains("FTDIBUS") Then Return False
+            RK = RK.OpenSubKey("FTDIBUS")
+            For Each S In RK.GetSubKeyNames
+                Dim RK2 = RK.OpenSubKey(S + "\0000\Device Parameters")
+                If RK2.GetValue("PortName").ToString = CNC.Port Then
+                    DebugPrint("FTDI PORT Latency is " & RK2.GetValue("LatencyTimer") & "ms")
+                    If RK2.GetValue("LatencyTimer").ToString <> "2" Then
+                        ' The machine connection is stopped around the change and reinitialised
+                        ' afterwards.
+                        CNC.Stoppen(False)
+                        ' The key is under HKLM, so the write goes through reg.exe with the
+                        ' "runas" verb, which needs elevation. WaitForExit keeps the re-read below
+                        ' from running early.
+                        Process.Start(New ProcessStartInfo With {.Verb = "runas", .FileName = "reg.exe", .Arguments = "ADD """ + RK2.ToString + """ /v LatencyTimer /t REG_DWORD /d 0x02 /f"}).WaitForExit()
+                        DebugPrint("FTDI PORT Latency changed to " & RK2.GetValue("LatencyTimer") & "ms")
+                        CNC.Init()
+                    End If
+                    Return RK2.GetValue("LatencyTimer").ToString = "2"
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+    End Function
+End Module
+End Namespace

@@ -1,0 +1,8 @@
+Imports System.Management
+Imports System.IO.Compression
+Namespace Calleza
+Partial Public Class MainWindow
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

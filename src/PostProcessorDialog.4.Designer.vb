@@ -1,0 +1,6 @@
+Namespace Calleza
+Partial Class PostProcessorDialog
+    Inherits DialogBase
+
+End Class
+End Namespace

@@ -1,0 +1,109 @@
+Namespace Calleza
+''' <summary>
+''' PictureBox that draws Picture on top of its normal painting, shows a tooltip, and forwards mouse
+''' events when its layout props enable it.
+''' </summary>
+Public Class CustomPictureBox : Inherits PictureBox
+    Public Sub New()
+    End Sub
+    Public Picture As Bitmap = Nothing
+
+    Private Sub _Paint(o As Object, e As PaintEventArgs) Handles Me.Paint
+        ' Drawn at the top-left without scaling, so anything larger than the control is clipped.
+        If Picture IsNot Nothing Then e.Graphics.DrawImageUnscaled(Picture, 0, 0)
+    End Sub
+    Private Sub FWD(E As UiEvent)
+        If Me.Get_Props.FWD Then
+            Global_Events.Send_Forward(Me, E)
+        End If
+    End Sub
+    Private Sub E_MD(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
+        FWD(UiEvent.M_Dn)
+    End Sub
+    Private Sub E_MU(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
+        ' Every button's release is forwarded as M_L_Up, since e.Button is not checked.
+        FWD(UiEvent.M_L_Up)
+    End Sub
+    Private Sub E_ME(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
+        ' No_Tip suppresses only the tooltip. The event is still forwarded.
+        If Not Me.Get_Props.No_Tip Then
+            Tip_Wrapper.Show(ToolTipText, "")
+        End If
+        FWD(UiEvent.M_Enter)
+    End Sub
+
+    Private Sub E_ML(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseLeave
+        Tip_Wrapper.Tip_Hide(False)
+        FWD(UiEvent.M_Leave)
+    End Sub
+    <ComponentModel.DisplayName("_01_CT")>
+    Public Property ControlText As String = ""
+    <ComponentModel.DisplayName("_02_ST")>
+    Public Property ToolTipText As String = ""
+    ''' <summary>
+    ''' Shadows hides Control.DefaultSize, so base-class code calling DefaultSize still gets the
+    ''' original value.
+    ''' </summary>
+    <ComponentModel.DisplayName("_03_SZ")>
+    Public Shadows Property DefaultSize As New Size(1, 1)
+    <ComponentModel.DisplayName("_04_LO")>
+    Public Property LayoutName As String = ""
+    Public Props As _Props
+    Public Function Get_Props() As _Props
+        If LayoutName = "" Then Return Nothing
+        ' Props is loaded once and then cached. Changing LayoutName after the load has no effect.
+        If Not Props.Loaded Then Props = ControlFactory.Get_Props(LayoutName)
+        Return Props
+    End Function
+
+
+End Class
+
+''' <summary>
+''' Base for user controls, with the same forwarding as CustomPictureBox. Here the tooltip is shown
+''' without a No_Tip check.
+''' </summary>
+Public Class cB_USER : Inherits UserControl
+    Public Sub New()
+    End Sub
+    Private Sub E_MD(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
+        ForwardEvent(UiEvent.M_Dn)
+    End Sub
+    Private Sub E_MU(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
+        ForwardEvent(UiEvent.M_L_Up)
+    End Sub
+    Private Sub E_ME(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
+        Tip_Wrapper.Show(ToolTipText, "")
+        ForwardEvent(UiEvent.M_Enter)
+    End Sub
+
+    Private Sub E_ML(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseLeave
+        Tip_Wrapper.Tip_Hide(False)
+        ForwardEvent(UiEvent.M_Leave)
+    End Sub
+    ''' <summary>
+    ''' Public so derived controls can forward additional events.
+    ''' </summary>
+    Public Sub ForwardEvent(E As UiEvent)
+        If Me.Get_Props.FWD Then
+            Global_Events.Send_Forward(Me, E)
+        End If
+    End Sub
+    <ComponentModel.DisplayName("_01_CT")>
+    Public Property ControlText As String = ""
+    <ComponentModel.DisplayName("_02_ST")>
+    Public Property ToolTipText As String = ""
+    <ComponentModel.DisplayName("_03_SZ")>
+    Public Shadows Property DefaultSize As New Size(1, 1)
+    <ComponentModel.DisplayName("_04_LO")>
+    Public Property LayoutName As String = ""
+    Public Props As _Props
+    Public Function Get_Props() As _Props
+        ' Unlike CustomPictureBox, there is no LayoutName guard here.
+        If Not Props.Loaded Then Props = ControlFactory.Get_Props(LayoutName)
+        Return Props
+    End Function
+
+
+End Class
+End Namespace

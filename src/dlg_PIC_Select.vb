@@ -1,0 +1,17 @@
+Namespace Calleza
+Public Class dlg_Pic_Select
+    ''' <summary>
+    ''' Stays empty when the dialog is closed without clicking a tile.
+    ''' </summary>
+    Public Modus As String = ""
+
+    Private Sub _C(ByVal e As eInfo) Handles PS_BTN_Carve.Changed, PS_BTN_Halftoner.Changed, PS_BTN_Laser.Changed, PS_BTN_QR.Changed
+        Modus = e.ContourType
+        Close()
+    End Sub
+
+    Private Sub _SN() Handles Me.Shown
+        ControlFactory.Grid_Layout(Me, "RS", Nothing)
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,57 @@
+Namespace Calleza
+Module m_Cache
+
+    Private Kontur_Cache As New Dictionary(Of ULong, Contour)
+
+    ''' <summary>
+    ''' Liest eine Kontur aus dem Cache (des Systems)
+    ''' </summary>
+    Public Function Get_Cache_Kontur(ByVal H As _Hash) As Contour
+        Dim UUID As ULong = H.To_U64()
+        If Kontur_Cache.ContainsKey(UUID) Then
+            ' Returns a copy, so callers cannot change the cached contour.
+            Return Kontur_Cache(UUID).Copy(False, False)
+        End If
+        Dim K As New Contour
+        SyncLock File_Access_Lock
+
+            ' With no memory entry and no file, an empty contour is returned.
+            If File_Exists(H.Cachefile()) Then
+                Dim BF As New BinaryFile(H.Cachefile(), True, False, False, True)
+                BF.IOContour(K)
+                BF.Close()
+                Set_Cache_Kontur(H, K)
+            End If
+
+        End SyncLock
+        Return K.Copy(False, False)
+    End Function
+
+    ''' <summary>
+    ''' Setzt eine Kontur in den Cache
+    ''' </summary>
+    Sub Set_Cache_Kontur(ByVal H As _Hash, ByVal K As Contour)
+        Dim UUID As ULong = H.To_U64()
+        If Kontur_Cache.ContainsKey(UUID) Then
+            Return
+        End If
+        SyncLock File_Access_Lock
+
+            ' Stores a copy, so later edits by the caller do not reach the cache.
+            K = K.Copy(False, False)
+            Kontur_Cache(UUID) = K
+
+            ' An existing file is not rewritten; only memory is filled.
+            If File_Exists(H.Cachefile()) Then
+                Return
+            End If
+
+            Dim BF_neu As New BinaryFile(H.Cachefile(), False, False, False, True)
+            BF_neu.IOContour(K)
+            BF_neu.Close()
+
+        End SyncLock
+    End Sub
+
+End Module
+End Namespace
