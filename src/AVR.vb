@@ -9,12 +9,12 @@ Public Class AVR
         End If
 
         S = S.ToUpperInvariant
-        If S = "" OrElse Gleich(S, "NONE") Then
+        If S = "" OrElse Strings.Gleich(S, "NONE") Then
             Return -1
         End If
 
-        ' The firmware's DB64 flag selects which address table is searched.
-        If CNC.FW.DB64 Then
+        ' Firmware of the DB64 family selects which address table is searched.
+        If CNC.FW.IsDb64Family() Then
             ADDR = DB64.ReadNumberWithBase(S)
         Else
             ADDR = M328.ReadNumberWithBase(S)

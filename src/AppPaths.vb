@@ -26,7 +26,7 @@ Module AppPaths
 			' after the last "=".
 			For Start_Init = 1 To UBound(Environment.GetCommandLineArgs) 'Parameterübergabe: mit /Profile=NAME zum starten der Profilversion 
 				Dim Parameter$ = Environment.GetCommandLineArgs(Start_Init)
-				If Enthält(Parameter$, "Profile=") Then
+				If Strings.Enthält(Parameter$, "Profile=") Then
 					Profile = Ab_Last(Parameter$, "="c, False).Trim
 				ElseIf Strings.Gleich(Parameter$, "SETUP") Then
 					CMDL_Open_Setup = True

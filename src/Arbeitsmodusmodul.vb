@@ -146,10 +146,10 @@ Friend Module Arbeitsmodusmodul
 
     Private Sub AM_Abschluss(ByVal Neu As MachiningMode)
         Beschriftungsfunktionen.Text_Beenden(False, False)
-        ' Leaving Paste deletes whatever is still selected in OBJ and DXF.
-        If WorkMode = MachiningMode.Paste Then Globale_Variablen.OBJ.Del_SEL() : Globale_Variablen.DXF.Delete_Selected()
+        ' Leaving Paste deletes whatever is still selected in OBJ and DXF, and the stamp preview.
+        If WorkMode = MachiningMode.Paste Then Globale_Variablen.OBJ.Del_SEL() : Globale_Variablen.DXF.Delete_Selected() : Transform.Del_Temp()
         If AM_Is_Transform(WorkMode, False) Then
-            Globale_Variablen.DXF.TMP_Del()
+            Transform.Del_Temp()
             ' The second argument is True only when the new mode is neither a transform nor
             ' Selektieren.
             Globale_Variablen.DXF.Tidy_Up(False, Not AM_Is_Transform(Neu, True))
@@ -230,8 +230,8 @@ Friend Module Arbeitsmodusmodul
         Globale_Variablen.PS.Modus = PointSnap.None
         ' Tile spacing starts at the selection size plus 1, rounded to a whole number. Example:
         ' 48.3 gives 49.
-        mw.MW_UD_T_Tile_X.Value = mathematik.Runden(Transform.Bereich.D.X + 1, 1)
-        mw.MW_UD_T_Tile_Y.Value = mathematik.Runden(Transform.Bereich.D.Y + 1, 1)
+        mw.MW_UD_T_Tile_X.Value = mathematik.Runden(Transform.Bereich.Size().X + 1, 1)
+        mw.MW_UD_T_Tile_Y.Value = mathematik.Runden(Transform.Bereich.Size().Y + 1, 1)
 
         T_Tile_Modus = V
         ' Tile_XY tiles at once. Other strategies restart at step 0 and wait for a picked point.

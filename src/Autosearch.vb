@@ -1,8 +1,8 @@
 Namespace Calleza
-Public Class Autosearch
+Public Module Autosearch
 
-    Public Shared Pytha As String() = {"V_BohrLS_", "V_BohrLSL_", "V_Fraes_", "F_Tasche_", "V_Saeg0D_"}
-    Public Shared Calleza As String() = {"TEIL", "PART",
+    Public Pytha As String() = {"V_BohrLS_", "V_BohrLSL_", "V_Fraes_", "F_Tasche_", "V_Saeg0D_"}
+    Public Calleza_Layers As String() = {"TEIL", "PART",
                                          "AUSSCHNITT", "HOLE",
                                          "TASCHE", "POCKET",
                                          "GRAVUR", "ENGRAVING",
@@ -11,16 +11,16 @@ Public Class Autosearch
                                          "CARVE",
                                          "DÜBEL OBEN", "DUEBEL OBEN", "DÜBEL SEITE", "DUEBEL SEITE",
                                          "DOWEL TOP", "DOWEL SIDE"}
-    Public Shared Inserts As String() = {"VORLAGE", "TEMPLATE",
+    Public Inserts As String() = {"VORLAGE", "TEMPLATE",
                                          "STEMPEL", "STAMP"}
-    Public Shared Dicke As String() = {"Dicke", "Thickness", "Werkstk"}
+    Public Dicke As String() = {"Dicke", "Thickness", "Werkstk"}
 
-    Public Shared Function Check(ByVal DXF As DxfDocument)
+    Public Function Check(ByVal DXF As DxfDocument)
         For Each L As _Layer In DXF.Layers
             ' Offers automatic layer mode only while the project has no items, and asks at most
             ' once.
             If OBJ.Items.Count = 0 Then
-                If L.Name.Begins_With(Calleza) OrElse L.Name.Begins_With(Inserts) OrElse L.Name.Begins_With(Pytha) Then
+                If L.Name.Begins_With(Calleza_Layers) OrElse L.Name.Begins_With(Inserts) OrElse L.Name.Begins_With(Pytha) Then
                     Return MessageDialog.Yes_No("MSG_Autolayer")
                 End If
             End If
@@ -28,7 +28,7 @@ Public Class Autosearch
         Return False
     End Function
 
-    Public Shared Function DXF_Thickness() As Double
+    Public Function DXF_Thickness() As Double
         For Each Layer As _Layer In DXF.Layers
             Dim L As String = Layer.Name
             If L.Begins_With_S(Dicke, 1) <> "" Then
@@ -40,10 +40,10 @@ Public Class Autosearch
     End Function
 
     'Layermode
-    Public Shared Sub Layermode(DXF As DxfDocument)
+    Public Sub Layermode(DXF As DxfDocument)
         Updating = True
         ESC = False
-        Set_Cursor()
+        Set_Cursor(True)
         ' Used is cleared so that only lines consumed during this pass are skipped below.
         DXF.Redim_Lines()
         DXF.Unuse_All()
@@ -87,7 +87,7 @@ Public Class Autosearch
                     D = l.Bis_First("T", False).Replace("_", ",").ParseValue
                     T = l.Remove("R", "L", "N").Ab_First("T", True)
                 Else
-                    Ty = l.Begins_With_S(Calleza)
+                    Ty = l.Begins_With_S(Calleza_Layers)
                     If Ty <> "" Then
                         ' The character right after the keyword is the field separator, so both
                         ' "TEIL;T1;5" and "TEIL_T1_5" split. A bare keyword keeps ";".
@@ -115,7 +115,7 @@ Public Class Autosearch
                              "TASCHE", "POCKET"
                             ' Only closed contours become parts, holes or pockets; open ones are
                             ' skipped without a warning. Any unmatched keyword maps to Hole.
-                            If Vorschau.Is_Closed(0.01) Then K = OBJ.Neu(Vorschau, Translate(Ty, {"TEIL", "PART", "AUSSCHNITT", "HOLE", "TASCHE", "POCKET"},
+                            If Vorschau.Is_Closed(0.01) Then K = OBJ.Neu(Vorschau, Strings.Translate(Ty, {"TEIL", "PART", "AUSSCHNITT", "HOLE", "TASCHE", "POCKET"},
                                                              {ContourKind.Part, ContourKind.Part, ContourKind.Hole, ContourKind.Hole, ContourKind.Hole, ContourKind.Hole},
                                                              ContourKind.Hole), , , , D, T)
                             If Ty.ContainsAnyOf({"TASCHE", "POCKET"}) AndAlso K IsNot Nothing Then K.Change_Räumstatus(True)
@@ -239,7 +239,7 @@ Public Class Autosearch
         If Meckerliste.Count > 0 Then MessageDialog.MSG(Meckerliste.To_Str)
     End Sub
 
-    Public Shared Sub Insert_Template(ByVal S As String, ByVal L As _Linie.Segment2, ByRef Meckerliste As List(Of String))
+    Public Sub Insert_Template(ByVal S As String, ByVal L As _Linie.Segment2, ByRef Meckerliste As List(Of String))
 
         S = Dir.Templates & S & ".e12"
         If Not File_Exists(S) Then
@@ -260,11 +260,11 @@ Public Class Autosearch
 
     End Sub
 
-    Public Shared Sub SearchAndCreateObjects(ByVal DR As Boolean, ByVal KT As Boolean, ByVal C1 As Boolean, ByVal C2 As Boolean, ByVal CE As Boolean, ByVal CV As Boolean, ByVal CVI As Boolean, ByVal CVA As Boolean, ByVal OE As Boolean, ByVal OV As Boolean, ByVal BA As Double, ByVal BB As Double, ByVal PA As Double, ByVal PB As Double, ByVal Frame As Boolean)
+    Public Sub SearchAndCreateObjects(ByVal DR As Boolean, ByVal KT As Boolean, ByVal C1 As Boolean, ByVal C2 As Boolean, ByVal CE As Boolean, ByVal CV As Boolean, ByVal CVI As Boolean, ByVal CVA As Boolean, ByVal OE As Boolean, ByVal OV As Boolean, ByVal BA As Double, ByVal BB As Double, ByVal PA As Double, ByVal PB As Double, ByVal Frame As Boolean)
 
         Updating = True
         ESC = False
-        Set_Cursor()
+        Set_Cursor(True)
         DXF.Unuse_All()
 
         Dim Timer As Date = Now
@@ -401,5 +401,5 @@ Finish:
 
     End Sub
 
-End Class
+End Module
 End Namespace

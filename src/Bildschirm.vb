@@ -25,7 +25,7 @@ Module Bildschirm
             ScreenWidth(I) < 200 OrElse
             ScreenHeight(I) < 200 Then
             F.WindowState = FormWindowState.Normal
-            Dim SCR = Screen.PrimaryScreen.WorkingArea
+            Dim SCR = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea
             F.Location = New Point(SCR.Location.X + 20, SCR.Location.Y + 20)
             F.Size = New Size(SCR.Width - 40, SCR.Height - 40)
             Exit Sub
@@ -35,7 +35,7 @@ Module Bildschirm
         ' inside one screen. For example, 800x600 at (0,0) is tested as (100,100,600,400).
         Dim S As New Rectangle(ScreenX(I) + 100, ScreenY(I) + 100, ScreenWidth(I) - 200, ScreenHeight(I) - 200)
         Dim Valid As Boolean = False
-        For Each SC In Screen.AllScreens
+        For Each SC In System.Windows.Forms.Screen.AllScreens
             SetIfTrue(Valid, SC.Bounds.Contains(S), True)
         Next
         If Valid Then

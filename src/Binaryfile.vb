@@ -34,10 +34,10 @@ Public Class Binaryfile : Implements IDisposable
     Public Version As Int32 = c_Build_Int
 
     '#### True für Lese-Modus. ####
-    Public R As Boolean = True
+    Public IsReading As Boolean = True
 
     '#### True für Schreib-Modus. ####
-    Public W As Boolean = False
+    Public IsWriting As Boolean = False
 
     '#############################################################################################################################
     '########    SICHERER ZUGRIFF AUF NICHT INITIALISIERTE DATEN.
@@ -59,8 +59,8 @@ Public Class Binaryfile : Implements IDisposable
 
         '#### Dateimodus. ####
         Me.D = D
-        Me.R = R
-        W = Not R
+        IsReading = R
+        IsWriting = Not R
 
         '#### Nicht lesbar? ####
         If R AndAlso File_Exists(D) = False Then : Invalid = True : Return : End If
@@ -84,8 +84,8 @@ Retry:  ' 5 secs for Retry
 
                 '#### Crypto provider and key. ####
                 Dim DES As New DESCryptoServiceProvider
-                DES.Key = CK
-                DES.IV = CK
+                DES.Key = KeyBytes
+                DES.IV = KeyBytes
 
                 '#### Lesend and writing. ####
                 If R Then
@@ -147,7 +147,7 @@ Retry:  ' 5 secs for Retry
             End If
 
             '#### Versionsdatei. ####
-            If Not Ignore_Version Then IO_I(Version)
+            If Not Ignore_Version Then IOInt(Version)
 
         Catch ex As Exception
 
@@ -182,8 +182,8 @@ Retry:  ' 5 secs for Retry
         Try
 
             '#### Daten. ####
-            R = True
-            W = False
+            IsReading = True
+            IsWriting = False
             D = Datei
 
             '#### Speichern. ####
@@ -192,7 +192,7 @@ Retry:  ' 5 secs for Retry
             BR = New BinaryReader(CO)
 
             '#### Versionsdatei. ####
-            If Not Ignore_Version Then IO_I(Version)
+            If Not Ignore_Version Then IOInt(Version)
 
         Catch ex As Exception
 
@@ -242,167 +242,180 @@ Retry:  ' 5 secs for Retry
 
     '#############################################################################################################################
     '########    BOOLE.
-    Public Sub IO_B(ByRef V As Boolean)
-        If R Then V = BR.ReadBoolean() Else BW.Write(V)
+    Public Sub IOBool(ByRef V As Boolean)
+        If IsReading Then V = BR.ReadBoolean() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    BYTE.
-    Public Sub IO_8(ByRef V As Byte)
-        If R Then V = BR.ReadByte() Else BW.Write(V)
+    Public Sub IOByte(ByRef V As Byte)
+        If IsReading Then V = BR.ReadByte() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    INTEGER32.
-    Public Sub IO_I(ByRef V As Integer)
-        If R Then V = BR.ReadInt32() Else BW.Write(V)
+    Public Sub IOInt(ByRef V As Integer)
+        If IsReading Then V = BR.ReadInt32() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    INTEGER16.
     Public Sub IO_I16(ByRef V As Int16)
-        If R Then V = BR.ReadInt16() Else BW.Write(V)
+        If IsReading Then V = BR.ReadInt16() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    ARRAY_INTEGER32.
-    Public Sub IO_I(ByRef A As Integer())
-        If R Then A = New Integer(R_I()) {} Else IO_I(UBound(A))
-        For NN = 0 To UBound(A) : IO_I(A(NN)) : Next NN
+    Public Sub IOIntArray(ByRef A As Integer())
+        If IsReading Then A = New Integer(ReadInt()) {} Else IOInt(UBound(A))
+        For NN = 0 To UBound(A) : IOInt(A(NN)) : Next NN
     End Sub
 
     '#############################################################################################################################
     '########    LIST_INTEGER32.
-    Public Sub IO_I(ByRef I As List(Of Integer))
-        If R Then
-            If R_B() Then
+    Public Sub IOIntList(ByRef I As List(Of Integer))
+        If IsReading Then
+            If ReadBool() Then
                 I = New List(Of Integer)
-                For NN = 0 To R_I() - 1 : I.Add(R_I()) : Next NN
+                For NN = 0 To ReadInt() - 1 : I.Add(ReadInt()) : Next NN
             Else
                 I = Nothing
             End If
         End If
-        If W Then
-            IO_B(If(I Is Nothing, False, True))
+        If IsWriting Then
+            IOBool(If(I Is Nothing, False, True))
             If I IsNot Nothing Then
-                IO_I(I.Count)
-                For Each Z In I : IO_I(Z) : Next Z
+                IOInt(I.Count)
+                For Each Z In I : IOInt(Z) : Next Z
             End If
         End If
     End Sub
 
     '#############################################################################################################################
     '########    DOUBLE.
-    Public Sub IO_D(ByRef V As Double)
-        If R Then V = BR.ReadDouble() Else BW.Write(V)
+    Public Sub IODouble(ByRef V As Double)
+        If IsReading Then V = BR.ReadDouble() Else BW.Write(V)
+    End Sub
+
+    '#############################################################################################################################
+    '########    LIST_DOUBLE.
+    Public Sub IODoubleList(ByRef L As List(Of Double))
+        If IsReading Then
+            L = New List(Of Double)
+            For NN = 0 To ReadInt() - 1 : L.Add(ReadDouble()) : Next NN
+        End If
+        If IsWriting Then
+            IOInt(L.Count)
+            For Each Z In L : IODouble(Z) : Next Z
+        End If
     End Sub
 
     '#############################################################################################################################
     '########    STRING.
-    Public Sub IO_S(ByRef V As String)
-        If R Then V = BR.ReadString() Else BW.Write(V)
+    Public Sub IOString(ByRef V As String)
+        If IsReading Then V = BR.ReadString() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    LIST_STRING.
     Public Sub IO_S(ByRef L As List(Of String))
-        If R Then
-            For N = 0 To R_I() - 1 : L.Add(R_S()) : Next N
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1 : L.Add(ReadString()) : Next N
         Else
-            IO_I(L.Count)
+            IOInt(L.Count)
             For Each Z In L : BW.Write(Z) : Next Z
         End If
     End Sub
 
     '#############################################################################################################################
     '########    ENUM. TYPE SAFE.
-    Public Sub IO_E(ByRef E As [Enum], Optional Def As [Enum] = Nothing)
+    Public Sub IOEnum(ByRef E As [Enum], Optional Def As [Enum] = Nothing)
         If Def Is Nothing Then Def = E
-        If R Then E = To_E(BR.ReadString, Def) Else BW.Write(E.ToString)
+        If IsReading Then E = To_E(BR.ReadString, Def) Else BW.Write(E.ToString)
     End Sub
 
     '#############################################################################################################################
     '########    UNSIGNED_INTEGER64.
     Public Sub IO_U64(ByRef V As ULong)
-        If R Then V = BR.ReadUInt64() Else BW.Write(V)
+        If IsReading Then V = BR.ReadUInt64() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    SINGLE.
-    Public Sub IO_Single(ByRef V As Single)
-        If R Then V = BR.ReadSingle() Else BW.Write(V)
+    Public Sub I_Single(ByRef V As Single)
+        If IsReading Then V = BR.ReadSingle() Else BW.Write(V)
     End Sub
 
     '#############################################################################################################################
     '########    COLOR.
-    Public Sub IO_Color(ByRef V As Color)
-        If R Then
-            V = Color.FromArgb(R_8, R_8, R_8, R_8)
+    Public Sub I_Color(ByRef V As Color)
+        If IsReading Then
+            V = Color.FromArgb(ReadByte, ReadByte, ReadByte, ReadByte)
         Else
-            Dim E As Byte = V.A : IO_8(E)
-            E = V.R : IO_8(E)
-            E = V.G : IO_8(E)
-            E = V.B : IO_8(E)
+            Dim E As Byte = V.A : IOByte(E)
+            E = V.R : IOByte(E)
+            E = V.G : IOByte(E)
+            E = V.B : IOByte(E)
         End If
     End Sub
 
     '#############################################################################################################################
     '########    PUNKT.
-    Public Sub IO_P(ByRef P As _Punkt._P)
-        IO_D(P.X)
-        IO_D(P.Y)
-        IO_D(P.Z)
-        IO_D(P.R)
+    Public Sub IOPoint(ByRef P As Point4D)
+        IODouble(P.X)
+        IODouble(P.Y)
+        IODouble(P.Z)
+        IODouble(P.Radius)
     End Sub
 
     '#############################################################################################################################
     '########    PUNKT. SMALL.
-    Public Sub IO_P_Small(ByRef P As _Punkt._P)
+    Public Sub I_P_Small(ByRef P As Point4D)
 
-        IO_Single(P.X)
-        IO_Single(P.Y)
+        I_Single(P.X)
+        I_Single(P.Y)
 
     End Sub
 
     '#############################################################################################################################
     '########    ARRAY_PUNKT.
-    Public Sub IO_P(ByRef P As _Punkt._P(), ByRef Count As Integer)
-        IO_I(Count)
-        If R Then P = New _Punkt._P(Count + 1) {}
-        For NN = 0 To Count - 1 : IO_P(P(NN)) : Next NN
+    Public Sub IOPointArray(ByRef P As Point4D(), ByRef Count As Integer)
+        IOInt(Count)
+        If IsReading Then P = New Point4D(Count + 1) {}
+        For NN = 0 To Count - 1 : IOPoint(P(NN)) : Next NN
     End Sub
 
     '#############################################################################################################################
     '########    ARRAY_PUNKT. SMALL.
-    Public Sub IO_P_Small(ByRef P As _Punkt._P(), ByRef Count As Integer)
-        IO_I(Count)
-        If R Then P = New _Punkt._P(Count + 1) {}
-        For NN = 0 To Count - 1 : IO_P_Small(P(NN)) : Next NN
+    Public Sub I_P_Small(ByRef P As Point4D(), ByRef Count As Integer)
+        IOInt(Count)
+        If IsReading Then P = New Point4D(Count + 1) {}
+        For NN = 0 To Count - 1 : I_P_Small(P(NN)) : Next NN
     End Sub
 
     '#############################################################################################################################
     '########    LINIE.
-    Public Function IO_L(ByRef L As _Linie._L) As _Linie._L
+    Public Function IOLine(ByRef L As Segment2) As Segment2
 
         '#### Verbindungen. ####
-        IO_P(L.P)
-        IO_P(L.Q)
+        IOPoint(L.StartPoint)
+        IOPoint(L.EndPoint)
 
         '#### Objekt #Zug/#LOD/#DR; Layer; Tag-Objekt. ####
-        IO_I(L.OBJ)
-        IO_I(L.Layer)
-        IO_I(L.Tag_I)
+        IOInt(L.OBJ)
+        IOInt(L.Layer)
+        IOInt(L.Tag_I)
 
         '#### Kreisinfo. ####
-        IO_I(L.Kreis)
+        IOInt(L.Kreis)
 
         '#### Darstellen. ####
-        IO_B(L.Paint)
-        IO_B(L.Aktiv)
-        IO_B(L.Visible)
+        IOBool(L.Paint)
+        IOBool(L.Aktiv)
+        IOBool(L.Visible)
 
         '#### Gruppierungen. ####
-        IO_I(L.Gruppierungen)
+        IOIntList(L.Groups)
 
         Return L
 
@@ -410,99 +423,126 @@ Retry:  ' 5 secs for Retry
 
     '#############################################################################################################################
     '########    LIST_LINIE.
-    Public Sub IO_L(ByRef L As List(Of _Linie._L))
-        If R Then
-            For N = 0 To R_I() - 1 : L.Add(IO_L(New _Linie._L)) : Next N
+    Public Sub IOLines(ByRef L As List(Of Segment2))
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1 : L.Add(IOLine(New Segment2)) : Next N
         Else
-            IO_I(L.Count)
-            For Each Z In L : IO_L(Z) : Next Z
+            IOInt(L.Count)
+            For Each Z In L : IOLine(Z) : Next Z
         End If
     End Sub
 
     '#############################################################################################################################
     '########    KONTUR_K.
-    Public Sub IO_K(ByRef K As _K)
-        If R Then K = New _K(Me) Else K.OS(Me)
+    Public Sub IOContour(ByRef K As Contour)
+        If IsReading Then K = New Contour(Me) Else K.Load(Me)
     End Sub
 
     '#############################################################################################################################
     '########    LIST_KONTUR_K.
-    Public Sub IO_K(ByRef L As List(Of _K))
-        If R Then
-            For N = 0 To R_I() - 1 : L.Add(New _K(Me)) : Next N
+    Public Sub IOContours(ByRef L As List(Of Contour))
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1 : L.Add(New Contour(Me)) : Next N
         End If
-        If W Then
-            IO_I(L.Count)
-            For Each Z In L : Z.OS(Me) : Next Z
+        If IsWriting Then
+            IOInt(L.Count)
+            For Each Z In L : Z.Load(Me) : Next Z
         End If
     End Sub
 
     '#############################################################################################################################
     '########    LIST_LIST_KONTUR_K.
-    Public Sub IO_K(L As List(Of List(Of _K)))
-        If R Then
-            For N = 0 To R_I() - 1
-                L.Add(New List(Of _K))
-                IO_K(L(L.Count - 1))
+    Public Sub IOContourGroups(L As List(Of List(Of Contour)))
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1
+                L.Add(New List(Of Contour))
+                IOContours(L(L.Count - 1))
             Next
         End If
 
-        If W Then
-            IO_I(L.Count)
+        If IsWriting Then
+            IOInt(L.Count)
             For Each Z In L
-                IO_K(Z)
+                IOContours(Z)
             Next
         End If
     End Sub
 
     '#############################################################################################################################
     '########    KREISBOGEN.
-    Public Sub IO(ByRef L As List(Of c_Bogenkontur), Optional Small As Boolean = False)
-        If R Then
-            For N = 0 To R_I() - 1 : L.Add(New c_Bogenkontur(Me, False, Small)) : Next N
+    Public Sub IOArcContours(ByRef L As List(Of c_Bogenkontur), Optional Small As Boolean = False)
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1 : L.Add(New c_Bogenkontur(Me, False, Small)) : Next N
         End If
-        If W Then
-            IO_I(L.Count)
-            For Each Z In L : Z.OS(Me, False, Small) : Next Z
+        If IsWriting Then
+            IOInt(L.Count)
+            For Each Z In L : Z.Serialize(Me, False, Small) : Next Z
         End If
     End Sub
 
     '#############################################################################################################################
     '########    RAEUMKONTUREN.
-    Public Sub IO(ByRef L As List(Of c_Räumkontur))
-        If R Then
-            For N = 0 To R_I() - 1 : L.Add(New c_Räumkontur(Me)) : Next N
+    Public Sub IOClearingContours(ByRef L As List(Of c_Räumkontur))
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1 : L.Add(New c_Räumkontur(Me)) : Next N
         End If
-        If W Then
-            IO_I(L.Count)
-            For Each Z In L : Z.OS(Me) : Next Z
+        If IsWriting Then
+            IOInt(L.Count)
+            For Each Z In L : Z.Deserialize(Me) : Next Z
+        End If
+    End Sub
+
+    '#############################################################################################################################
+    '########    VERTICES.
+    Public Sub IOClearingContours(ByRef L As List(Of _Vertex))
+        If IsReading Then
+            For N As Integer = 0 To ReadInt() - 1 : L.Add(New _Vertex(Me)) : Next N
+        End If
+        If IsWriting Then
+            IOInt(L.Count)
+            For Each Z In L : Z.ReadBinary(Me) : Next Z
+        End If
+    End Sub
+
+    '#############################################################################################################################
+    '########    OBJEKT. EXPORTIERBAR, DARF NOTHING SEIN.
+    Friend Sub IOObject(Of T As Interfaces.IExportable)(ByRef O As T, Template As T, Parent As Object)
+        If IsReading Then
+            If ReadBool() Then
+                O = Template
+                O.Export(Me, Parent)
+            Else
+                O = Nothing
+            End If
+        End If
+        If IsWriting Then
+            IOBool(If(O Is Nothing, False, True))
+            If O IsNot Nothing Then O.Export(Me, Parent)
         End If
     End Sub
 
     '#############################################################################################################################
     '########    BITMAP.
-    Public Sub IO_IMG(ByRef BMP As Bitmap)
+    Public Sub I_IMG(ByRef BMP As Bitmap)
 
-        '#### Dateiendung. ####
-        Dim EXT As String = ""
+        '#### Bilddaten im Speicher. ####
+        Dim JPG As New MemoryStream, PNG As New MemoryStream, IMS As MemoryStream
 
         '############################################################################
 
         '#### Lesen. ####
-        If R Then
+        If IsReading Then
 
             '#### TYP; NOTHING, JPG, PNG ####
             Select Case BR.ReadString
                 Case "NOTHING" : Exit Sub
-                Case "JPG" : EXT = Datei.JPG_Test
-                Case "PNG" : EXT = Datei.PNG_Test
             End Select
 
-            '#### Write to disk. ####
-            Write_Binaryfile(EXT, BR.ReadBytes(BR.ReadInt32))
+            '#### Into memory. ####
+            IMS = New MemoryStream(BR.ReadBytes(BR.ReadInt32))
 
             '#### Read Bitmap back in. #####
-            Dim BMB = New Bitmap(EXT)
+            Dim BMB = New Bitmap(IMS)
             BMP = New Bitmap(BMB)
             BMB.Dispose()
 
@@ -513,41 +553,41 @@ Retry:  ' 5 secs for Retry
 
             '#### Bild ist valid. ####
             If BMP Is Nothing Then BW.Write("NOTHING") : Exit Sub
-            BMP.Save(Datei.JPG_Test, Imaging.ImageFormat.Jpeg)
-            BMP.Save(Datei.PNG_Test, Imaging.ImageFormat.Png)
+            BMP.Save(JPG, Imaging.ImageFormat.Jpeg)
+            BMP.Save(PNG, Imaging.ImageFormat.Png)
 
             '#### Nehme die kleinsten Daten. ####
-            If File_Size(Datei.JPG_Test) * 1.5 < File_Size(Datei.PNG_Test) Then
+            If JPG.Length * 1.5 < PNG.Length Then
                 '#### Jepgs sind normalerweise sau gut. ####
-                EXT = Datei.JPG_Test
+                IMS = JPG
                 BW.Write("JPG")
             Else
                 '#### Aber es gibt auch PNG's mit transparenten Informationen und auch Webbased HTML grafiken. ####
-                EXT = Datei.PNG_Test
+                IMS = PNG
                 BW.Write("PNG")
             End If
 
             '#### Write to binaryfile. ####
-            BW.Write(File_Size(EXT))
-            BW.Write(Read_Binaryfile(EXT))
+            BW.Write(CInt(IMS.Length))
+            BW.Write(IMS.ToArray)
 
         End If
 
-        '#### Delete temporary files. ####
-        File_Delete(Datei.JPG_Test)
-        File_Delete(Datei.PNG_Test)
+        '#### Free memory streams. ####
+        JPG.Dispose()
+        PNG.Dispose()
 
     End Sub
 
-    Public Function R_B() As Boolean
+    Public Function ReadBool() As Boolean
         Return BR.ReadBoolean()
     End Function
 
-    Public Function R_8() As Byte
+    Public Function ReadByte() As Byte
         Return BR.ReadByte()
     End Function
 
-    Public Function R_I() As Integer
+    Public Function ReadInt() As Integer
         Return BR.ReadInt32
     End Function
 
@@ -555,11 +595,11 @@ Retry:  ' 5 secs for Retry
         Return BR.ReadUInt64
     End Function
 
-    Public Function R_D() As Double
+    Public Function ReadDouble() As Double
         Return BR.ReadDouble()
     End Function
 
-    Public Function R_S() As String
+    Public Function ReadString() As String
         Return BR.ReadString()
     End Function
 

@@ -41,7 +41,7 @@ Public Module CAM_Status_Messages
         SyncLock (CAM_MSG_SL)
             If Reset = 0 Then 'alle löschen
                 CAM_MSG_List.Clear()
-                dlg_CS.CT_Status._Doc = ""
+                CncSettingsDialog.CT_Status.DocumentText = ""
             End If
             If Reset.DoesNotContain(RunState.None, RunState.All) Then 'alles löschen, außer MSG
                 CAM_MSG_List.Clear()

@@ -215,7 +215,7 @@ Public Class ToolLengthSensorSettings
 
             ' Fixed and automatic modes need the sensor position; Pos starts at Double.MinValue
             ' and aborts here until set.
-            If Enum_Extensions.Contains(Mode, {ToolLengthMode.Man_Fixed, ToolLengthMode.Auto}) Then If Not IsDefined(Pos) Then CNC_MSG("TLS_Pos_NDEF") : Exit Sub
+            If Enum_Extensions.Contains(Mode, {ToolLengthMode.Man_Fixed, ToolLengthMode.Auto}) Then If Not _Punkt.IsDefined(Pos) Then CNC_MSG("TLS_Pos_NDEF") : Exit Sub
 
             ' Returns without unlocking when the lock fails, so Unlock below must stay tied to L.
             If L AndAlso Not .Lock(22, 11) Then Exit Sub
@@ -441,6 +441,16 @@ Public Class c_REF_S
     Public Park_A_Prog_End As Boolean = False
     Public Park_A_M00 As Boolean = False
     Public Park_Pos As _Punkt.Point4D
+
+    ''' <summary>
+    ''' The travel limit (mm, machine coordinates) under the name the command interpreter and the
+    ''' tool changer use.
+    ''' </summary>
+    Public ReadOnly Property LIM As _Punkt.Point4D
+        Get
+            Return TravelLimit
+        End Get
+    End Property
 
     Public Sub IO(s As c_Setting)
         s.Comment("Homing")

@@ -91,8 +91,8 @@ Public Class c_Units
         If Stellen_P = -1 Then Stellen_P = Stellen
 
         With IU
-            .Name_S = Alt(Einheit, Ü("Abbr_" & U.ToString, Nothing))
-            .Name_L = Ü("Unit_" & U.ToString, Nothing)
+            .Name_S = Alt(Einheit, Ü("Abbr_" & U.ToString))
+            .Name_L = Ü("Unit_" & U.ToString)
             .Stellen = Stellen
             .Stellen_P = Stellen_P
             ' Stellen 3 pads "0." to five characters, giving "0.000". Stellen 0 gives "0".
@@ -100,7 +100,7 @@ Public Class c_Units
             .Format_P = Boolean_Extensions.PickString(Stellen_P > 0, "0.".PadRight(Stellen_P + 2, "0"c), "0")
             .Inc = Inc
             .Faktor = Faktor
-            .Steps = Doubleliste_From_Str(Steps)
+            .Steps = m_Doublelisten.Doubleliste_From_Str(Steps)
             ' Half of the last shown digit, so Stellen 2 gives 0.005.
             .Hysterese = 10 ^ (-.Stellen) / 2
         End With

@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Class MainWindow
+Partial Class mw
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents MW_BTN_AM_Thread_IR As PictureButton

@@ -8,6 +8,105 @@ Imports System.Math
 Namespace Calleza
 Partial Public Class CncCommands
 
+#Region "Settings"
+    Public ATC As New ToolChanger
+    Public TLS As New ToolLengthSensorSettings
+    Public HR As New PendantSettings
+    Public GP As New GamepadSettings
+    Public IP As New InputSettings
+    Public MKB As New KeyboardMouseSettings
+    Public MA As New MacroSettings
+    Public REF As New c_REF_S
+    Public MISC As New c_MISC_S
+    Public MMS As New SprayProgramSettings
+    Public OP As New OutputSettings
+    Public FM As New SpindleSettings
+    Public TP As New TouchPlateSettings
+    Public WC As New WebcamSettings
+    Public SNS As New SensorSettings
+    Public MECH As New MechanicsSettings
+    ''' <summary>
+    ''' Rebuilt from MECH.Firmware whenever OS_Settings reads.
+    ''' </summary>
+    Public FW As New FirmwareConfig(FirmwareVariant.None)
+    ''' <summary>
+    ''' The serial port of the controller, e.g. "COM3" or "/dev/ttyUSB0".
+    ''' </summary>
+    Public Port As String = ""
+    ''' <summary>
+    ''' OS_Settings writes only while this is set.
+    ''' </summary>
+    Public Save_Settings As Boolean = False
+
+    ''' <summary>
+    ''' ATC under the name the command interpreter uses.
+    ''' </summary>
+    Public ReadOnly Property ToolChanger As ToolChanger
+        Get
+            Return ATC
+        End Get
+    End Property
+    ''' <summary>
+    ''' TLS under another name; inside this class it keeps apart from the global tool library TLS.
+    ''' </summary>
+    Public ReadOnly Property ToolSetter As ToolLengthSensorSettings
+        Get
+            Return TLS
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Reads (R True) or writes "Settings CNC.txt" or another file D; a Preset text takes the
+    ''' place of the file, Subkey selects its section. A file that does not exist reads as the
+    ''' CNC_Base_Config resource.
+    ''' </summary>
+    Public Sub OS_Settings(D As String, R As Boolean, Preset As String, Subkey As String)
+        If Not R AndAlso Not Save_Settings Then Exit Sub
+        If R AndAlso Preset = "" AndAlso Not File_Exists(D) Then Preset = Get_Res_Str("CNC_Base_Config")
+        Dim S As New c_Setting(D, R, Preset, Subkey, False)
+        If Not S.CheckType("CNC Settings") Then Exit Sub
+        S.ReadWriteString(Port, "Port")
+        MECH.IO(S)
+        If R Then FW = New FirmwareConfig(MECH.Firmware)
+        ' Outputs come before the tool changer, whose IO gives the tool release output a spindle
+        ' lock.
+        OP.IO(S)
+        ATC.IO(S)
+        TLS.IO(S)
+        HR.IO(S)
+        GP.IO(S)
+        IP.IO(S)
+        MKB.IO(S)
+        MA.IO(S)
+        REF.IO(S)
+        MISC.IO(S)
+        MMS.IO(S)
+        FM.IO(S)
+        TP.IO(S)
+        WC.IO(S)
+        SNS.IO(S)
+        If R Then SNS.Init()
+        S.Save()
+    End Sub
+
+    ''' <summary>
+    ''' Reads (R True) or writes "State CNC.txt": the window, the tool in the spindle, the tool
+    ''' changer's tools and sockets.
+    ''' </summary>
+    Public Sub OS_State(D As String, R As Boolean)
+        Dim S As New c_Setting(D, R, "", "", False)
+        Bildschirm.IO_Screen(S)
+        S.ReadWriteDouble(ATC.Tool, "ATC tool")
+        For Each T As c_ATC_Tool In ATC.Tools
+            T.Persist(S)
+        Next
+        For Each So As c_ATC_Socket In ATC.Sockets
+            So.Persist(S)
+        Next
+        S.Save()
+    End Sub
+#End Region
+
     Private Function CMD_EXEC(S As String) As Boolean
         S = Remove_Space_Around(Remove_Double_Spaces(Bis_One_Of(S, {";"c}, False)), "=").Trim
 
@@ -38,7 +137,7 @@ Partial Public Class CncCommands
 
         Insert_Vars(S)
 
-        If Gleich(S, "DEBUG") Then dlg_Debug.Show() : Return True
+        If Strings.Gleich(S, "DEBUG") Then dlg_Debugger.Show() : Return True
 
         If CMD_Is_Output(S, False, GCodeCommand.GXX).Valid Then Return True
         If CMD_is_MMS(S, False, GCodeCommand.GXX).Valid Then Return True
@@ -47,10 +146,10 @@ Partial Public Class CncCommands
 
         If Begins_With(S, "WAIT TIME") Then CMD_Wait_ms(CInt(Number_After_CMD(S, "WAIT TIME", 1)), True, "", False)
         If Begins_With(S, "WAIT KEY") Then CMD_Wait_Key(CMD_Extract_ARG(Org_S, "MSG", True), False)
-        If Gleich(S, "SHORTEN SOFTLIMIT VIOLATIONS") Then Shorten_Softlimit_Violations = True
-        If Gleich(S, "ABORT SOFTLIMIT VIOLATIONS") Then Shorten_Softlimit_Violations = False
+        If Strings.Gleich(S, "SHORTEN SOFTLIMIT VIOLATIONS") Then Shorten_Softlimit_Violations = True
+        If Strings.Gleich(S, "ABORT SOFTLIMIT VIOLATIONS") Then Shorten_Softlimit_Violations = False
 
-        If Gleich(S, "ATC RESET") Then ToolChanger.Reset_Tool_List() : ToolChanger.Reset_Socket_List() : CncWindow.Update_Tool_List(False)
+        If Strings.Gleich(S, "ATC RESET") Then ToolChanger.Reset_Tool_List() : ToolChanger.Reset_Socket_List() : CncWindow.Update_Tool_List(False)
 
         If S.StartsWith("GO") Then
             Dim jum = Remove(S, "GO").Trim

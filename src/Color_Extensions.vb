@@ -5,6 +5,7 @@ Module Color_Extensions
    ''' F=1 keeps the colour and F=0 gives white. Example: R=55, F=0.5 gives 155. Alpha is always
    ''' 255.
    ''' </summary>
+   <Runtime.CompilerServices.Extension()>
    Public Function Color_Lighten(C As Color, F As Double) As Color
       Return Color.FromArgb(255 - (255 - C.R) * F, 255 - (255 - C.G) * F, 255 - (255 - C.B) * F)
    End Function

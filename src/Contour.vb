@@ -61,6 +61,9 @@ Public Class Contour
   Public Sub New(L As Segment2)
     Add(L)
   End Sub
+  Public Sub New(P As Point4D, Q As Point4D)
+    Add(P) : Add(Q)
+  End Sub
   Public Sub New(F As BinaryFile)
     Load(F)
   End Sub
@@ -376,12 +379,12 @@ Public Class Contour
   ''' </summary>
   Public Sub T_Mirror(X As Double, Y As Double, Ref As Point4D) Implements Interfaces.i_Transformable.T_Mirror
     Is_Dirty()
-    For I = 0 To Count - 1 : Scale_Mirror_Me(Points(I), X, Y, Ref) : Next I
+    For I = 0 To Count - 1 : _Punkt.Scale_Mirror_Me(Points(I), X, Y, Ref) : Next I
     Umdrehen_Me()
   End Sub
   Public Function Mirror(X As Double, Y As Double, Ref As Point4D) As Contour
     Mirror = Copy()
-    For I = 0 To Count - 1 : Scale_Mirror_Me(Mirror.Points(I), X, Y, Ref) : Next I
+    For I = 0 To Count - 1 : _Punkt.Scale_Mirror_Me(Mirror.Points(I), X, Y, Ref) : Next I
   End Function
   Public Sub T_Scale_Shift_XYR(F As Double, Q As Point4D)
     Is_Dirty()
@@ -854,7 +857,7 @@ Passt:
     Dim MI As New BoundingBox({Me, K}), H As New _Lima(MI, 20), T As New _Lima(MI, 20)
     For Each _L As Segment2 In Lines() : H.Einsortieren(_L) : Next _L
     For Each _L As Segment2 In K.Lines() : T.Einsortieren(_L) : Next _L
-    For Y = 0 To H.Size - 1
+    For Y As Integer = 0 To H.Size - 1
       For X = 0 To H.Size - 1
         For I = 0 To H.Matrix(X, Y).Count - 1
           For J = 0 To T.Matrix(X, Y).Count - 1
@@ -875,7 +878,7 @@ Passt:
     Dim MI As New BoundingBox({Me, K}), H As New _Lima(MI, 200), T As New _Lima(MI, 200)
     For Each _L As Segment2 In Lines() : H.Einsortieren(_L) : Next _L
     For Each _L As Segment2 In K.Lines() : T.Einsortieren(_L) : Next _L
-    For Y = 0 To H.Size - 1
+    For Y As Integer = 0 To H.Size - 1
       For X = 0 To H.Size - 1
         If H.Matrix(X, Y).Count <= 0 OrElse T.Matrix(X, Y).Count <= 0 Then Continue For
         For I = 0 To H.Matrix(X, Y).Count - 1
@@ -890,14 +893,14 @@ Passt:
     Next Y
     If CNT = 0 Then
       Dim VLD As Double = Double.MaxValue
-      For Y = 0 To H.Size - 1 : For X = 0 To H.Size - 1
+      For Y As Integer = 0 To H.Size - 1 : For X = 0 To H.Size - 1
           If H.Matrix(X, Y).Count <= 0 Then Continue For
           For YY = 0 To H.Size - 1 : For XX = 0 To H.Size - 1
               If T.Matrix(XX, YY).Count <= 0 Then Continue For
               Double_Extensions.SetLowerIfDefined(VLD, New Point4D(X, Y, 0, 0).SquaredDistance2D(New Point4D(XX, YY, 0, 0)))
             Next XX : Next YY
         Next X : Next Y
-      For Y = 0 To H.Size - 1 : For X = 0 To H.Size - 1
+      For Y As Integer = 0 To H.Size - 1 : For X = 0 To H.Size - 1
           If H.Matrix(X, Y).Count <= 0 Then Continue For
           For YY = 0 To H.Size - 1 : For XX = 0 To H.Size - 1
               If T.Matrix(XX, YY).Count <= 0 Then Continue For

@@ -76,7 +76,7 @@ Public Class DLG_GE
             Case "Basissprache" : LNG_Change(e.Tag_S, True)
             Case "Scale"
                 Global_Events.Send_Translate()
-                If Scale_Restart_Tip.ReadAndClearFlag() Then MSG("MSG_Scale_Restart")
+                If Scale_Restart_Tip.ReadAndClearFlag() Then MessageDialog.MSG("MSG_Scale_Restart")
             Case "Unit Change" : Global_Events.Send_Unit_Change()
             Case "Dir Change" : OBJ.Neuberechnen(, , , False)
             Case "Preset" : PP.Preset(e.Text, e.Tag_S)
@@ -86,8 +86,8 @@ Public Class DLG_GE
     End Sub
 
     Private Sub _F(e As eInfo)
-        If Gleich(e.Name, "GE_EDT_DXF_App") Then
-            If e.EVNT = UiEvent.M_Dn Then DLG_Open(FileFormat.App, Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "", Nothing, False) : GE_EDT_DXF_App.Text = D_Open.FileName
+        If Strings.Gleich(e.Name, "GE_EDT_DXF_App") Then
+            If e.EVNT = UiEvent.M_Dn Then DLG_Open(FileFormat.EXE, Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles), "", Nothing, False) : GE_EDT_DXF_App.Text = D_Open.FileName
 
         End If
     End Sub

@@ -97,5 +97,237 @@ Partial Public Class DLG_TE
         End If
     End Function
 
+    ''' <summary>
+    ''' Global_Events.Change handler for the TE_ controls. The property comes from the control's
+    ''' ControlText, which names the ToolProperty, or from the name after "TE_x_" where that text is
+    ''' empty (TE_C_Round_Tabs). A locked tool refuses every edit but the lock: the controls are
+    ''' set back and the lock flashes. The lock itself toggles on a double click, and the name is
+    ''' taken when its editor is left, not on every key.
+    ''' </summary>
+    Private Sub _C(e As eInfo)
+        If EV_Filter(e, "TE_") Then Exit Sub
+        If e.Name = "TE_B_OK" Then Close() : Exit Sub
+        If e.Name = "TE_L_PS" Then
+            TLS.ActiveParamSet = e.Tag_S
+        ElseIf e.Name <> "TE_B_Locked" AndAlso IS_Locked() Then
+            Fill_TE(False)
+            Exit Sub
+        ElseIf e.Name.Begins_With("TE_B_T_") Then
+            TLS.Upd_From_S(ToolProperty.Type, e.ContourType)
+        ElseIf e.Name.Begins_With("TE_SDR_") Then
+            SDR_Set(e)
+        ElseIf e.Name.Begins_With({"TE_V_", "TE_C_", "TE_B_Cool_", "TE_E_Comment"}) Then
+            Dim P As ToolProperty = To_E(Alt(e.ContourType, Ab_First(Ab_First(e.Name, "_"c), "_"c)), ToolProperty.None)
+            Select Case P
+                Case ToolProperty.Comment : TLS.Upd_From_S(P, e.Text)
+                ' A button sends its state before the click, a check box the state after it.
+                Case ToolProperty.Cool_Flood, ToolProperty.Cool_Mist : TLS.Upd_From_D(P, PickDouble(e.Aktiv, 0, 1))
+                Case ToolProperty.Round_Tabs, ToolProperty.TDT, ToolProperty.TDD : TLS.Upd_From_D(P, PickDouble(e.Aktiv, 1, 0))
+                Case Else : TLS.Upd_From_D(P, e.Value)
+            End Select
+        End If
+        Fill_TE(False)
+        TE_P_Preview.Invalidate()
+        Global_Events.Send_Tool_Change()
+    End Sub
+
+    ''' <summary>
+    ''' Enter and Escape in the forwarding fields close the editor, as in DLG_Info.
+    ''' </summary>
+    Private Sub _F(e As eInfo)
+        If Not e.Name.Begins_With("TE_") Then Exit Sub
+        If e.EVNT = UiEvent.Key_Enter OrElse e.EVNT = UiEvent.Key_ESC Then Close()
+    End Sub
+
+    Private Sub _NL(o As Object, e As EventArgs) Handles TE_E_Name.LostFocus
+        TLS.Upd_From_S(ToolProperty.Name, TE_E_Name.Text)
+        ' Shows the name the tool really has: unchanged when locked or empty, with a number when
+        ' it was taken.
+        TE_E_Name.Text = TLS.GetString(ToolProperty.Name)
+        Global_Events.Send_Tool_Change()
+    End Sub
+
+    ''' <summary>
+    ''' Filled from the current tool on show; on hide the name is taken, the tool list is stored
+    ''' (Tools.dat) and the main window's list measured again.
+    ''' </summary>
+    Private Sub _VC(o As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then
+            Fill_TE(True)
+            TE_P_Preview.Invalidate()
+        Else
+            T_Lock.Stop()
+            TE_B_Locked.Visible = True
+            TLS.Upd_From_S(ToolProperty.Name, TE_E_Name.Text)
+            TLS.Save()
+            mw.MW_LST_Tools.Measure()
+        End If
+    End Sub
+
+    Private Sub _CL(o As Object, e As EventArgs) Handles Me.FormClosing, Me.Closing
+        mw.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' The double click on the lock toggles it between 0 and 1, as in the tool list.
+    ''' </summary>
+    Private Sub _LDC(o As Object, e As MouseEventArgs) Handles TE_B_Locked.MouseDoubleClick
+        TLS.Upd_From_D(ToolProperty.Locked, mathematik.Loop_Through(TLS.GetValue(ToolProperty.Locked), 0, 1, 1, True))
+        TE_B_Locked.Aktiv = TLS.Locked
+        IS_Locked()
+        Global_Events.Send_Tool_Change()
+    End Sub
+
+    ''' <summary>
+    ''' Each tick counts Lockflash down; odd counts hide the lock, so 4 blinks twice and ends
+    ''' shown.
+    ''' </summary>
+    Private Sub _TL(o As Object, e As EventArgs) Handles T_Lock.Tick
+        T_Lock.Stop()
+        If IsDisposed Then Exit Sub
+        TE_B_Locked.Visible = (IntHelpers.Pre_Dec(Lockflash, 1) Mod 2 = 0)
+        If Lockflash > 0 Then T_Lock.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Sets every TE_ control from the current tool. Name, comment and the parameter set list are
+    ''' set only with All (on show), so typing in them is not overwritten.
+    ''' </summary>
+    Private Sub Fill_TE(All As Boolean)
+        If TLS.Count = 0 Then Exit Sub
+        If All Then
+            TE_E_Name.Text = TLS.GetString(ToolProperty.Name)
+            TE_E_Comment.Text = TLS.GetString(ToolProperty.Comment)
+            TE_L_PS.Clear()
+            For Each S As String In TLS.PS_List()
+                TE_L_PS.Add_Zeile(TLS.PS_Name_Translate(S), 0, S)
+            Next
+            TE_L_PS.Set_Tag_S(TLS.ActiveParamSet, False)
+            TE_L_PS.Refresh()
+        End If
+        Fill_Controls(Me)
+        For Each X As String In {"", "_F", "_D"}
+            SDR_Show(X)
+        Next
+    End Sub
+
+    Private Sub Fill_Controls(Parent As Control)
+        For Each C As Control In Parent.Controls
+            Dim P As ToolProperty = ToolProperty.None
+            ' Only these controls are named after a ToolProperty.
+            If C.Name.Begins_With({"TE_V_", "TE_C_", "TE_B_Cool_", "TE_B_Locked"}) Then P = To_E(Ab_First(Ab_First(C.Name, "_"c), "_"c), ToolProperty.None)
+            If TypeOf C Is NumericUpDownControl AndAlso P <> ToolProperty.None Then
+                Dim UD As NumericUpDownControl = DirectCast(C, NumericUpDownControl)
+                ' Unit and range come from the tool property, not from the designer.
+                UD.Unit = Tool_Init.TP(P).Unit
+                UD.Min = Tool_Init.TP(P).Min
+                UD.Max = Tool_Init.TP(P).Max
+                UD.Value = TLS.GetValue(P)
+                ' A value the selected parameter set leaves undefined is shown in brackets, as in
+                ' the tool list.
+                If TLS.Param_Defined(P) Then UD.Text_Override = False Else UD.Override_Text(TLS.GS_Bracketed(P, "", True))
+            ElseIf TypeOf C Is ImageCheckBox AndAlso P <> ToolProperty.None Then
+                DirectCast(C, ImageCheckBox).Checked = (TLS.GetValue(P) = 1)
+            ElseIf TypeOf C Is PictureButton Then
+                Dim B As PictureButton = DirectCast(C, PictureButton)
+                If C.Name.Begins_With("TE_B_T_") Then
+                    B.Aktiv = Strings.Gleich(B.ControlText, TLS.GetToolType().ToString)
+                ElseIf P <> ToolProperty.None Then
+                    B.Aktiv = (TLS.GetValue(P) = 1)
+                End If
+            End If
+            Fill_Controls(C)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Cutting data of one column ("" default, "_F" finishing, "_D" drilling): cutting speed
+    ''' Vc = π·D·n and chip thickness h = F / (n·flutes), with feeds in mm/s and n per minute. The
+    ''' drilling column takes its feed from Fz_D.
+    ''' </summary>
+    Private Sub SDR_Show(X As String)
+        Dim N As Double = TLS.GetValue(To_E("Rpm" & X, ToolProperty.Rpm))
+        Dim F As Double = TLS.GetValue(To_E(PickString(X = "_D", "Fz_D", "F" & X), ToolProperty.F))
+        ControlFactory.V(Me, "TE_SDR_Vc" & X, Math.PI * T_D("") * N / 60, False)
+        ControlFactory.V(Me, "TE_SDR_SD" & X, F * 60 / (N * TLS.GetValue(ToolProperty.Flutes)), False)
+    End Sub
+
+    ''' <summary>
+    ''' A typed cutting speed sets the speed n of its column, a typed chip thickness the feed.
+    ''' </summary>
+    Private Sub SDR_Set(e As eInfo)
+        Dim X As String = Mid(e.ContourType, 3)
+        Dim N As ToolProperty = To_E("Rpm" & X, ToolProperty.Rpm)
+        If e.ContourType.Begins_With("VC") Then
+            TLS.Upd_From_D(N, e.Value * 60 / (Math.PI * T_D("")))
+        Else
+            TLS.Upd_From_D(To_E(PickString(X = "_D", "Fz_D", "F" & X), ToolProperty.F), e.Value * TLS.GetValue(N) * TLS.GetValue(ToolProperty.Flutes) / 60)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Side view of the current tool, tip down and scaled to the box: the tip follows Preview_Z
+    ''' across the diameter and the shank rises one diameter above it. A thread cutter gets teeth of
+    ''' 0.54 pitch depth along that diameter.
+    ''' </summary>
+    Private Sub _PP(o As Object, e As PaintEventArgs) Handles TE_P_Preview.Paint
+        Try
+            If TLS.Count = 0 Then Exit Sub
+            Dim R As Double = T_R("")
+            Dim HP As New List(Of PointF) ' half profile: X radius, Y height above the tip
+            For i As Integer = 0 To 40
+                HP.Add(New PointF(CSng(R * i / 40), CSng(Preview_Z(R * i / 40))))
+            Next
+            Dim Z As Double = HP.Last.Y
+            If T_Typ("") = ToolType.Gewinde Then
+                Dim Pitch As Double = TLS.GetValue(ToolProperty.Pitch)
+                ' At most 40 teeth, so a tiny pitch cannot stall the paint.
+                If Pitch > 0 AndAlso 2 * R / Pitch <= 40 Then
+                    For j As Integer = 1 To CInt(Math.Floor(4 * R / Pitch))
+                        HP.Add(New PointF(CSng(PickDouble(j Mod 2 = 1, R - 0.54 * Pitch, R)), CSng(Z + j * Pitch / 2)))
+                    Next
+                End If
+            End If
+            Dim Z_Top As Double = Z + 2 * R
+            Dim W As Integer = TE_P_Preview.Width, H As Integer = TE_P_Preview.Height, M As Integer = 10
+            Dim K As Double = Math.Min((W - 2 * M) / (2 * R), (H - 2 * M) / Z_Top)
+            Dim Poly As New List(Of PointF) From {New PointF(CSng(W / 2 - HP.Last.X * K), CSng(H - M - Z_Top * K))}
+            For i As Integer = HP.Count - 1 To 0 Step -1
+                Poly.Add(New PointF(CSng(W / 2 - HP(i).X * K), CSng(H - M - HP(i).Y * K)))
+            Next
+            For i As Integer = 0 To HP.Count - 1
+                Poly.Add(New PointF(CSng(W / 2 + HP(i).X * K), CSng(H - M - HP(i).Y * K)))
+            Next
+            Poly.Add(New PointF(CSng(W / 2 + HP.Last.X * K), CSng(H - M - Z_Top * K)))
+            e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+            e.Graphics.FillPolygon(Brushes.LightGray, Poly.ToArray)
+            e.Graphics.DrawPolygon(Pens.Black, Poly.ToArray)
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Height of the tool's cutting edge above the tip at radius R. Profil rises in a straight line
+    ''' from the tip diameter to the full diameter at H_Cut (inferred); thread, laser, T-slot and
+    ''' top-bottom tools are drawn flat.
+    ''' </summary>
+    Private Function Preview_Z(R As Double) As Double
+        Select Case T_Typ("")
+            Case ToolType.Profil
+                Dim RT As Double = T_Tip_Dia("") / 2
+                If R <= RT OrElse T_R("") <= RT Then Return 0
+                Return (R - RT) / (T_R("") - RT) * TLS.GetValue(ToolProperty.H_Cut)
+            Case ToolType.Gewinde, ToolType.Laser, ToolType.T_Slot, ToolType.Obenunten
+                Return 0
+            Case Else
+                Return T_R2Z("", R, False, True, False)
+        End Select
+    End Function
+
+    Private Sub _PC(o As Object, e As EventArgs) Handles TE_P_Preview.Click
+        TE_P_Preview.Invalidate()
+    End Sub
+
+
 End Class
 End Namespace

@@ -17,12 +17,17 @@ Partial Public Class DLG_Tip
         ' Link areas come from the last paint, so MouseMove finds no links until the first paint.
         Info = Renderer.Render(e.Graphics, Nothing, Width, Height, Str, False, 10, 10, Pic, 1)
     End Sub
+    Protected Overrides ReadOnly Property ShowWithoutActivation As Boolean
+        Get
+            Return True
+        End Get
+    End Property
     Public Sub Anzeigen(Str As String, Pic As Bitmap)
         If Str = "" AndAlso Pic Is Nothing Then Return
         Me.Str = Str
         Me.Pic = Pic
         Dim C As Point = Cursor.Position
-        Dim B As Rectangle = Screen.GetBounds(C)
+        Dim B As Rectangle = System.Windows.Forms.Screen.GetBounds(C)
         If Tutorial_Mode Then B = New Rectangle(0, 0, 1932, 1086)
         Dim S As _Punkt.Point4D = Renderer.Render(CreateGraphics, Nothing, CInt(800 * ScaleFactor), CInt(100 * ScaleFactor), Str, True, 0, 0, Pic, 1).Size + New _Punkt.Point4D(20 * ScaleFactor, 20 * ScaleFactor, 0, 0)
         ' If the tip would pass the screen edge, it flips to the other side of the cursor. With
@@ -35,9 +40,9 @@ Partial Public Class DLG_Tip
         Size = New Size(S.X, S.Y)
         Location = C
         If Not Visible Then
-            ' Command 8 is SW_SHOWNA, so the tip appears without taking focus from the main
+            ' ShowWithoutActivation is True, so the tip appears without taking focus from the main
             ' window.
-            NativeMethods.ShowWindow(Handle, 8)
+            Show()
         Else
             Refresh()
         End If

@@ -16,7 +16,7 @@ Module Debugging
     ''' the log.
     ''' </summary>
     Public Sub DebugPrintReport(Optional ByVal S1 As String = "", Optional ByVal S2 As String = "", Optional ByVal S3 As String = "", Optional ByVal S4 As String = "", Optional ByVal S5 As String = "", Optional ByVal S6 As String = "", Optional ByVal S7 As String = "", Optional ByVal S8 As String = "", Optional ByVal S9 As String = "", Optional ByVal S10 As String = "", Optional ByVal S11 As String = "", Optional ByVal S12 As String = "")
-        AddIfUnique(Debug_Report, Verketten(New String() {S1, S2, S3, S4, S5, S6, S7, S8, S9, S10, S11, S12}, vbTab, True, 0, -1), True)
+        String_Lists.AddIfUnique(Debug_Report, Verketten(New String() {S1, S2, S3, S4, S5, S6, S7, S8, S9, S10, S11, S12}, vbTab, True, 0, -1), True)
         DebugPrint(S1, S2, S3, S4, S5, S6, S7, S8, S9, S10, S11, S12)
     End Sub
     Public Sub DebugPrintIfVersion(Optional ByVal S1 As String = "", Optional ByVal S2 As String = "", Optional ByVal S3 As String = "", Optional ByVal S4 As String = "", Optional ByVal S5 As String = "", Optional ByVal S6 As String = "", Optional ByVal S7 As String = "", Optional ByVal S8 As String = "", Optional ByVal S9 As String = "", Optional ByVal S10 As String = "", Optional ByVal S11 As String = "", Optional ByVal S12 As String = "")
@@ -52,7 +52,7 @@ Module Debugging
         ' Single-line If: the count is reset only when a new label is given. An empty label keeps
         ' counting under the last label.
         If s = "" Then s = _DCS Else _DCS = s : _DCC = 0
-        DebugPrint(_DCS, Pre_Inc(_DCC, 1))
+        DebugPrint(_DCS, IntHelpers.Pre_Inc(_DCC, 1))
     End Sub
 
     Dim DP_Table As New List(Of String())

@@ -3,6 +3,7 @@ Module Dictionary_Extensions
    ''' <summary>
    ''' Counts occurrences of Key. A new key starts at 1.
    ''' </summary>
+   <Runtime.CompilerServices.Extension()>
    Public Sub Inc(D As Dictionary(Of Double, Integer), Key As Double)
       If D.ContainsKey(Key) Then D(Key) += 1 Else D.Add(Key, 1)
    End Sub

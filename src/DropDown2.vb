@@ -2,6 +2,15 @@ Namespace Calleza
 Public Class DropDown2 : Inherits cB_USER
     Private My_SZ As Size = New Size(-1, -1)
     <ComponentModel.DisplayName("_10_Typ")> Public Property DropType As DataDialogType = DataDialogType.Normal
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property Typ As DataDialogType
+        Get
+            Return DropType
+        End Get
+        Set(value As DataDialogType)
+            DropType = value
+        End Set
+    End Property
     <ComponentModel.DisplayName("_11_Items")> Public Property Items As String = ""
     Public ItemList As New GridList
     Private WND As Form
@@ -221,10 +230,10 @@ Public Class DropDown2 : Inherits cB_USER
                 Next
                 ' The "no tool" row is appended after all tools and has an empty Tag_S. Tool rows
                 ' therefore keep the same indices as TLS.Items.
-                If Me.DropType = DataDialogType.Tools_Empty Then Call Me.Add(Ü("No_Tool", Nothing), Nothing, "")
+                If Me.DropType = DataDialogType.Tools_Empty Then Call Me.Add(Ü("No_Tool"), Nothing, "")
             Case DataDialogType.Fonts
                 ' Section headers are not selectable and only group the entries below them.
-                Call Add(Ü("Single_Stroke_Fonts", Nothing), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
+                Call Add(Ü("Single_Stroke_Fonts"), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
                 For Each s_Font As String In List_Res("Font_")
                     s_Font = Ab_First(s_Font, "_"c, False).Replace("_", " ")
                     Call Me.Add(s_Font, Nothing, s_Font, -1, s_Font)
@@ -233,7 +242,7 @@ Public Class DropDown2 : Inherits cB_USER
                     s_Font = File_Name(s_Font)
                     Call Me.Add(s_Font, Nothing, s_Font, -1, s_Font)
                 Next
-                Call Add(Ü("Regular_Fonts", Nothing), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
+                Call Add(Ü("Regular_Fonts"), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
                 Dim P As New System.Drawing.Text.InstalledFontCollection
                 For Each F As FontFamily In P.Families
                     Call Me.Add(F.Name, Nothing, F.Name, -1, F.Name)
@@ -243,7 +252,7 @@ Public Class DropDown2 : Inherits cB_USER
                     Call Me.Add(S, Nothing, S)
                 Next
                 ' The placeholder row keeps the list from being empty when no serial port exists.
-                If ItemList.Zeilen.Count = 0 Then Call Add(Ü("CS_LST_Ports_None", Nothing)) ' ein Initialisierungsproblem, wenn das Dings als preset gesetzt ist, beim Init aber keine Ports da sind - er fängt nicht auf den singlechange ab.
+                If ItemList.Zeilen.Count = 0 Then Call Add(Ü("CS_LST_Ports_None")) ' ein Initialisierungsproblem, wenn das Dings als preset gesetzt ist, beim Init aber keine Ports da sind - er fängt nicht auf den singlechange ab.
             Case DataDialogType.Lng_Base, DataDialogType.Lng_User, DataDialogType.Lng_All ' Sprachdateien
                 If Me.DropType = DataDialogType.Lng_All Then
                     For Each s As String In c_Sprache.LNG_Sort(c_Sprache.LNG_All())
@@ -252,18 +261,18 @@ Public Class DropDown2 : Inherits cB_USER
                         Call Add(Strings.SplitPart(s, 0, ";"c, "") + " (" + Strings.SplitPart(s, 1, ";"c, "") + ")", , Strings.SplitPart(s, 1, ";"c, ""))
                     Next
                 End If
-                If Me.DropType = DataDialogType.Lng_User Then Me.Add(Ü("LST_Sprache_Full", Nothing), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
+                If Me.DropType = DataDialogType.Lng_User Then Me.Add(Ü("LST_Sprache_Full"), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
                 If Enum_Extensions.Contains(Me.DropType, DataDialogType.Lng_Base, DataDialogType.Lng_User) Then
                     For Each s As String In c_Sprache.Full
                         Call Me.Add(LNG_Name(s), Nothing, s, -1, "Segoe UI", Nothing, 20 * ScaleFactor)
                     Next
                 End If
                 If Me.DropType = DataDialogType.Lng_User Then
-                    Call Add(Ü("LST_Sprache_Partial", Nothing), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
+                    Call Add(Ü("LST_Sprache_Partial"), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
                     For Each s As String In c_Sprache.LNG_Sort(c_Sprache.LNG_Resources())
                         Call AddIfUnique(Strings.SplitPart(s, 0, ";"c, "") & " (" & LNG_Translated(Strings.SplitPart(s, 1, ";"c, "")) & "%)", Nothing, Strings.SplitPart(s, 1, ";"c, ""), -1, "Segoe UI", Nothing, 20 * ScaleFactor)
                     Next
-                    Call Add(Ü("LST_Sprache_Untranslated", Nothing), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
+                    Call Add(Ü("LST_Sprache_Untranslated"), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
                     For Each s As String In c_Sprache.LNG_Sort(c_Sprache.LNG_All())
                         Call AddIfUnique(Strings.SplitPart(s, 0, ";"c, ""), Nothing, Strings.SplitPart(s, 1, ";"c, ""), -1, "Segoe UI", Nothing, 20 * ScaleFactor)
                     Next
@@ -291,12 +300,12 @@ Public Class DropDown2 : Inherits cB_USER
                     ' An entry containing a double quote is shown literally, with the quotes
                     ' removed. Otherwise its own translation is used if it exists and is not
                     ' empty, else the key ToolTipText + "_" + entry.
-                    If Enthält(S, Chr(34)) Then ' substituierter Eintrag.
+                    If Strings.Enthält(S, Chr(34)) Then ' substituierter Eintrag.
                         S = Remove(S, Chr(34)) : Z = S
-                    ElseIf Sprache_Basis.ID_Exists(S) AndAlso Ü(S, Nothing) <> "" Then
-                        Z = Ü(S, Nothing)
+                    ElseIf Sprache_Basis.ID_Exists(S) AndAlso Ü(S) <> "" Then
+                        Z = Ü(S)
                     Else
-                        Z = Ü(ToolTipText + "_" + S, Nothing)
+                        Z = Ü(ToolTipText + "_" + S)
                     End If
                     ' Tag_S is the raw entry and Tag_I its position in Items.
                     Call Add(Z, Nothing, S, L.IndexOf(S))
@@ -307,17 +316,17 @@ Public Class DropDown2 : Inherits cB_USER
                 Next
             Case DataDialogType.CNC_Outputs
                 ' Row 0 means "no output", so row n stands for output n-1, shown as number n.
-                Call Add(Ü("OUT_LST_NONE", Nothing))
+                Call Add(Ü("OUT_LST_NONE"))
                 For i_out As Integer = 0 To CNC.Outputs_Available - 1
                     Call Add(i_out + 1 & ": " & Chr(34) & CNC.OP.Name(i_out) & Chr(34))
                 Next
             Case DataDialogType.CNC_Inputs
-                Call Add(Ü("IN_LST_NONE", Nothing))
+                Call Add(Ü("IN_LST_NONE"))
                 For i_in As Integer = 0 To CNC.FW.INP_CNT - 1
                     Call Add(i_in + 1 & ": " & Chr(34) & CNC.IP.Name(i_in) & Chr(34))
                 Next
             Case DataDialogType.CNC_ADC_Inputs
-                Call Add(Ü("IN_LST_NONE", Nothing))
+                Call Add(Ü("IN_LST_NONE"))
                 ' ADC inputs are numbered from 1, and the same number is passed to SNS.Name.
                 For i_in As Integer = 1 To CNC.FW.ADC_CNT
                     Call Add(i_in & ": " & Chr(34) & CNC.SNS.Name(i_in) & Chr(34))
@@ -327,12 +336,12 @@ Public Class DropDown2 : Inherits cB_USER
     End Sub
     Private Sub List_Units(ByVal L() As System.Enum)
         For Each i_Unit As Unit2 In L
-            Call Add(EH.L(i_Unit).Name_L, , i_Unit.ToString, i_Unit)
+            Call Add(EH.Entries(i_Unit).Name_L, , i_Unit.ToString, i_Unit)
         Next
     End Sub
     Private Sub List_Enum(ByVal Prefix As String, ByVal E As System.Enum)
         For Each S As String In E.List_Names()
-            Call AddIfTrue(Ungleich(S, "None"), Ü(Prefix + S, Nothing), , S)
+            Call AddIfTrue(Strings.Ungleich(S, "None"), Ü(Prefix + S), , S)
         Next
     End Sub
     Private Sub Drop_Up_Event()
@@ -340,11 +349,11 @@ Public Class DropDown2 : Inherits cB_USER
     End Sub
     Private Sub Tool_Change_Event()
         ' Keeps a parameter-set dropdown on the active set after a tool change.
-        If Me.DropType = DataDialogType.Paramset Then Me.Set_Tag_S(TLS.PS)
+        If Me.DropType = DataDialogType.Paramset Then Me.Set_Tag_S(TLS.ActiveParamSet)
     End Sub
     Private Sub _MC(o As Object, e As System.Windows.Forms.MouseEventArgs) Handles Me.Click
         ' A click consumed by the translator service does not open the list.
-        If Translatorservice(Me, e) Then Exit Sub
+        If Sprachfunktionen.Translatorservice(Me, e) Then Exit Sub
         Me.Drop()
     End Sub
     Private Mouse_Inside As Boolean = False

@@ -29,7 +29,7 @@ Public Class EdmSettings
         S = S.ToUpperInvariant
         ' Each R shorthand becomes a feed selection followed by a cut, so "R30 5" sets the RG30
         ' feed and then cuts 5.
-        S = Replace(S, {"R20", "R30", "R45", "R60"}, {"E20 C", "E30 C", "E45 C", "E60 C"})
+        S = Strings.Replace(S, {"R20", "R30", "R45", "R60"}, {"E20 C", "E30 C", "E45 C", "E60 C"})
         For Each CV As CommandValue In Split_CMD(S)
             With CNC
                 Select Case CV.CMD
@@ -38,7 +38,7 @@ Public Class EdmSettings
                     Case "C"
                         Cut(CV.LengthValue)
                     Case "E"
-                        .Feed = Translate(CV.PlainValue, {20, 30, 45, 60}, {FeedRg20, FeedRg30, FeedRg45, FeedRg60}, .Feed)
+                        .Feed = Double_Extensions.Translate(CV.PlainValue, {20, 30, 45, 60}, {FeedRg20, FeedRg30, FeedRg45, FeedRg60}, .Feed)
                     Case "H"
                         .MA_M(CV.LengthValue, Axis.Z, -1, False, False, -1)
                     Case "N"
@@ -115,7 +115,7 @@ Public Class EdmSettings
 
     Public Sub Plattendicke(S As String)
         Dim Plattendicke As Single
-        For Each NL In Split_Str(S, vbNewLine, False, False)
+        For Each NL As String In Split_Str(S, vbNewLine, False, False)
             If NL = "" Then Continue For
             ' Empty lines are skipped. Example: "20" and "30" give 20 + 1.38 + 30 + 1.38 = 52.76
             ' mm.
@@ -126,7 +126,7 @@ Public Class EdmSettings
 
     Public Sub Plattenschneiden(S As String, F As Double, Länge As Double)
         With CNC
-            .Lock(ControlMessage.EPP)
+            .Lock(ControlMessage.Plattenschneiden)
             F = F * 1.41
             Dim RICHTUNG As Integer = -1
             ' Example: length 950 becomes 1000 and F 10 becomes 14.1. 2000 / 14.1 is about 141.8,

@@ -6,11 +6,11 @@ Module Enum_Extensions
     ''' does not match.
     ''' </summary>
     <Runtime.CompilerServices.Extension()>
-    Function Contains(ByVal E As System.Enum, ByVal Items As System.Enum()) As Boolean
+    Function Contains(ByVal E As System.Enum, ByVal ParamArray Items() As System.Enum) As Boolean
         Return Items.Contains(E)
     End Function
     <Runtime.CompilerServices.Extension()>
-    Function DoesNotContain(ByVal E As System.Enum, ByVal Items As System.Enum()) As Boolean
+    Function DoesNotContain(ByVal E As System.Enum, ByVal ParamArray Items() As System.Enum) As Boolean
         Return Not (Items.Contains(E))
     End Function
 

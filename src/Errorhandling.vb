@@ -14,13 +14,13 @@ Public Module Errorhandling
 
             Dim OS As String = My.Computer.Info.OSFullName.ToUpperInvariant.Trim
 
-            If Enthält(OS, "WINDOWS XP") Then Return "WIN XP" & B
-            If Enthält(OS, "VISTA") Then Return "WIN VISTA" & B
-            If Enthält(OS, "WINDOWS 7") Then Return "WIN 7" & B
-            If Enthält(OS, "WINDOWS 8") Then Return "WIN 8" & B
-            If Enthält(OS, "WINDOWS 10") Then Return "WIN 10" & B
-            If Enthält(OS, "WINDOWS 11") Then Return "WIN 11" & B
-            If Enthält(OS, "SERVER") Then Return "WIN SERVER" & B
+            If Strings.Enthält(OS, "WINDOWS XP") Then Return "WIN XP" & B
+            If Strings.Enthält(OS, "VISTA") Then Return "WIN VISTA" & B
+            If Strings.Enthält(OS, "WINDOWS 7") Then Return "WIN 7" & B
+            If Strings.Enthält(OS, "WINDOWS 8") Then Return "WIN 8" & B
+            If Strings.Enthält(OS, "WINDOWS 10") Then Return "WIN 10" & B
+            If Strings.Enthält(OS, "WINDOWS 11") Then Return "WIN 11" & B
+            If Strings.Enthält(OS, "SERVER") Then Return "WIN SERVER" & B
 
             Return "WIN " & OS & B
 
@@ -50,7 +50,7 @@ Public Module Errorhandling
         Q &= "Time: " & Format(Sekunden(Process.GetCurrentProcess.StartTime), "0.00") & Separatorline
 
         If CNC_Only Then
-            Q &= "Firmware: " & CNC.FW.FW.ToString & ControlChars.NewLine
+            Q &= "Firmware: " & CNC.FW.Firmware.ToString & ControlChars.NewLine
             Q &= "CNC Modes: " & CNC.CM_Log.ToString & Separatorline
         End If
 
@@ -73,7 +73,7 @@ Public Module Errorhandling
         Try
 
             If E IsNot Nothing Then
-                If Enthält(E.Message, {"System.OutOfMemoryException"}) Then Exit Sub
+                If Strings.Enthält(E.Message, {"System.OutOfMemoryException"}) Then Exit Sub
             End If
 
             If ReadAndSetFlag(Report_Sent) Then Exit Sub
@@ -92,7 +92,7 @@ Public Module Errorhandling
             If Config Then Send_File(AppPaths.Datei.State_CAM, "", Q, ID, False)
             If Config Then Send_File(AppPaths.Datei.State_CNC, "", Q, ID, False)
 
-            If Project AndAlso (PM = PathMode.CAD) Then
+            If Project AndAlso (PM = PathMode.DXF) Then
                 Dim F As String = Temp_File()
                 Projekt_Speichern(F, False)
                 Send_File(F, "Projekt.e12", Q, ID, False)

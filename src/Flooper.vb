@@ -11,7 +11,7 @@ Public Class Flooper
     Public Shared Oscillation As Double = 0.05
     Public Shared ToolName As String = ""
     Public Shared Sub Start()
-        ToolName = Globale_Variablen.Gcode.Line_L.T
+        ToolName = Globale_Variablen.Gcode.Line_L.Tool
         If Not Tool_Wrapper.T_Wirbeln(ToolName) Then Exit Sub
         Flooping = True
         Winkel = 0
@@ -20,7 +20,7 @@ Public Class Flooper
         Schritte = CInt(mathematik.Clamp(360 / (11.5 * Radius ^ -0.5), 36, 360))
         ' One full circle advances exactly one stepover.
         Vorschub = Tool_Wrapper.T_Wirbel_Stepover(ToolName) / Schritte
-        Oscillation = Globale_Variablen.TLS.GV(ToolProperty.T_Osc, ToolName)
+        Oscillation = Globale_Variablen.TLS.GetValue(ToolProperty.T_Osc, ToolName)
         Schritt = 360 / Schritte
         If Einstellungen.Gleichlauf Then Dir = 1 Else Dir = -1
         Buffer = New List(Of c_Floop)

@@ -1,7 +1,7 @@
 Namespace Calleza
 Module Gehrung
     Public Sub Gehrung_Neu(AB As Boolean)
-        PS.Mausklick(Maus.Q)
+        PS.Mausklick(Maus.EndPoint)
         If PS.Eingerastet Then
             Dim L As Segment2 = PS.Gerade
             If PS.Dir = 1 Then L = Umdrehen(L)

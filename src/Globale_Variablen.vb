@@ -159,6 +159,14 @@ Module Globale_Variablen
     Public Mausblock As DateTime
 
     ''' <summary>
+    ''' ByRef sinks for values that must be read or written in a file position but are not wanted,
+    ''' e.g. fields of older file versions. Their content is meaningless.
+    ''' </summary>
+    Public Dummy_S As String = ""
+    Public Dummy_P As _Punkt.Point4D
+    Public Dummy_D As Double
+
+    ''' <summary>
     ''' Returns True when the caller should ignore the event. That happens if a non-empty ID is
     ''' given and the event name doesn't start with it, or if the event is not newer than the last
     ''' accepted one.

@@ -91,7 +91,7 @@ Module Gruppierungen
     ''' returns 3.
     ''' </summary>
     Function GRP_Next() As Integer
-        Groups.Add(Ü("KT_Group", Nothing) & " " & CStr(Groups.Count + 1))
+        Groups.Add(Ü("KT_Group") & " " & CStr(Groups.Count + 1))
         GRP_Next = Groups.Count - 1
     End Function
 
@@ -101,10 +101,10 @@ Module Gruppierungen
     ''' </summary>
     Function GRP_Max_Level() As Integer
         For Each _I As MachiningItem In OBJ.SEL_Items()
-            SetHigher(GRP_Max_Level, _I.Groups.Count)
+            IntHelpers.SetHigher(GRP_Max_Level, _I.Groups.Count)
         Next
         For Each _L As Segment2 In (From x As Segment2 In DXF.Sel_Lines() Where x.Groups IsNot Nothing)
-            SetHigher(GRP_Max_Level, _L.Groups.Count)
+            IntHelpers.SetHigher(GRP_Max_Level, _L.Groups.Count)
         Next
     End Function
 

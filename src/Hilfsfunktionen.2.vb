@@ -23,6 +23,9 @@ Module Hilfsfunktionen
             Application.DoEvents()
         Loop
     End Sub
+    Public Sub DoEvents()
+        Application.DoEvents()
+    End Sub
     Public Sub Sleep(Optional ByVal Zeit As Integer = 10)
         System.Threading.Thread.Sleep(Zeit)
     End Sub
@@ -43,11 +46,28 @@ Module Hilfsfunktionen
     Public Sub Check_Registry()
         ' The stored counter is read and merged before writing it back, so the registry value
         ' takes part instead of being overwritten blindly.
-        SetHigher(Lizenz.Prog_Counter, ParseInteger(Get_Reg_Key("PC12"), 0))
+        IntHelpers.SetHigher(Lizenz.Prog_Counter, ParseInteger(Get_Reg_Key("PC12"), 0))
         Set_Reg_Key("PC12", Lizenz.Prog_Counter)
     End Sub
     Public Function CNC_Process_Count() As Integer
+        ' Under Mono every program's process is named after the runtime ("mono-sgen"), so there the
+        ' companion is recognised by its assembly on the process's command line.
+        If Runs_Under_Mono() Then Return Process.GetProcesses.Count(Function(x) Runs_CNC_Assembly(x))
         Return Process.GetProcesses.Count(Function(x) x.ProcessName = "Calleza12_CNC")
+    End Function
+    Private Function Runs_Under_Mono() As Boolean
+        Return Type.GetType("Mono.Runtime") IsNot Nothing
+    End Function
+    ''' <summary>
+    ''' True when one of the process's command line arguments (/proc/&lt;pid&gt;/cmdline, Linux) is
+    ''' the companion's assembly; False for processes that ended or cannot be read.
+    ''' </summary>
+    Private Function Runs_CNC_Assembly(P As Process) As Boolean
+        Try
+            Return IO.File.ReadAllText("/proc/" & P.Id & "/cmdline").Split(ChrW(0)).Any(Function(x) Strings.Gleich(IO.Path.GetFileName(x), "Calleza12_CNC.exe"))
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
     Public Sub CNC_Process_Start(D As String)
         Try
@@ -56,7 +76,11 @@ Module Hilfsfunktionen
             If D <> "" Then Textfiles.Write_Textdatei(AppPaths.Datei.CNC_Autoload, D, TextEncoding.UTF8)
             If AppPaths.Profile <> "" Then D = "Profile=""" + AppPaths.Profile + """ """ + D + """" Else D = """" + D + """"
             If CNC_Process_Count() = 0 Then
-                Process.Start(New ProcessStartInfo(PickString(False, "C:\Program Files (x86)\Calleza12\Calleza12_CNC.exe", AppPaths.Dir.Exec + "Calleza12_CNC.exe"), D) With {.WindowStyle = ProcessWindowStyle.Normal})
+                Dim Exe As String = PickString(False, "C:\Program Files (x86)\Calleza12\Calleza12_CNC.exe", AppPaths.Dir.Exec + "Calleza12_CNC.exe")
+                ' Under Mono the companion runs in the runtime that runs this program, with the path
+                ' of its assembly before the arguments.
+                If Runs_Under_Mono() Then D = """" + IO.Path.Combine(Application.StartupPath, "Calleza12_CNC.exe") + """ " + D : Exe = Process.GetCurrentProcess.MainModule.FileName
+                Process.Start(New ProcessStartInfo(Exe, D) With {.WindowStyle = ProcessWindowStyle.Normal})
             End If
         Catch ex As Exception
         End Try

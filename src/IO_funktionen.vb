@@ -122,6 +122,27 @@ Public Module IO_funktionen
         End Try
     End Function
 
+    ''' <summary>
+    ''' An unreadable file gives an empty array, matching File_Size's 0 for it.
+    ''' </summary>
+    Public Function Read_Binaryfile(ByVal S As String) As Byte()
+        Try
+            Return IO.File.ReadAllBytes(S)
+        Catch ex As Exception
+            Return New Byte() {}
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Replaces the whole file; errors are swallowed like File_Copy's.
+    ''' </summary>
+    Public Sub Write_Binaryfile(ByVal S As String, ByVal B As Byte())
+        Try
+            IO.File.WriteAllBytes(S, B)
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Public Function Temp_File() As String
         Try
             ' GetTempFileName creates an empty file and throws once the temp folder holds 65535

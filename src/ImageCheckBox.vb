@@ -59,13 +59,22 @@ Public Class ImageCheckBox
     End Sub
 
     <DisplayName("_10_Def")> Property DefaultValue As Boolean = False
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public Property Def As Boolean
+        Get
+            Return DefaultValue
+        End Get
+        Set(value As Boolean)
+            DefaultValue = value
+        End Set
+    End Property
     <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> Shadows Property Checked As Boolean
         Get
             ' DefaultValue applies only until a value has been stored for this Name.
-            Return Standards.GB(Name, DefaultValue)
+            Return Standards.GetBool(Name, DefaultValue)
         End Get
         Set(value As Boolean)
-            Standards.SB(Name, value)
+            Standards.SetBool(Name, value)
             Refresh()
         End Set
     End Property
@@ -87,13 +96,13 @@ Public Class ImageCheckBox
         ElseIf DesignMode Then
             Text = ToolTipText
         Else
-            Text = Ü(ToolTipText, Nothing)
+            Text = Ü(ToolTipText)
         End If
     End Sub
 
     Public Tabkeyselected As Boolean = False
     Private Sub _MC(o As Object, e As EventArgs) Handles Me.MouseClick
-        If Translatorservice(Me, e) Then Exit Sub
+        If Sprachfunktionen.Translatorservice(Me, e) Then Exit Sub
         Checked = Not Checked
         Send_Change()
     End Sub

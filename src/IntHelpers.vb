@@ -52,14 +52,14 @@ Module IntHelpers ' INTEGER Extensions
         Return False
     End Function
     <Runtime.CompilerServices.Extension()>
-    Function Contains(ByVal I As Integer, ByVal V() As Integer) As Boolean
+    Function Contains(ByVal I As Integer, ByVal ParamArray V() As Integer) As Boolean
         For Each t In V
             If I = t Then Return True
         Next
     End Function
 
     <Runtime.CompilerServices.Extension()>
-    Function DoesNotContain(ByVal I As Integer, ByVal V() As Integer) As Boolean
+    Function DoesNotContain(ByVal I As Integer, ByVal ParamArray V() As Integer) As Boolean
         Return Not (I.Contains(V))
     End Function
 #End Region
@@ -123,16 +123,19 @@ Module IntHelpers ' INTEGER Extensions
     End Sub
 
     <Runtime.CompilerServices.Extension()>
-    Sub SetTrackedLower(ByRef I As Integer, ByVal V As Double, ByRef M As Double, ByVal E As Integer)
-        If V < M Then M = V : I = E
-    End Sub
+    Function SetTrackedLower(ByRef I As Integer, ByVal V As Double, ByRef M As Double, ByVal E As Integer) As Boolean
+        ' Returns whether I and M were replaced.
+        If V < M Then M = V : I = E : Return True
+        Return False
+    End Function
     ''' <summary>
     ''' Same as SetTrackedLower, but candidates where B is False are skipped.
     ''' </summary>
     <Runtime.CompilerServices.Extension()>
-    Sub SITL(ByRef I As Integer, ByVal B As Boolean, ByVal V As Double, ByRef M As Double, ByVal E As Integer)
-        If B AndAlso (V < M) Then M = V : I = E
-    End Sub
+    Function SITL(ByRef I As Integer, ByVal B As Boolean, ByVal V As Double, ByRef M As Double, ByVal E As Integer) As Boolean
+        If B AndAlso (V < M) Then M = V : I = E : Return True
+        Return False
+    End Function
     <Runtime.CompilerServices.Extension()>
     Sub SetTrackedHigher(ByRef I As Integer, ByVal V As Double, ByRef M As Double, ByVal E As Integer)
         If V > M Then M = V : I = E
@@ -179,6 +182,15 @@ Module IntHelpers ' INTEGER Extensions
     Function Toggle(ByRef I As Integer, ByVal A As Integer, ByVal B As Integer) As Integer
         If I = B Then I = A Else I = B
         Return I
+    End Function
+    ''' <summary>
+    ''' The Boolean twin sits here beside the Integer one, since a second module with a Toggle
+    ''' would make the bare Toggle(...) calls ambiguous. Returns the new value.
+    ''' </summary>
+    <Runtime.CompilerServices.Extension()>
+    Function Toggle(ByRef B As Boolean) As Boolean
+        B = Not B
+        Return B
     End Function
 #End Region
 #Region " IF"

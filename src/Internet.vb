@@ -75,22 +75,22 @@ Public Class Internet
 
             If S = "" Then Exit Sub
 
-            If Enthält(S, "com_latency.php") Then
+            If Strings.Enthält(S, "com_latency.php") Then
                 If Not SET_FTDI_Latency() Then Browser("https://www.cnc-vendor.example/" & S)
                 Exit Sub
             End If
 
-            If Enthält(S, "mailto:") Then
+            If Strings.Enthält(S, "mailto:") Then
                 If Has_Scheme(S, Uri.UriSchemeMailto) Then Process.Start(S)
             Else
-                If Enthält(S, "v=") Then
+                If Strings.Enthält(S, "v=") Then
                     Browser("https://www.youtube.com/watch?" & S)
                 Else
-                    If Enthält(S, "e=") Then
+                    If Strings.Enthält(S, "e=") Then
                         Dim Link As String = Remove(S, "e=")
                         If Has_Scheme(Link, Uri.UriSchemeHttp, Uri.UriSchemeHttps) Then Browser(Link)
                     Else
-                        If Enthält(S, "d=") Then
+                        If Strings.Enthält(S, "d=") Then
                             Browser("https://www.cnc-vendor.example/downloads/" & Remove(S, "d="))
                         Else
                             Browser("https://www.cnc-vendor.example/" & S)

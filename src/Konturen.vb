@@ -4,12 +4,6 @@ Namespace Calleza
 Public Module Konturen
 
 
-    ''' <summary>
-    ''' Only a strictly lower value replaces Merker, so on ties the first contour is kept.
-    ''' </summary>
-    Sub SetIfLower(ByRef K As Contour, Test As Double, ByRef Merker As Double, Setze As Contour)
-        If Test < Merker Then Merker = Test : K = Setze
-    End Sub
 
 End Module
 
@@ -165,7 +159,7 @@ Public Class c_Halftoner : Implements IDisposable
     End Sub
     Sub Berechne_Punkte()
 
-        For Y = 0 To Scaled.Height - 1 Step Schritt
+        For Y As Integer = 0 To Scaled.Height - 1 Step Schritt
             ' This local Schritt is the X direction and shadows the field, which the row loop
             ' above uses as its step.
             Dim X_Min As Integer = 0, X_Max As Integer = Scaled.Width - 1, Versatz As Double = 0, Schritt As Integer = 1
@@ -282,7 +276,7 @@ Public Class c_Halftoner : Implements IDisposable
     End Sub
     Sub Prog()
         If Invalid_Carvetool(TLS.Tool) <> "" Then MessageDialog.MSG("MSG_Carve_Tool_Unsuitable", {TLS.Tool}, True)
-        Gcode.Object_Start(TLS.Tool, False, False, Ü("OP_Halftone", Nothing), 2, "", False)
+        Gcode.Object_Start(TLS.Tool, False, False, Ü("OP_Halftone"), 2, "", False)
         If Mode = HatchType.Points OrElse Mode = HatchType.Interlaced Then Prog_Punkte() Else Prog_Linien()
     End Sub
 
@@ -364,7 +358,7 @@ Public Class CoordinateSystem
     End Function
     Function Y_Mirror() As Boolean
         ' This is true only when the extrusion points straight down world Z.
-        If AZ.Z = -1 AndAlso Abs(AZ.X) < 0.0001 AndAlso Abs(AZ.Y) < 0.0001 Then Y_Mirror = True
+        If AZ.Z = -1 AndAlso Math.Abs(AZ.X) < 0.0001 AndAlso Math.Abs(AZ.Y) < 0.0001 Then Y_Mirror = True
     End Function
 End Class
 End Namespace

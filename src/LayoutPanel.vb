@@ -37,6 +37,15 @@ Public Class LayoutPanel
 
     <ComponentModel.DisplayName("_04_LO")>
     Public Property LayoutName As String
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property LYO As String
+        Get
+            Return LayoutName
+        End Get
+        Set(value As String)
+            LayoutName = value
+        End Set
+    End Property
 
     Public Props As _Props
     Public Function Get_Props() As _Props

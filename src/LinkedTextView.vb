@@ -34,7 +34,7 @@ Public Class LinkedTextView
   End Sub
   Public Sub Adjust_Height(ByVal H As Int32)
     ' Height is kept between the measured text height and the scaled default height.
-    ClampInPlace(H, Suggest_Height, DefaultSize.Height * ScaleFactor)
+    ClampInPlace(H, CInt(Suggest_Height), CInt(DefaultSize.Height * ScaleFactor))
     If AssignIfDifferent(My_SZ.Height, H) Then Resize_Me()
   End Sub
   Public Sub Resize_Me()
@@ -99,7 +99,7 @@ Public Class LinkedTextView
   End Sub
   Private Sub _MC(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseClick
     ' A click taken by Translatorservice does not open a link.
-    If Translatorservice(Me, e) Then Exit Sub
+    If Sprachfunktionen.Translatorservice(Me, e) Then Exit Sub
     CT_Link(Link)
   End Sub
 
@@ -139,8 +139,8 @@ Public Class LinkedTextView
   Private Sub Check_ST()
     ' A translatable ToolTipText replaces Doc on every paint and measure, so text set through
     ' DocumentText or Add does not show then.
-    If ToolTipText = "" OrElse Ü(ToolTipText, Nothing) = "" Then Exit Sub
-    Doc = Ü(ToolTipText, Nothing)
+    If ToolTipText = "" OrElse Ü(ToolTipText) = "" Then Exit Sub
+    Doc = Ü(ToolTipText)
   End Sub
 #End Region
 

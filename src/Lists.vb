@@ -55,6 +55,7 @@ Module Lists
         If B Then L.Add(I)
     End Sub
 
+    <Runtime.CompilerServices.Extension()>
     Sub AddIfTrue(ByRef L As List(Of Contour), ByVal B As Boolean, ByVal I As Contour)
         If B Then L.Add(I)
     End Sub
@@ -94,6 +95,7 @@ Module Lists
     ''' Same sorted-list rule as the Integer overload. Matching uses exact Double equality, so
     ''' values that differ by rounding error are both kept.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Sub AddIfUnique(ByRef L As List(Of Double), ByVal V As Double)
         If L.Count = 0 Then L.Add(V) : Exit Sub
         Dim A As Integer = L.Count - 1

@@ -8,8 +8,8 @@ Public Module m_Carve
         Dim CV As LeftRight = Carvemode
         ' Near the contour (under 10 by SCR_Dist) both sides are chosen. Otherwise the side is
         ' picked by Punkt_Links.
-        If SCR_Dist(Vorschau.Abstand(Maus.Q, Double.MaxValue)) < 10 Then Carvemode = LeftRight.Both : GoTo N
-        If Vorschau.Punkt_Links(Maus.Q) Then Carvemode = LeftRight.Left : GoTo N
+        If SCR_Dist(Vorschau.Abstand(Maus.EndPoint, Double.MaxValue)) < 10 Then Carvemode = LeftRight.Both : GoTo N
+        If Vorschau.Punkt_Links(Maus.EndPoint) Then Carvemode = LeftRight.Left : GoTo N
         Carvemode = LeftRight.Right
 ' Redraws only on a change, not on every mouse move.
 N:      If Carvemode <> CV Then Neuzeichnen(PreviewOptimization.Overlay, "")

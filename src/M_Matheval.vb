@@ -89,6 +89,29 @@ Module M_Matheval
         Next
     End Function
 
+    ''' <summary>
+    ''' Part of a number: digits, both decimal separators and the minus sign, so a negative
+    ''' intermediate result such as "-3p1" is read whole by Calc.
+    ''' </summary>
+    <Runtime.CompilerServices.Extension()>
+    Private Function Is_Number(C As Char) As Boolean
+        Select Case C
+            Case "0"c To "9"c, "."c, ","c, "-"c : Return True
+        End Select
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Includes "p" and "m", the binary plus and minus after Space_2_Plus and Replace_Plusminus.
+    ''' </summary>
+    <Runtime.CompilerServices.Extension()>
+    Private Function Is_Operator(C As Char) As Boolean
+        Select Case C
+            Case "+"c, "-"c, "*"c, "/"c, "p"c, "m"c : Return True
+        End Select
+        Return False
+    End Function
+
     Private Sub Insert_Result(ByRef S As String, A As Integer, B As Integer, Result As String)
         S = S.Substring(0, A) & Result & S.Substring(B + 1, S.Length - B - 1)
     End Sub

@@ -25,14 +25,14 @@ Partial Public Class MachiningItem
         For I As Integer = 0 To K.Count - 1
             ' Pulls every point toward the axis by the finishing allowance. Sign leaves points on
             ' Y 0 unchanged. Example with allowance 0.5: Y 10 becomes 9.5 and Y -10 becomes -9.5.
-            K.Points(I) += New _Punkt.Point4D(0, -Schlichtzugabe_Soll * Sign(K.Points(I).Y), 0, 0)
+            K.Points(I) += New _Punkt.Point4D(0, -Schlichtzugabe_Soll * Math.Sign(K.Points(I).Y), 0, 0)
         Next
 
         Dim STL As New StlBitmap()
         HalfpipeRoughPaths = STL.Calc_Halfpipe(K, RoughTool, T_Stepover(RoughTool, 100, 1), T_D(RoughTool) * 0.1, HP_Hex_ST, HP_Hex_ED)
         ' Finishing uses FinishTool, or RoughTool when none is set, with that tool's Step_Height
         ' as the spacing.
-        HalfpipeFinishPaths = STL.Calc_Halfpipe(K, Strings.Alt(FinishTool, RoughTool), Globale_Variablen.TLS.GV(ToolProperty.Step_Height, Strings.Alt(FinishTool, RoughTool)), 0, HP_Hex_ST, HP_Hex_ED)
+        HalfpipeFinishPaths = STL.Calc_Halfpipe(K, Strings.Alt(FinishTool, RoughTool), Globale_Variablen.TLS.GetValue(ToolProperty.Step_Height, Strings.Alt(FinishTool, RoughTool)), 0, HP_Hex_ST, HP_Hex_ED)
 
         ' Reverses the shift and rotation so HP_Screen lines up with the drawing for HP_Paint.
         K.T_Shift(MM.MinCorner.X, MM.MinCorner.Y + (MM.Height() / 2))
@@ -58,7 +58,7 @@ Partial Public Class MachiningItem
         With Globale_Variablen.Gcode
             If Finishing Then
 
-                .Object_Start(Strings.Alt(FinishTool, RoughTool), True, False, M_Sprache.Ü("OP_Halfpipe_Finish", Nothing), 2, Name, False)
+                .Object_Start(Strings.Alt(FinishTool, RoughTool), True, False, M_Sprache.Ü("OP_Halfpipe_Finish"), 2, Name, False)
 
                 .Anfahren(HP_Rotate(HalfpipeFinishPaths.First()).First(), False, False)
 

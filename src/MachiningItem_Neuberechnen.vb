@@ -130,7 +130,7 @@ Partial Public Class MachiningItem
     Public Sub New()
     End Sub
     Private Function Def_Name(Typ As String) As String
-        Return M_Sprache.Ü("KT_" & Typ, Nothing) & " " & OBJ.Konturtypenzähler(M_Sprache.Ü("KT_" & Typ, Nothing))
+        Return M_Sprache.Ü("KT_" & Typ) & " " & OBJ.Konturtypenzähler(M_Sprache.Ü("KT_" & Typ))
     End Function
     ''' <summary>
     ''' Order matters here. Outline must exist before Neuberechnen, and Add_Anbindung needs the
@@ -174,7 +174,7 @@ Partial Public Class MachiningItem
         If Berechnen Then Neuberechnen(True, True, Räumen, Typ = ContourKind.Carve)
         If Typ = ContourKind.Carve Then Carve_Breite = OffsetOutline.P_Max().Radius * 2
         ' A laser lead-in is placed at the current mouse position.
-        If T_Laser(RoughTool) AndAlso T_Lead_In(RoughTool) > 0 AndAlso Enum_Extensions.Contains(Typ, {ContourKind.Part, ContourKind.Hole}) Then Add_Anbindung(Maus.Q, T_Lead_In(RoughTool))
+        If T_Laser(RoughTool) AndAlso T_Lead_In(RoughTool) > 0 AndAlso Enum_Extensions.Contains(Typ, {ContourKind.Part, ContourKind.Hole}) Then Add_Anbindung(Maus.EndPoint, T_Lead_In(RoughTool))
     End Sub
     Public Sub New(F As BinaryFile)
         Serialize(F)
@@ -279,7 +279,7 @@ Partial Public Class MachiningItem
         End With
     End Sub
     Public Sub Prog_Thread()
-        Gcode.Object_Start(RoughTool, False, False, M_Sprache.Ü("OP_Thread", Nothing), 2, Name, False)
+        Gcode.Object_Start(RoughTool, False, False, M_Sprache.Ü("OP_Thread"), 2, Name, False)
         If Innengewinde Then Prog_IG() Else Prog_AG()
     End Sub
     ''' <summary>
@@ -288,11 +288,11 @@ Partial Public Class MachiningItem
     ''' </summary>
     Public Sub Prog_IG()
         Dim D As Double = T_D(RoughTool)
-        Dim P As Double = TLS.GV(ToolProperty.Pitch, RoughTool)
-        Dim SP As Integer = CInt(TLS.GV(ToolProperty.TH_Starts, RoughTool))
-        Dim F As Double = TLS.GV(ToolProperty.TH_Finish, RoughTool)
-        Dim T1 As Double = TLS.GV(ToolProperty.IT_D1, RoughTool)
-        Dim T2 As Double = TLS.GV(ToolProperty.IT_D2, RoughTool)
+        Dim P As Double = TLS.GetValue(ToolProperty.Pitch, RoughTool)
+        Dim SP As Integer = CInt(TLS.GetValue(ToolProperty.TH_Starts, RoughTool))
+        Dim F As Double = TLS.GetValue(ToolProperty.TH_Finish, RoughTool)
+        Dim T1 As Double = TLS.GetValue(ToolProperty.IT_D1, RoughTool)
+        Dim T2 As Double = TLS.GetValue(ToolProperty.IT_D2, RoughTool)
         ' T1 is the smaller diameter and the start; T2 is the larger and the final one. Roughing
         ' stops F short of T2 at Di.
         If T1 > T2 Then Swap(T1, T2)
@@ -348,11 +348,11 @@ Partial Public Class MachiningItem
     ''' </summary>
     Public Sub Prog_AG()
         Dim D As Double = T_D(RoughTool)
-        Dim P As Double = TLS.GV(ToolProperty.Pitch, RoughTool)
-        Dim SP As Integer = CInt(TLS.GV(ToolProperty.TH_Starts, RoughTool))
-        Dim F As Double = TLS.GV(ToolProperty.TH_Finish, RoughTool)
-        Dim T1 As Double = TLS.GV(ToolProperty.OT_D1, RoughTool)
-        Dim T2 As Double = TLS.GV(ToolProperty.OT_D2, RoughTool)
+        Dim P As Double = TLS.GetValue(ToolProperty.Pitch, RoughTool)
+        Dim SP As Integer = CInt(TLS.GetValue(ToolProperty.TH_Starts, RoughTool))
+        Dim F As Double = TLS.GetValue(ToolProperty.TH_Finish, RoughTool)
+        Dim T1 As Double = TLS.GetValue(ToolProperty.OT_D1, RoughTool)
+        Dim T2 As Double = TLS.GetValue(ToolProperty.OT_D2, RoughTool)
         If T1 < T2 Then Swap(T1, T2)
         Dim Di As Double = T2 + F
         Dim DT As Double = T1
@@ -737,7 +737,7 @@ Next_Level:
         If Enum_Extensions.Contains(T_Typ(T, False), {ToolType.Gravur, ToolType.Fase}) Then
             Return Tiefe_Start + T_R2Z(T, T_Fasenabstand(T) + Fase, False, True, True)
         Else
-            Return Tiefe_Start + TLS.GV(ToolProperty.H_Cut, T)
+            Return Tiefe_Start + TLS.GetValue(ToolProperty.H_Cut, T)
         End If
     End Function
     ''' <summary>
@@ -862,7 +862,7 @@ Next_Level:
 
         With Gcode
             If Standalone Then
-                .Object_Start(RoughTool, False, False, M_Sprache.Ü(PickString(T_Typ(ChamferTool, False) = ToolType.Profil, "OP_Profile", "OP_Chamfer"), Nothing), 2, Name, False)
+                .Object_Start(RoughTool, False, False, M_Sprache.Ü(PickString(T_Typ(ChamferTool, False) = ToolType.Profil, "OP_Profile", "OP_Chamfer")), 2, Name, False)
             Else
                 .Set_FS(RoughTool, False, False)
             End If
@@ -954,7 +954,7 @@ Next_Level:
                 .G00_Sicher(FlyLow)
             Else
 
-                Dim Pecks As Integer = CInt(TLS.GV(ToolProperty.Peck, T))
+                Dim Pecks As Integer = CInt(TLS.GetValue(ToolProperty.Peck, T))
                 Dim PC As Integer = Pecks
                 KTD_Start(0, T)
 
@@ -1078,7 +1078,7 @@ Next_Level:
     Public Sub Prog_Fasen(Order As Integer)
         If No_Machining OrElse Order_Ist <> Order OrElse Gcode.Escape Then Exit Sub
         If ChamferTool = "" OrElse ChamferTool = RoughTool Then Exit Sub
-        Gcode.Object_Start(ChamferTool, False, False, M_Sprache.Ü(PickString(T_Typ(ChamferTool, False) = ToolType.Profil, "OP_Profile", "OP_Chamfer"), Nothing), 2, Name, False)
+        Gcode.Object_Start(ChamferTool, False, False, M_Sprache.Ü(PickString(T_Typ(ChamferTool, False) = ToolType.Profil, "OP_Profile", "OP_Chamfer")), 2, Name, False)
         If Enum_Extensions.Contains(Kind, {ContourKind.Part, ContourKind.Hole, ContourKind.Engraving}) Then Prog_Kontur_Fase(ChamferTool)
         If Enum_Extensions.Contains(Kind, {ContourKind.Drill, ContourKind.Circular_Pocket}) Then Prog_Bohrloch_Fase()
         Gcode.G00_Sicher(False)
@@ -1139,8 +1139,8 @@ Next_Level:
         End If
 
         Dim NM As String = Name
-        If CO.Count > 1 Then NM = M_Sprache.Ü("Multiple", Nothing)
-        Gcode.Object_Start(T, Schlichten, False, M_Sprache.Ü("OP_Carve" & MT & SL, Nothing), 2, NM, False)
+        If CO.Count > 1 Then NM = M_Sprache.Ü("Multiple")
+        Gcode.Object_Start(T, Schlichten, False, M_Sprache.Ü("OP_Carve" & MT & SL), 2, NM, False)
 
         Dim LZ As Double = T_DPP(RoughTool, False, False)
         If Schlichten = False Then
@@ -1386,7 +1386,7 @@ Next_lc:
             ' otherwise the angle is 0.
             If HL > T_D(RoughTool) * 2 Then Return -WK Else Return 0
         Else
-            Return Enum_Extensions.Translate(Räumstrategie, {PocketKind.Linear_X, PocketKind.Linear_Y, PocketKind.Linear_XY, PocketKind.Linear_YX}, {0.0, 90.0, 45.0, -45.0}, 0)
+            Return Räumstrategie.Translate({PocketKind.Linear_X, PocketKind.Linear_Y, PocketKind.Linear_XY, PocketKind.Linear_YX}, {0.0, 90.0, 45.0, -45.0}, 0)
         End If
     End Function
     Public Function Can_Have_MTR_Tools() As Boolean
@@ -1487,7 +1487,7 @@ Next_lc:
             Case ContourKind.Drill : Return Kreisabstand(Outline.First(), T_R(RoughTool), P)
             Case ContourKind.Circular_Pocket : Return Kreisabstand(Outline.First(), Durchmesser / 2, P)
             Case ContourKind.Thread
-                If Innengewinde Then Return Kreisabstand(Outline.First(), TLS.GV(ToolProperty.IT_D2, RoughTool) / 2, P) Else Return Kreisabstand(Outline.First(), TLS.GV(ToolProperty.OT_D2, RoughTool) / 2, P)
+                If Innengewinde Then Return Kreisabstand(Outline.First(), TLS.GetValue(ToolProperty.IT_D2, RoughTool) / 2, P) Else Return Kreisabstand(Outline.First(), TLS.GetValue(ToolProperty.OT_D2, RoughTool) / 2, P)
             Case ContourKind.Part, ContourKind.Hole, ContourKind.Engraving, ContourKind.Carve : Return Min(OffsetOutline.Abstand(P, Vorfilterabstand), HalfpipeAxis.Abstand(P, Vorfilterabstand))
             Case ContourKind.STL_Selected_Area, ContourKind.STL_Deselected_Area : Return Outline.Abstand(P, Vorfilterabstand)
             Case ContourKind.Dowel : If Dowel IsNot Nothing Then Return Dowel.Abstand(P, Vorfilterabstand)
@@ -1523,9 +1523,9 @@ Next_lc:
     End Function
     Public Function Gewinde_Paint_Durchmesser(D1 As Boolean) As Double
         If Innengewinde Then
-            If D1 Then Return TLS.GV(ToolProperty.IT_D1, RoughTool) Else Return TLS.GV(ToolProperty.IT_D2, RoughTool)
+            If D1 Then Return TLS.GetValue(ToolProperty.IT_D1, RoughTool) Else Return TLS.GetValue(ToolProperty.IT_D2, RoughTool)
         ElseIf Innengewinde = False Then
-            If D1 Then Return TLS.GV(ToolProperty.OT_D1, RoughTool) Else Return TLS.GV(ToolProperty.OT_D2, RoughTool)
+            If D1 Then Return TLS.GetValue(ToolProperty.OT_D1, RoughTool) Else Return TLS.GetValue(ToolProperty.OT_D2, RoughTool)
         End If
     End Function
     Public Function Order_Level() As Integer
@@ -1554,7 +1554,7 @@ Next_lc:
         If Is_Insel_Of <> -1 Then DebugPrint("Inselof ", CStr(Is_Insel_Of), "Räumen", CStr(Räumen), "", "", "", "", "", "", "", "")
         If Inseln.Count > 0 Then
             DebugPrint("Inseln", "Räumen", CStr(Räumen), "", "", "", "", "", "", "", "", "")
-            Global.Calleza.Print.gl(Inseln, "")
+            Lists.Print(Inseln.ConvertAll(Function(x) CDbl(x)), "", "0")
         End If
     End Sub
     Public Function Split_Kontur(L As _Linie.Segment2) As List(Of Contour)
@@ -1639,7 +1639,7 @@ clear_AB_Punkt:
     ''' Returns boundaries as fractions 0..1 along K; segments alternate cut, tab, cut and so on.
     ''' </summary>
     Public Function Anbindungsliste(K As Contour) As List(Of Double)
-        Anbindungsliste = New List(Of Double)
+        Dim ERG As New List(Of Double)
         Dim AL As New List(Of Double)
         For I As Integer = 0 To Bridges.Count - 1
             AL.Add(K.P_Pos_Proz(Bridges.Points(I), True, 0))
@@ -1650,29 +1650,30 @@ clear_AB_Punkt:
             ' 6 and length 200 give 0.025, so a tab at 0.5 spans 0.475 .. 0.525 and one at 0.01
             ' starts at 0.985.
             Dim HI As Double = ((BridgeLength + PickDouble(AB_Inv, 0.2, 0) + T_D_Final(RoughTool)) / K.Länge()) / 2
-            If Kind = ContourKind.Engraving Then Anbindungsliste.Add(0)
+            If Kind = ContourKind.Engraving Then ERG.Add(0)
             For Each AV As Double In AL
-                If AV - HI < 0 Then Anbindungsliste.Add(1 + AV - HI) Else Anbindungsliste.Add(AV - HI)
-                If AV + HI > 1 Then Anbindungsliste.Add(AV + HI - 1) Else Anbindungsliste.Add(AV + HI)
+                If AV - HI < 0 Then ERG.Add(1 + AV - HI) Else ERG.Add(AV - HI)
+                If AV + HI > 1 Then ERG.Add(AV + HI - 1) Else ERG.Add(AV + HI)
             Next
 
             ' Closed contours copy the last boundary to the front, so the first segment wraps
             ' across 1.
-            If Kind = ContourKind.Engraving Then Anbindungsliste.Add(1) Else Anbindungsliste.Insert(0, Anbindungsliste(Anbindungsliste.Count - 1))
+            If Kind = ContourKind.Engraving Then ERG.Add(1) Else ERG.Insert(0, ERG(ERG.Count - 1))
         Else
             If Kind = ContourKind.Engraving Then
-                Anbindungsliste.AddRange({0.0, 1.0})
+                ERG.AddRange({0.0, 1.0})
             ElseIf Bridges.Count > 0 Then
-                Anbindungsliste.AddRange({AL(0), AL(0)})
+                ERG.AddRange({AL(0), AL(0)})
             Else
-                Anbindungsliste.AddRange({Start_Pos, Start_Pos})
+                ERG.AddRange({Start_Pos, Start_Pos})
             End If
         End If
         ' Shifting the list by one swaps cutting and tab roles.
         If AB_Inv AndAlso Bridges.Count > 0 Then
-            Anbindungsliste.RemoveAt(0)
-            Anbindungsliste.Add(Anbindungsliste.First())
+            ERG.RemoveAt(0)
+            ERG.Add(ERG.First())
         End If
+        Return ERG
     End Function
     Public Function Simplify_Bogentoleranz() As Double
         Return Min(T_D(RoughTool) * 0.01, 0.01)

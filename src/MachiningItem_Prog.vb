@@ -20,11 +20,11 @@ Partial Public Class MachiningItem
                 Prog_Räumen()
 
             ElseIf Enum_Extensions.Contains(Kind, {ContourKind.Drill, ContourKind.Circular_Pocket}) Then
-                .Object_Start(RoughTool, True, False, M_Sprache.Ü("OP_" & Kind.ToString() & PickString(Finishing_Same_Tool(), "_Rough_and_Finish", ""), Nothing), 2, Name, FlyLow)
+                .Object_Start(RoughTool, True, False, M_Sprache.Ü("OP_" & Kind.ToString() & PickString(Finishing_Same_Tool(), "_Rough_and_Finish", "")), 2, Name, FlyLow)
                 Prog_Drill_KT(RoughTool, False)
 
             ElseIf Enum_Extensions.Contains(Kind, {ContourKind.Part, ContourKind.Hole, ContourKind.Engraving}) Then
-                .Object_Start(RoughTool, False, False, M_Sprache.Ü("OP_" & Kind.ToString() & PickString(Finishing_Same_Tool(), "_Rough_and_Finish", ""), Nothing), 2, Name, FlyLow)
+                .Object_Start(RoughTool, False, False, M_Sprache.Ü("OP_" & Kind.ToString() & PickString(Finishing_Same_Tool(), "_Rough_and_Finish", "")), 2, Name, FlyLow)
                 Prog_Kontur(RoughTool, False)
 
             ElseIf Kind = ContourKind.Carve Then
@@ -56,19 +56,19 @@ Partial Public Class MachiningItem
         If Räumen Then
             If Räumstrategie = PocketKind.Halfpipe Then Prog_Halfpipe(True) : Exit Sub
 
-            Gcode.Object_Start(FinishTool, True, False, M_Sprache.Ü("OP_Pocket_Wall_Finish", Nothing), 2, Name, False)
+            Gcode.Object_Start(FinishTool, True, False, M_Sprache.Ü("OP_Pocket_Wall_Finish"), 2, Name, False)
             For Each Itm As MachiningItem In List_Inseln(True)
                 Itm.Prog_Kontur(FinishTool, True)
             Next
         Else
 
             If Enum_Extensions.Contains(Kind, {ContourKind.Drill, ContourKind.Circular_Pocket}) Then
-                Gcode.Object_Start(FinishTool, True, False, M_Sprache.Ü("OP_" & Kind.ToString() & "_Finish", Nothing), 2, Name, FlyLow)
+                Gcode.Object_Start(FinishTool, True, False, M_Sprache.Ü("OP_" & Kind.ToString() & "_Finish"), 2, Name, FlyLow)
                 Prog_Drill_KT(FinishTool, True)
             End If
 
             If Enum_Extensions.Contains(Kind, {ContourKind.Part, ContourKind.Hole, ContourKind.Engraving}) Then
-                Gcode.Object_Start(FinishTool, True, False, M_Sprache.Ü("OP_" & Kind.ToString() & "_Finish", Nothing), 2, Name, FlyLow)
+                Gcode.Object_Start(FinishTool, True, False, M_Sprache.Ü("OP_" & Kind.ToString() & "_Finish"), 2, Name, FlyLow)
                 Prog_Kontur(FinishTool, True)
             End If
 
@@ -86,7 +86,7 @@ Partial Public Class MachiningItem
         If Linear_Räumen() AndAlso MultiToolClearing.Multitool() Then Exit Sub
         If Linear_Räumen() AndAlso MultiToolClearing.Singletool() Then MultiToolClearing.Prog(RoughTool) : Exit Sub
 
-        Gcode.Object_Start(RoughTool, False, False, M_Sprache.Ü("OP_Pocket_" & Räumstrategie.ToString(), Nothing), 2, Name, False)
+        Gcode.Object_Start(RoughTool, False, False, M_Sprache.Ü("OP_Pocket_" & Räumstrategie.ToString()), 2, Name, False)
         Flooper.Start()
 
         Select Case Räumstrategie

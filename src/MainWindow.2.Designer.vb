@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Class MainWindow
+Partial Class mw
     Inherits System.Windows.Forms.Form
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.

@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Public Class MainWindow
+Partial Public Class mw
 
   Inherits System.Windows.Forms.Form
 
@@ -31,13 +31,13 @@ Partial Public Class MainWindow
   Private Sub Set_Txt(ByRef L As ValueTracker, ByVal C As CellEditor, ByVal TXT_None As String)
     ' Exactly one case applies: one empty value, several values, or one value.
     If L.Count = 1 AndAlso L.Text = "" Then U(C, -1, -1, -1, -1, TriState.UseDefault, TriState.UseDefault, Color.Empty, Color.LightGray, Sprache.T(TXT_None, Nothing, True, 0, True))
-    If L.Count > 1 Then U(C, -1, -1, -1, -1, TriState.UseDefault, TriState.UseDefault, Color.Empty, Color.Gray, Ü("MULTI_SELECTION", Nothing))
+    If L.Count > 1 Then U(C, -1, -1, -1, -1, TriState.UseDefault, TriState.UseDefault, Color.Empty, Color.Gray, Ü("MULTI_SELECTION"))
     If L.Count = 1 AndAlso L.Text <> "" Then U(C, -1, -1, -1, -1, TriState.UseDefault, TriState.UseDefault, Color.Empty, Color.Black, L.Text)
   End Sub
   Private Sub Set_UD(ByRef L As ValueTracker, ByVal C As NumericUpDownControl, ByVal NA As Boolean)
 
     If NA Then
-      C.Override_Text(Ü("NOT_APPLICABLE", Nothing))
+      C.Override_Text(Ü("NOT_APPLICABLE"))
       Exit Sub
     End If
     ' The up and down buttons jump to the largest and smallest selected values.
@@ -53,7 +53,7 @@ Partial Public Class MainWindow
       C.Value = L.Value
     End If
     If L.Count > 1 Then
-      C.Override_Text(Ü("MULTI_SELECTION", Nothing))
+      C.Override_Text(Ü("MULTI_SELECTION"))
     End If
   End Sub
   Private Sub Set_LST(ByRef L As ValueTracker, ByVal C As DropDown2)
@@ -63,7 +63,7 @@ Partial Public Class MainWindow
     ElseIf L.Count = 1 Then
       C.Set_Index(L.Value)
     Else
-      C.Text = Ü("Diverse", Nothing)
+      C.Text = Ü("Diverse")
     End If
   End Sub
   Private Sub Set_LST_Tool(ByRef L As ValueTracker, ByVal C As DropDown2)
@@ -72,7 +72,7 @@ Partial Public Class MainWindow
       C.Set_Tag_S(L.Text)
     Else
       C.Set_Tag_I(-1)
-      C.Text = Ü("Diverse", Nothing)
+      C.Text = Ü("Diverse")
     End If
   End Sub
 
@@ -149,7 +149,7 @@ Partial Public Class MainWindow
               .Fase_Z = FZ
               ' The chamfer depth follows from the tool's chamfer offset plus the width.
               If Tool_Wrapper.T_Typ(.RoughTool, False) = ToolType.Fase Then .Tiefe_Soll = Tool_Wrapper.T_R2Z(.RoughTool, Tool_Wrapper.T_Fasenabstand(.RoughTool) + .Fase, False, True, True)
-              If Tool_Wrapper.T_Typ(.RoughTool, False) = ToolType.Profil Then .Tiefe_Soll = TLS.GV(ToolProperty.H_Cut, .RoughTool)
+              If Tool_Wrapper.T_Typ(.RoughTool, False) = ToolType.Profil Then .Tiefe_Soll = TLS.GetValue(ToolProperty.H_Cut, .RoughTool)
               .Neuberechnen(True, True, False, False)
             End With
           Next T
@@ -255,13 +255,13 @@ Partial Public Class MainWindow
     ' active.
     If Me.Cursor = Cursors.Default Then
       If SM = SelectionScope.DRW OrElse KEY_P(Keys.O, True, False) Then
-        DXF.Select_Nearest(Maus.P)
+        DXF.Select_Nearest(Maus.StartPoint)
       ElseIf SM = SelectionScope.LAYER OrElse KEY_P(Keys.L, True, False) Then
-        DXF.Select_Layer(Maus.P)
+        DXF.Select_Layer(Maus.StartPoint)
       ElseIf SM = SelectionScope.FILE OrElse KEY_P(Keys.F, True, False) OrElse KEY_P(Keys.D, True, False) Then
-        DXF.Select_File(Maus.P)
+        DXF.Select_File(Maus.StartPoint)
       Else
-        OBJ.Select_Nearest(Maus.P)
+        OBJ.Select_Nearest(Maus.StartPoint)
       End If
       If Transform.Any_Selected Then
         Transform.Get_P_Ref()
@@ -287,7 +287,7 @@ Partial Public Class MainWindow
     Else
       ' Nothing selected: the click picks the nearest object and takes its reference point, and
       ' snapping returns to automatic.
-      OBJ.Select_Nearest(Maus.P)
+      OBJ.Select_Nearest(Maus.StartPoint)
       Transform.Get_P_Ref()
       PS.Modus = PointSnap.Auto
       Update_MW()
@@ -303,20 +303,20 @@ Partial Public Class MainWindow
         Transform.Wait_Large_Mouse_Move = False
         Dim DX, DY As Double
         If Me.Cursor = Cursor_Rotate Then
-          Dim W As Double = Winkel(Transform.P_Ref, Maus.Q) - Winkel(Transform.P_Ref, Maus.P)
+          Dim W As Double = Winkel(Transform.P_Ref, Maus.EndPoint) - Winkel(Transform.P_Ref, Maus.StartPoint)
           If MW_CHK_T_Grid_Align.Checked Then W = Runden(W, 15)
           Shift(0, 0, W, True)
           If W <> 0 Then
-            ' Maus.P only advances when a rotation was applied. With grid align, small angles
+            ' Maus.StartPoint only advances when a rotation was applied. With grid align, small angles
             ' round to 0 and keep building up until they reach the next 15° step.
-            Maus.P = Maus.Q
+            Maus.StartPoint = Maus.EndPoint
           End If
         Else
-          DX = Maus.Q.X - Maus.P.X
-          DY = Maus.Q.Y - Maus.P.Y
+          DX = Maus.EndPoint.X - Maus.StartPoint.X
+          DY = Maus.EndPoint.Y - Maus.StartPoint.Y
           ' Within 30 screen units of the reference point, the delta is chosen so that the
           ' reference point lands exactly on the snap point PS.P. This overrides grid rounding.
-          If SCR_Dist(_Punkt.Distance2D(Transform.P_Ref, Maus.Q)) < 30 Then
+          If SCR_Dist(_Punkt.Distance2D(Transform.P_Ref, Maus.EndPoint)) < 30 Then
             DX = PS.P.X - Transform.P_Ref.X
             DY = PS.P.Y - Transform.P_Ref.Y
           ElseIf MW_CHK_T_Grid_Align.Checked Then
@@ -335,37 +335,37 @@ Partial Public Class MainWindow
           If Me.Cursor = Cursor_Move_X Then Shift(DX, 0, 0, True)
           If Me.Cursor = Cursor_Move_Y Then Shift(0, DY, 0, True)
           If Me.Cursor = Cursor_Move_XY Then Shift(DX, DY, 0, True)
-          ' Maus.P moves by the applied delta rather than to Maus.Q, so the rounding remainder
+          ' Maus.StartPoint moves by the applied delta rather than to Maus.EndPoint, so the rounding remainder
           ' carries over. With grid 5 and a 7-unit move, 5 is shifted and the other 2 counts
           ' toward the next move.
-          Maus.P.X += DX
-          Maus.P.Y += DY
+          Maus.StartPoint.X += DX
+          Maus.StartPoint.Y += DY
         End If
       End If
     End If
   End Sub
 
   Private Sub T_Scale_Mouse_L_Move()
-    Dim D1 As Double = _Punkt.Distance2D(Transform.P_Ref, Maus.P)
-    Dim D2 As Double = _Punkt.Distance2D(Transform.P_Ref, Maus.Q)
+    Dim D1 As Double = _Punkt.Distance2D(Transform.P_Ref, Maus.StartPoint)
+    Dim D2 As Double = _Punkt.Distance2D(Transform.P_Ref, Maus.EndPoint)
     ' The factor is the ratio of distances from the reference point, e.g. 10 to 15 gives 1.5. If
     ' the drag starts on the reference point, D1 is 0 and the factor is 1 to avoid dividing by
     ' zero.
     T_Scale((D1 > 0).PickDouble(D2 / D1, 1), Nothing)
     ' Each move scales only by the change since the last move.
-    Maus.P = Maus.Q
+    Maus.StartPoint = Maus.EndPoint
   End Sub
 
   Private Sub T_Tile_Mouse_L_Move()
-    Dim MI As _Punkt.Point4D = OBJ.Get_Bereich(True, CType(-1, ContourKind), False).MI
+    Dim MI As _Punkt.Point4D = OBJ.Get_Bereich(True, CType(-1, ContourKind), False).MinCorner
     ' The tile count changes along the axis on which the mouse is farther from MI.
-    If Math.Abs(Maus.Q.X - MI.X) < Math.Abs(Maus.Q.Y - MI.Y) Then
+    If Math.Abs(Maus.EndPoint.X - MI.X) < Math.Abs(Maus.EndPoint.Y - MI.Y) Then
       MW_UD_T_Tile_Y.Value += _Linie.Delta(Maus).Y
     Else
       MW_UD_T_Tile_X.Value += _Linie.Delta(Maus).X
     End If
     T_Tile(True)
-    Maus.P = Maus.Q
+    Maus.StartPoint = Maus.EndPoint
   End Sub
 
 #End Region

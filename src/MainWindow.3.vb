@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Public Class MainWindow
+Partial Public Class mw
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -13,17 +13,17 @@ Partial Public Class MainWindow
         ' after it are not reached.
         Try
             With e
-                If Gleich(.Name, "MW_MNU_Open") Then
+                If Strings.Gleich(.Name, "MW_MNU_Open") Then
                     If DLG_Open(FileFormat.Calleza, AppPaths.Dir.Projects, "", Nothing, False) Then
                         Open_File(D_Open.FileName, False, False, False, False)
                     End If
                 End If
-                If Gleich(.Name, "MW_MNU_Update") Then
+                If Strings.Gleich(.Name, "MW_MNU_Update") Then
                     If DLG_Open(FileFormat.Drawings, AppPaths.Dir.Projects, "Reload", Nothing, False) Then
                         Open_File(D_Open.FileName, True, False, True, False)
                     End If
                 End If
-                If Gleich(.Name, "MW_MNU_Add") Then
+                If Strings.Gleich(.Name, "MW_MNU_Add") Then
                     If DLG_Open(FileFormat.Calleza, AppPaths.Dir.Projects, "", Nothing, True) Then
                         ' The dialog allows multiple selection here, and each chosen file is added
                         ' in turn.
@@ -33,38 +33,38 @@ Partial Public Class MainWindow
                     End If
                 End If
 
-                If Gleich(.Name, "MW_MNU_Recent_File") Then
+                If Strings.Gleich(.Name, "MW_MNU_Recent_File") Then
                     ' The recent file index comes from ContourType and falls back to 0 if it does
                     ' not parse.
                     Open_File(File_List(ParseInteger(e.ContourType, 0)), False, False, False, False)
                     Update_Recent_File_List(File_List(ParseInteger(e.ContourType, 0)))
                 End If
 
-                If Gleich(.Name, "MW_MNU_DXF_Edit") Then
+                If Strings.Gleich(.Name, "MW_MNU_DXF_Edit") Then
                     DXF.Export(AppPaths.Datei.DXF_Edit, True)
                 End If
-                If Gleich(.Name, "MW_MNU_Save_Project") Then
+                If Strings.Gleich(.Name, "MW_MNU_Save_Project") Then
                     Save()
                 End If
-                If Gleich(.Name, "MW_MNU_Save_Project_As") Then
+                If Strings.Gleich(.Name, "MW_MNU_Save_Project_As") Then
                     Save_As(False)
                 End If
-                If Gleich(.Name, "MW_MNU_Save_CNC") Then
+                If Strings.Gleich(.Name, "MW_MNU_Save_CNC") Then
                     Programmieren(False, False, False)
                 End If
-                If Gleich(.Name, "MW_MNU_Machine") Then
+                If Strings.Gleich(.Name, "MW_MNU_Machine") Then
                     Programmieren(True, True, False)
                 End If
                 ' These three test ContourType, not Name, so any control whose ContourType is
                 ' Copy, Paste or Delete triggers them, whatever its name.
-                If Gleich(.ContourType, "Copy") Then Copy()
-                If Gleich(.ContourType, "Paste") Then Paste()
-                If Gleich(.ContourType, "Delete") Then Delete_Selected()
+                If Strings.Gleich(.ContourType, "Copy") Then Open_Save.Copy()
+                If Strings.Gleich(.ContourType, "Paste") Then Paste()
+                If Strings.Gleich(.ContourType, "Delete") Then Delete_Selected()
 
-                If Gleich(.ContourType, "Group") Then
+                If Strings.Gleich(.ContourType, "Group") Then
                     If Check_Markiert() Then GRP_Selected()
                 End If
-                If Gleich(.ContourType, "Ungroup") Then
+                If Strings.Gleich(.ContourType, "Ungroup") Then
                     ' In text mode, Ungroup ends text editing and returns without ungrouping the
                     ' selection.
                     If WorkMode = MachiningMode.Text Then Text_Beenden(True, True) : Exit Sub
@@ -72,129 +72,129 @@ Partial Public Class MainWindow
                 End If
 
 
-                If Gleich(.Name, "MW_MNU_Items_Hide") Then
+                If Strings.Gleich(.Name, "MW_MNU_Items_Hide") Then
                     If Check_Markiert() Then OBJ.Hide_Lock_Selected()
                 End If
-                If Gleich(.Name, "MW_MNU_Items_Show") Then
+                If Strings.Gleich(.Name, "MW_MNU_Items_Show") Then
                     OBJ.Unlock_All()
                 End If
-                If Gleich(.Name, "MW_MNU_Order") Then
+                If Strings.Gleich(.Name, "MW_MNU_Order") Then
                     AM_Start(MachiningMode.Order)
                 End If
-                If Gleich(.Name, "MW_MNU_Tabs_Reverse") Then
+                If Strings.Gleich(.Name, "MW_MNU_Tabs_Reverse") Then
                     If Check_Markiert() Then OBJ.Anbindungen_Umdrehen()
                 End If
-                If Gleich(.Name, "MW_MNU_Tabs_Mark") Then
+                If Strings.Gleich(.Name, "MW_MNU_Tabs_Mark") Then
                     If Check_Markiert() Then OBJ.Anbindungen_Markieren()
                 End If
-                If Gleich(.Name, "MW_MNU_OBJ_2_DRW") Then
+                If Strings.Gleich(.Name, "MW_MNU_OBJ_2_DRW") Then
                     If Check_Markiert() Then OBJ.To_DXF()
                 End If
-                If Gleich(.Name, "MW_MNU_Anfasen") Then
+                If Strings.Gleich(.Name, "MW_MNU_Anfasen") Then
                     Programmieren(False, False, True)
                 End If
 
 
-                If Gleich(.Name, "MW_MNU_Zoom_In") Then Zoom(1.5, -1, -1)
-                If Gleich(.Name, "MW_MNU_Zoom_Out") Then Zoom(1 / 1.5, -1, -1)
-                If Gleich(.Name, "MW_MNU_Layers") Then
+                If Strings.Gleich(.Name, "MW_MNU_Zoom_In") Then Zoom(1.5, -1, -1)
+                If Strings.Gleich(.Name, "MW_MNU_Zoom_Out") Then Zoom(1 / 1.5, -1, -1)
+                If Strings.Gleich(.Name, "MW_MNU_Layers") Then
                     dlg_Layers.Anzeigen()
                 End If
-                If Gleich(.Name, "MW_MNU_Controller") Then
+                If Strings.Gleich(.Name, "MW_MNU_Controller") Then
                     CNC_Process_Start("")
                 End If
 
-                If Gleich(.Name, "MW_MNU_Auto_Objects") Then
+                If Strings.Gleich(.Name, "MW_MNU_Auto_Objects") Then
                     dlg_Auto.Anzeigen(Me, False, False)
                 End If
-                If Gleich(.Name, "MW_MNU_Auto_Tabs") Then
+                If Strings.Gleich(.Name, "MW_MNU_Auto_Tabs") Then
                     If Check_Markiert() Then dlg_Tabs.Anzeigen(Me, False, False)
                 End If
-                If Gleich(.Name, "MW_MNU_Auto_Overcut") Then
+                If Strings.Gleich(.Name, "MW_MNU_Auto_Overcut") Then
                     If Check_Markiert() Then dlg_Overcut.Anzeigen(Me, False, False)
                 End If
-                If Gleich(.Name, "MW_MNU_Auto_RO") Then
-                    dlg_RO.Anzeigen(Me, False, False)
+                If Strings.Gleich(.Name, "MW_MNU_Auto_RO") Then
+                    RotaDialog.Anzeigen(Me, False, False)
                 End If
 
-                If Gleich(.Name, "MW_MNU_Dowel") Then
+                If Strings.Gleich(.Name, "MW_MNU_Dowel") Then
                     dlg_Dowel.Anzeigen(Me, False, False)
                 End If
-                If Gleich(.Name, "MW_MNU_Gehrung") Then
+                If Strings.Gleich(.Name, "MW_MNU_Gehrung") Then
                     dlg_Gehrung.Anzeigen(Me, False, False)
                 End If
 
 
-                If Gleich(.Name, "MW_MNU_Template_Open") Then
+                If Strings.Gleich(.Name, "MW_MNU_Template_Open") Then
                     If DLG_Open(FileFormat.E12, AppPaths.Dir.Templates, "", Nothing, False) Then
                         Open_File(D_Open.FileName, False, False, False, False)
                     End If
                 End If
-                If Gleich(.Name, "MW_MNU_Template_Save") Then
+                If Strings.Gleich(.Name, "MW_MNU_Template_Save") Then
                     Save_As(True)
                 End If
-                If Gleich(.Name, "MW_MNU_Tools_Open") Then
-                    If DLG_Open(FileFormat.TLS, "", "", Nothing, False) Then TLS.Add_Replace(D_Open.FileName, True)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Open") Then
+                    If DLG_Open(FileFormat.TL, "", "", Nothing, False) Then TLS.Add_Replace(D_Open.FileName, True)
                 End If
-                If Gleich(.Name, "MW_MNU_Tools_Add") Then
-                    If DLG_Open(FileFormat.TLS, "", "", Nothing, False) Then TLS.Add_Replace(D_Open.FileName, False)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Add") Then
+                    If DLG_Open(FileFormat.TL, "", "", Nothing, False) Then TLS.Add_Replace(D_Open.FileName, False)
                 End If
-                If Gleich(.Name, "MW_MNU_Tools_Save_Complete") Then
-                    If DLG_Save(FileFormat.TLS, "", "", "", Nothing) Then TLS.Save(D_Save.FileName, True)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Save_Complete") Then
+                    If DLG_Save(FileFormat.TL, "", "", "", Nothing) Then TLS.Save(D_Save.FileName, True)
                 End If
-                If Gleich(.Name, "MW_MNU_Tools_Save_Tool") Then
-                    If DLG_Save(FileFormat.TLS, "", "", "", Nothing) Then TLS.Save(D_Save.FileName, False)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Save_Tool") Then
+                    If DLG_Save(FileFormat.TL, "", "", "", Nothing) Then TLS.Save(D_Save.FileName, False)
                 End If
 
 
-                If Enthält(.Name, "MW_MNU_Tools_View_") Then MNU_Tools_View_Change(e)
+                If Strings.Enthält(.Name, "MW_MNU_Tools_View_") Then MNU_Tools_View_Change(e)
 
-                If Gleich(.Name, "MW_MNU_Tools_Setup") Then dlg_TLO.Anzeigen(Me, False, False)
-                If Gleich(.Name, "MW_MNU_Tools_Import") Then
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Setup") Then ToolListDialog.Anzeigen(Me, False, False)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Import") Then
                     If DLG_Open(FileFormat.CSV, "", "", Nothing, False) Then TLS.Import(D_Open.FileName)
                 End If
-                If Gleich(.Name, "MW_MNU_Tools_Export") Then
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Export") Then
                     If DLG_Save(FileFormat.CSV, "", "", "", Nothing) Then TLS.Export(D_Save.FileName)
                 End If
 
-                If Gleich(.Name, "MW_MNU_Tools_Def_Open") Then TLS.Add_Replace(AppPaths.Datei.Tools_Def(False), True)
-                If Gleich(.Name, "MW_MNU_Tools_Def_Save") Then
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Def_Open") Then TLS.Add_Replace(AppPaths.Datei.Tools_Def(False), True)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Def_Save") Then
                     ' With Shift held, the default tool list is deleted instead of saved.
                     If KEY_SHIFT() Then TLS.Del_Def() Else TLS.Save_Def()
                 End If
 
-                If Gleich(.Name, "MW_MNU_Basic_Setup") Then DLG_GE.Anzeigen(Me, False, False)
-                If Gleich(.Name, "MW_MNU_PP_Setup") Then DLG_PP.Anzeigen(Me, False, False)
-                If Gleich(.Name, "MW_MNU_CNC_Setup") Then
+                If Strings.Gleich(.Name, "MW_MNU_Basic_Setup") Then DLG_GE.Anzeigen(Me, False, False)
+                If Strings.Gleich(.Name, "MW_MNU_PP_Setup") Then PostProcessorDialog.Anzeigen(Me, False, False)
+                If Strings.Gleich(.Name, "MW_MNU_CNC_Setup") Then
                     CNC_Process_Start("SETUP")
                 End If
-                If Gleich(.Name, "MW_MNU_Tools_Setup2") Then dlg_TLO.Anzeigen(Me, False, False)
+                If Strings.Gleich(.Name, "MW_MNU_Tools_Setup2") Then ToolListDialog.Anzeigen(Me, False, False)
 
-                If Gleich(.Name, "MW_MNU_Translate") Then dlg_TR.Visible = True
-                If Gleich(.Name, "MW_MNU_Setup_Save") Then Zip_Settings()
-                If Gleich(.Name, "MW_MNU_Setup_Restore") Then UNZip_Settings()
-                If Gleich(.Name, "MW_MNU_Setup_Preset") Then dlg_Preset.Anzeigen(Me, False, False)
+                If Strings.Gleich(.Name, "MW_MNU_Translate") Then TranslationDialog.Visible = True
+                If Strings.Gleich(.Name, "MW_MNU_Setup_Save") Then Zip_Settings()
+                If Strings.Gleich(.Name, "MW_MNU_Setup_Restore") Then UNZip_Settings()
+                If Strings.Gleich(.Name, "MW_MNU_Setup_Preset") Then dlg_Preset.Anzeigen(Me, False, False)
 
-                If Gleich(.Name, "MW_MNU_Licenses") Then Lizenz.Check_Key(MessageDialog.Text("MSG_Key", "", Nothing))
-                If Gleich(.Name, "MW_MNU_Help") Then Browser("https://www.cam-vendor.example/index.php?" & Sprache_Basis.LNG & "#Help")
+                If Strings.Gleich(.Name, "MW_MNU_Licenses") Then Lizenz.Check_Key(MessageDialog.Text("MSG_Key", "", Nothing))
+                If Strings.Gleich(.Name, "MW_MNU_Help") Then Browser("https://www.cam-vendor.example/index.php?" & Sprache_Basis.LNG & "#Help")
 
-                If Gleich(.Name, "MW_LST_Parametersatz") Then
-                    TLS.PS = .Tag_S
+                If Strings.Gleich(.Name, "MW_LST_Parametersatz") Then
+                    TLS.ActiveParamSet = .Tag_S
                 End If
 
-                If Enthält(.Name, "MW_BTN_AM_") Then AM_Start(CType(To_E(.ContourType, MachiningMode.Selektieren), MachiningMode))
+                If Strings.Enthält(.Name, "MW_BTN_AM_") Then AM_Start(CType(To_E(.ContourType, MachiningMode.Selektieren), MachiningMode))
                 ' Only the change is applied. A value going from 10 to 12 shifts by 2, not to 12.
-                If Gleich(.Name, "MW_UD_T_Move_X") Then Shift(.Value - .Value_Old, 0, 0, False)
-                If Gleich(.Name, "MW_UD_T_Move_Y") Then Shift(0, .Value - .Value_Old, 0, False)
+                If Strings.Gleich(.Name, "MW_UD_T_Move_X") Then Shift(.Value - .Value_Old, 0, 0, False)
+                If Strings.Gleich(.Name, "MW_UD_T_Move_Y") Then Shift(0, .Value - .Value_Old, 0, False)
                 ' The angle delta is taken the other way round from X and Y, as old minus new, so
                 ' raising the control by 5 rotates by -5.
-                If Gleich(.Name, "MW_UD_T_Move_A") Then Shift(0, 0, .Value_Old - .Value, False)
+                If Strings.Gleich(.Name, "MW_UD_T_Move_A") Then Shift(0, 0, .Value_Old - .Value, False)
                 ' The scale factor is the ratio of new to old, so a width going from 100 to 150
                 ' scales by 1.5.
                 If ContainsAnyOf(.Name, "MW_UD_T_Scale_Width", "MW_UD_T_Scale_Height", "MW_UD_T_Scale_Faktor") Then T_Scale(.Value / .Value_Old, CType(.Sender, NumericUpDownControl))
 
                 If ContainsAnyOf(.Name, "MW_BTN_T_Tile_XY", "MW_BTN_T_Tile_R") Then Set_T_Tile_Zwischenschritt(To_E(.ContourType, ZeroStrategy.Tile_XY))
-                If Gleich(.Name, "MW_BTN_T_Tile_Confirm") Then T_Tile_Finish()
+                If Strings.Gleich(.Name, "MW_BTN_T_Tile_Confirm") Then T_Tile_Finish()
                 If ContainsAnyOf(.Name, "MW_UD_T_Tile_AX", "MW_UD_T_Tile_AY", "MW_UD_T_Tile_AA", "MW_UD_T_Tile_X", "MW_UD_T_Tile_Y", "MW_UD_T_Tile_A") Then
                     ' Tile counts AX and AY never rest on zero. Stepping down from 1 lands on -2,
                     ' and stepping up from -1 lands on 2, so the sign flips and 1 or -1 on the far
@@ -202,36 +202,36 @@ Partial Public Class MainWindow
                     If ContainsAnyOf(.ContourType, "AX", "AY") AndAlso Math.Abs(.Value_Old) = 1 AndAlso .Value = 0 Then .Sender.value = -2 * Math.Sign(.Value_Old)
                     T_Tile(True)
                 End If
-                If Gleich(.Name, "MW_CHK_T_Tile_Verteilen") Then
+                If Strings.Gleich(.Name, "MW_CHK_T_Tile_Verteilen") Then
                     T_Tile(True)
                 End If
 
-                If Gleich(.Name, "MW_UD_T_Stamp_Angle") Then T_Stamp(True)
+                If Strings.Gleich(.Name, "MW_UD_T_Stamp_Angle") Then T_Stamp(True)
 
-                If Gleich(.Name, "MW_UD_NP_Margin") Then
+                If Strings.Gleich(.Name, "MW_UD_NP_Margin") Then
                     OBJ.NP_Rand(.Value, .Text)
                 End If
-                If Gleich(.Name, "MW_BTN_NP_Center") Then
+                If Strings.Gleich(.Name, "MW_BTN_NP_Center") Then
                     ' Centering passes Double.MinValue with empty text, where the margin control
                     ' passes its value and text.
                     OBJ.NP_Rand(Double.MinValue, "")
                 End If
 
-                If Gleich(.Name, "MW_BTN_Preview") Then
+                If Strings.Gleich(.Name, "MW_BTN_Preview") Then
                     Programmieren(True, False, False)
                 End If
 
-                If Gleich(.Name, "MW_BTN_STL_OK") Then
+                If Strings.Gleich(.Name, "MW_BTN_STL_OK") Then
                     ' The free STL path is started only when the work area is limited by a mask.
                     If STL.Arbeitsbereich = ClipMode.Mask Then PM_Start(PathMode.STL_FREI)
                 End If
 
-                If Enthält(.Name, "MW_BTN_GM_") Then
+                If Strings.Enthält(.Name, "MW_BTN_GM_") Then
                     GM = CType(To_E(.ContourType, LeftRight.Direct), LeftRight)
                     OBJ.Set_Gravurrichtung(GM)
                     Update_MW()
                 End If
-                If Enthält(.Name, "MW_BTN_OM_") Then
+                If Strings.Enthält(.Name, "MW_BTN_OM_") Then
                     ' Point snapping is reset before the operation mode changes, and the snap mode
                     ' is then chosen from whether the new mode is Manual.
                     PS.AM_Reset()
@@ -245,30 +245,30 @@ Partial Public Class MainWindow
                         OM_Manual_Info = False
                     End If
                 End If
-                If Enthält(.Name, "MW_BTN_SM_") Then
+                If Strings.Enthält(.Name, "MW_BTN_SM_") Then
                     SM = CType(To_E(.ContourType, SelectionScope.OBJ), SelectionScope)
                     Update_MW()
                 End If
-                If Enthält(.Name, "MW_BTN_PS_") Then
+                If Strings.Enthält(.Name, "MW_BTN_PS_") Then
                     PS.AM_Reset()
                     PS.Modus = CType(To_E(.ContourType, PointSnap.None), PointSnap)
                     Update_MW()
                 End If
-                If Gleich(.Name, "MW_BTN_Complete") Then
+                If Strings.Gleich(.Name, "MW_BTN_Complete") Then
                     OBJ.Fertig(TK, Konturtyp, True)
                     Update_MW()
                 End If
 
                 ' Whichever of the four controls changed, both the grid and the work area are
                 ' rebuilt from all four values.
-                If Enthält(.Name, "MW_UD_Grid_X", "MW_UD_Grid_Y", "MW_UD_Arbeitsbereich_X", "MW_UD_Arbeitsbereich_Y") Then
+                If Strings.Enthält(.Name, "MW_UD_Grid_X", "MW_UD_Grid_Y", "MW_UD_Arbeitsbereich_X", "MW_UD_Arbeitsbereich_Y") Then
                     modul_paint.Screen.Grid = New _Punkt.Point4D(MW_UD_Grid_X.Value, MW_UD_Grid_Y.Value, 0, 0)
                     modul_paint.Screen.Arbeitsbereich = New _Punkt.Point4D(MW_UD_Arbeitsbereich_X.Value, MW_UD_Arbeitsbereich_Y.Value, 0, 0)
                     Update_MW()
                     Neuzeichnen(PreviewOptimization.Normal, "")
                 End If
 
-                If Enthält(.Name, "_Text_") Then
+                If Strings.Enthält(.Name, "_Text_") Then
                     Select Case .ContourType
                         Case "Font" : TXT.Format(.Text, TriState.UseDefault, TriState.UseDefault, -1)
                         ' VB's Not turns a Boolean into 0 or -1, which cast to TriState gives
@@ -296,7 +296,7 @@ Partial Public Class MainWindow
                     Update_MW()
                     MW_Anzeige.Focus()
                 End If
-                If Enthält(.Name, "_SIM") Then
+                If Strings.Enthält(.Name, "_SIM") Then
                     Sim_Maus_Scroll = False
                     ' ContourType carries a command word and arguments separated by semicolons.
                     ' Only the part before the first semicolon picks the case.
@@ -342,16 +342,16 @@ Partial Public Class MainWindow
     Private Sub HandleInputEvent(e As eInfo)
 
         With e
-            If Gleich(.Name, "MW_LST_Parametersatz") Then
+            If Strings.Gleich(.Name, "MW_LST_Parametersatz") Then
                 ' Row preview and drop-up only preview a parameter set in the tool list. Choosing
-                ' it sets TLS.PS through the command handler instead.
+                ' it sets TLS.ActiveParamSet through the command handler instead.
                 If Enum_Extensions.Contains(.EVNT, UiEvent.Zeilenvorschau, UiEvent.Drop_Up) Then
                     MW_LST_Tools.Preview_PS = .Tag_S
                     MW_LST_Tools.Refresh()
                 End If
             End If
 
-            If Gleich(.Name, "MW_EDT_Name") Then
+            If Strings.Gleich(.Name, "MW_EDT_Name") Then
                 If .EVNT = UiEvent.M_Dn Then
                     ' Light gray text marks the placeholder. The first mouse press clears it and
                     ' switches to normal black text.

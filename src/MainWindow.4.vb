@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Public Class MainWindow
+Partial Public Class mw
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
@@ -47,7 +47,7 @@ Partial Public Class MainWindow
             ' it.
             MW_LST_Tools.BringToFront()
             '#############################################################################
-            '###  MW_BTN_AM_T_Selektieren, MW_BTN_AM_STL_Select, MW_BTN_AM_STL_Deselect
+            '###  MW_BTN_AM_T_Selektieren, MW_BTN_AM_STL_Select, MW_BTN_AM_STL_Deselect, MW_BTN_STL_OK
             '#############################################################################
             If PM = PathMode.STL_FREI AndAlso STL.Arbeitsbereich = ClipMode.Mask Then
                 ' In mask mode a WorkMode of 0 falls back to Selektieren, so the stack has an
@@ -55,7 +55,7 @@ Partial Public Class MainWindow
                 If WorkMode = 0 Then WorkMode = MachiningMode.Selektieren
                 ' Integer.MaxValue is passed as the last argument here, where the later stacks
                 ' pass Y.
-                ControlFactory.Stack_BTNs({MW_BTN_AM_T_Selektieren, MW_BTN_AM_STL_Select, MW_BTN_AM_STL_Deselect}, ControlFactory.Rand, MW_Menu.Bottom + ControlFactory.Rand, WorkMode, Integer.MaxValue)
+                ControlFactory.Stack_BTNs({MW_BTN_AM_T_Selektieren, MW_BTN_AM_STL_Select, MW_BTN_AM_STL_Deselect, MW_BTN_STL_OK}, ControlFactory.Rand, MW_Menu.Bottom + ControlFactory.Rand, WorkMode, Integer.MaxValue)
                 '###  MW_BTN_OM_Auto, MW_BTN_OM_Manual, MW_BTN_Complete
 
                 If OM = OperationMode.Manual Then
@@ -81,7 +81,7 @@ Partial Public Class MainWindow
             ' are shown and is passed as the last argument to every following stack.
             Dim Y As Integer = MW_Anzeige.Bottom
 
-            If PM = PathMode.NULL Then
+            If PM = PathMode.DXF Then
                 ' Grid_Layout runs before U so the panel height is known when its top is computed.
                 ControlFactory.Grid_Layout(MW_PNL_LU1, "RS", Nothing)
                 ControlFactory.U(MW_PNL_LU1, ControlFactory.Rand, MW_Anzeige.Bottom - MW_PNL_LU1.Height, -1, -1, TriState.UseDefault, TriState.UseDefault, Nothing, Nothing, "NONE")
@@ -157,7 +157,7 @@ Partial Public Class MainWindow
             '###  MW_BTN_PS_Auto, MW_BTN_PS_Intersection, MW_BTN_PS_Center
             If _
             PS.Modus AndAlso
-            DoesNotContain(WorkMode, MachiningMode.Tab, MachiningMode.Start, MachiningMode.Lead_In, MachiningMode.T_Move, MachiningMode.OBJ_Split, MachiningMode.Gehrung) _
+            Enum_Extensions.DoesNotContain(WorkMode, MachiningMode.Tab, MachiningMode.Start, MachiningMode.Lead_In, MachiningMode.T_Move, MachiningMode.OBJ_Split, MachiningMode.Gehrung) _
             Then
                 ' In step 1 of radial tiling these buttons are left out.
                 If T_Tile_Modus <> ZeroStrategy.Tile_R OrElse Arbeitsschritt <> 1 Then
@@ -196,7 +196,7 @@ Partial Public Class MainWindow
             If WorkMode = MachiningMode.Text AndAlso TXT IsNot Nothing Then
                 ' Loads the current text's settings into the panel fields before the panel is laid
                 ' out.
-                MW_LST_Text_Font.Set_Tag_S(TXT.FNT)
+                MW_LST_Text_Font.Set_Tag_S(TXT.FontName)
                 MW_UD_Text_Size.Value = TXT.Size
                 MW_UD_Text_Char_Space.Value = TXT.Char_Space
                 MW_UD_Text_Word_Space.Value = TXT.Word_Space
@@ -205,8 +205,8 @@ Partial Public Class MainWindow
                 MW_UD_Text_Base_Space.Value = TXT.Base_Space
                 MW_UD_Text_Start_Space.Value = TXT.Start_Space
                 MW_UD_Text_Depth.Value = TXT.Tiefe
-                MW_BTN_Text_Bold.Aktiv = TXT.BLD
-                MW_BTN_Text_Italic.Aktiv = TXT.ITA
+                MW_BTN_Text_Bold.Aktiv = TXT.IsBold
+                MW_BTN_Text_Italic.Aktiv = TXT.IsItalic
                 ControlFactory.Grid_Layout(MW_PNL_Text_Btns, "RS", Nothing)
                 ' The button panel sits at the bottom-right corner. The text panel above reads its
                 ' Top, so it is placed first.
@@ -316,7 +316,7 @@ Partial Public Class MainWindow
                 If _OBJ.Any(Function(x) x.Schlichtbar) Then
                     Set_LST_Tool(WL, MW_LST_Schlichtwerkzeug)
                 Else
-                    MW_LST_Schlichtwerkzeug.Text = Ü("NOT_APPLICABLE", Nothing)
+                    MW_LST_Schlichtwerkzeug.Text = Ü("NOT_APPLICABLE")
                 End If
 
 
@@ -334,7 +334,7 @@ Partial Public Class MainWindow
                         Next
                         ' More than one distinct text means the selected chamfers differ.
                         If WL.Count > 1 Then
-                            MW_UD_Fasenbreite.Override_Text(Ü("MULTI_SELECTION", Nothing))
+                            MW_UD_Fasenbreite.Override_Text(Ü("MULTI_SELECTION"))
                         Else
                             MW_UD_Fasenbreite.Override_Text(WL.Text)
                         End If
@@ -346,7 +346,7 @@ Partial Public Class MainWindow
                         Set_UD(WL, MW_UD_Fasenbreite, False)
                     End If
                 Else
-                    MW_UD_Fasenbreite.Override_Text(Ü("NOT_APPLICABLE", Nothing))
+                    MW_UD_Fasenbreite.Override_Text(Ü("NOT_APPLICABLE"))
                 End If
 
                 WL = New ValueTracker
@@ -356,7 +356,7 @@ Partial Public Class MainWindow
                 If _OBJ.Any(Function(x) x.Anfasbar()) Then
                     Set_LST_Tool(WL, MW_LST_Fasenwerkzeug)
                 Else
-                    MW_LST_Fasenwerkzeug.Text = Ü("NOT_APPLICABLE", Nothing)
+                    MW_LST_Fasenwerkzeug.Text = Ü("NOT_APPLICABLE")
                 End If
 
 
@@ -368,7 +368,7 @@ Partial Public Class MainWindow
                 If _OBJ.Any(Function(x) x.Räumbar()) Then
                     Set_LST(WL, MW_LST_Pocket_Strategy)
                 Else
-                    MW_LST_Pocket_Strategy.Text = Ü("NOT_APPLICABLE", Nothing)
+                    MW_LST_Pocket_Strategy.Text = Ü("NOT_APPLICABLE")
                 End If
 
                 WL = New ValueTracker
@@ -379,7 +379,7 @@ Partial Public Class MainWindow
                 If _OBJ.Any(Function(x) x.Vorräumbar()) Then
                     Set_LST_Tool(WL, MW_LST_Räumwerkzeug)
                 Else
-                    MW_LST_Räumwerkzeug.Text = Ü("NOT_APPLICABLE", Nothing)
+                    MW_LST_Räumwerkzeug.Text = Ü("NOT_APPLICABLE")
                 End If
 
 

@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Class MainWindow
+Partial Class mw
     Inherits System.Windows.Forms.Form
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
@@ -7,7 +7,7 @@ Partial Class MainWindow
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponentPart5()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainWindow))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(mw))
         Me.MW_BTN_PS_Intersection.Name = "MW_BTN_PS_Intersection"
         Me.MW_BTN_PS_Intersection.Size = New System.Drawing.Size(60, 60)
         Me.MW_BTN_PS_Intersection.ST = "MW_BTN_PS_Intersection"

@@ -1,7 +1,7 @@
 Imports System.Management
 Imports System.IO.Compression
 Namespace Calleza
-Partial Public Class MainWindow
+Partial Public Class mw
     Inherits System.Windows.Forms.Form
 
 End Class

@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Class MainWindow : Inherits System.Windows.Forms.Form
+Partial Class mw : Inherits System.Windows.Forms.Form
 
     Friend WithEvents MW_Menu As MenuStrip
     Friend WithEvents MW_MNU_File As TipMenuItem

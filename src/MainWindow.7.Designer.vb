@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Class MainWindow
+Partial Class mw
     Inherits System.Windows.Forms.Form
 
 

@@ -4,7 +4,7 @@ Imports System.Runtime.InteropServices
 
 Namespace Calleza
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Public Class MainWindow
+Partial Public Class mw
     Inherits System.Windows.Forms.Form
 
     ''' <summary>

@@ -1,5 +1,5 @@
 Namespace Calleza
-Partial Public Class MainWindow
+Partial Public Class mw
     Inherits System.Windows.Forms.Form
 
     Public Sub Open_File(D As String, Optional Update As Boolean = False, Optional Drawing_Only As Boolean = False, Optional No_Def_List As Boolean = False, Optional Add As Boolean = False)
@@ -23,7 +23,7 @@ Partial Public Class MainWindow
         Screen.Suppress = True
         Try
             If ContainsAnyOf(File_Ext(D), {"jpg", "png", "gif"}) Then
-                If Not PP.Is_2D Then
+                If Not PP.Is2D Then
                     QR = New QrCodeMachining(D)
                     dlg_Pic_Select.PS_BTN_QR.Enabled = QR.IsQrCode
                     dlg_Pic_Select.Anzeigen(Me, True, False)
@@ -117,6 +117,8 @@ Partial Public Class MainWindow
                 End If
             End If
             If Check(DXF) Then Layermode(DXF)
+            ' As after opening a project: an imported drawing is worked on in drawing mode.
+            If PM = PathMode.None Then PM_Start(PathMode.DXF)
             If Not Drawing_Only Then
                 TLS.Select_Index(0)			 'Beginnen mit dem ersten Tool
                 Anzeige_Skalieren()
@@ -149,7 +151,7 @@ Partial Public Class MainWindow
         Save_As(False)
     End Sub
     Public Sub Save_As(Optional Template As Boolean = False)
-        If DLG_Save(FileFormat.Int_Open, PickString(Template, AppPaths.Dir.Templates, AppPaths.Dir.Projects), Projekt_Namensvorschlag, "", Nothing) Then Projekt_Speichern(D_Save.FileName, Template)
+        If DLG_Save(FileFormat.E12, PickString(Template, AppPaths.Dir.Templates, AppPaths.Dir.Projects), Projekt_Namensvorschlag, "", Nothing) Then Projekt_Speichern(D_Save.FileName, Template)
     End Sub
 
     Public Sub Anzeige_Scale(Bereich As BoundingBox, Zoom As Double)
@@ -180,7 +182,7 @@ Partial Public Class MainWindow
 
     Public Sub Zoom(F As Double, Optional IX As Integer = -1, Optional IY As Integer = -1)
         ' Zoom is ignored in all other path modes.
-        If DoesNotContain(PM, PathMode.DXF, PathMode.SIM, PathMode.Rotationskörper, PathMode.STL_FREI, PathMode.STL_BLOCK, PathMode.PIC) Then Exit Sub
+        If Enum_Extensions.DoesNotContain(PM, PathMode.DXF, PathMode.SIM, PathMode.Rotationskörper, PathMode.STL_FREI, PathMode.STL_BLOCK, PathMode.PIC) Then Exit Sub
 
         Dim BX = S2X(IX)
         Dim BY = S2Y(IY)
@@ -257,7 +259,7 @@ Partial Public Class MainWindow
             STL.Add_Tab(New Point4D(S2X(e.X), S2Y(e.Y), 0, 0))
         Else
             If ReadAndClearFlag(Screen.Area_Select) Then
-                Get_P_Ref()
+                Transform.Get_P_Ref()
                 Update_MW()
             Else
                 ' A pending pan is committed and the button handlers are skipped.
@@ -334,7 +336,7 @@ Partial Public Class MainWindow
 #Region "Tastatur"
 
     Protected Overrides Function ProcessCmdKey(ByRef M As Message, ByVal K As Keys) As Boolean
-        If Enthält(K.ToString, "shift") Then
+        If Strings.Enthält(K.ToString, "shift") Then
             ' Any other Shift message clears the timestamp, so only two matching presses within
             ' 0.5 s show the tip.
             If M.LParam = New IntPtr(2752513) Then

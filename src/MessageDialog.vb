@@ -115,7 +115,7 @@ Public Class MessageDialog
 
     Public Shared Sub Reset_Progress()
 
-        DLG_Info.IN_CT._Doc = ""
+        DLG_Info.IN_CT.DocumentText = ""
         DLG_Info.BackColor = Color.White
 
     End Sub

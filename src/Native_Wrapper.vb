@@ -11,6 +11,10 @@ Public Module Native_Wrapper
 
         NativeMethods.SetWindowPos(P.MainWindowHandle, New IntPtr(Pos), L.X, L.Y, W, H, Flags)
     End Sub
+    ''' <summary>
+    ''' The winmm result code for a successful joystick read.
+    ''' </summary>
+    Public Const JOYERR_NOERROR As Integer = 0
     Public Function Joy_Get_Pos_EX(ByVal ID As Integer, ByRef JoyEX As JoyinfoEX) As Integer
         Try
             Return NativeMethods.joyGetPosEx(ID, JoyEX)

@@ -58,7 +58,7 @@ Module Open_Save
             If Add Then
                 ' Existing texts get new IDs, and the references in the existing items are
                 ' updated, so IDs from the added file cannot collide with them.
-                For Each TXT In Texte
+                For Each TXT As c_Text In Texte
                     Dim ID_Old As String = TXT.Id
                     TXT.Id = Make_GUID()
                     For I = 0 To OS_Item_Offset - 1
@@ -76,7 +76,7 @@ Module Open_Save
             Next
         Else
             F.IOInt(Texte.Count)
-            For Each TXT In Texte
+            For Each TXT As c_Text In Texte
                 TXT.Serialize(F)
             Next
         End If

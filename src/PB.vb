@@ -63,7 +63,7 @@ Public Module ArcTools
     Public Sub Paint(B As Arc, G As Graphics)
         ' Screen Y runs downward and GDI+ angles turn clockwise, so both angles are negated. The
         ' top-left corner of the bounding box uses Center.Y + Radius.
-        G.DrawArc(Pen_Thick_Blue, X2SS(B.Center.X - B.Center.Radius), Y2SS(B.Center.Y + B.Center.Radius), SCR_Dist(B.Center.Radius * 2), SCR_Dist(B.Center.Radius * 2), -B.Start, -B.Sweep)
+        G.DrawArc(Pen_Thick_Blue, X2SS(B.Center.X - B.Center.Radius), Y2SS(B.Center.Y + B.Center.Radius), SCR_Dist(B.Center.Radius * 2), SCR_Dist(B.Center.Radius * 2), CSng(-B.Start), CSng(-B.Sweep))
     End Sub
 
     Public Sub Paint_Test(G As Graphics)
@@ -88,7 +88,7 @@ Public Module ArcTools
             If OBJ.Items.Count > 0 Then
                 Dim K = OBJ.Items(0).Outline
                 For i = 0 To K.Count - 1
-                    If I_Range(K.AngleAt(i), -179.5, 1) Then
+                    If Double_Extensions.I_Range(K.AngleAt(i), -179.5, 1) Then
                         Dim A1 = Winkel(K.PointAt(i - 1), K.PointAt(i)) - 90
                         Dim A2 = Winkel(K.PointAt(i + 1), K.PointAt(i)) + 90
                         Dim B As New Arc(K.PointAt(i), R, A1, A2)

@@ -6,7 +6,7 @@ Namespace Calleza
 ''' state, size, picture and scale, and the caption is drawn onto a fresh copy each time.
 ''' </summary>
 Public Class PictureButton
-    Inherits cB_PIC
+    Inherits CustomPictureBox
 
     Private My_SZ As Size = New Size(-1, -1)
     Private Pic As String = ""
@@ -58,7 +58,7 @@ Public Class PictureButton
             Return MyBase.Text
         End Get
         Set(value As String)
-            If Was_Diff(MyBase.Text, value) Then UpdatePicture()
+            If Strings.Was_Diff(MyBase.Text, value) Then UpdatePicture()
         End Set
     End Property
 
@@ -72,7 +72,7 @@ Public Class PictureButton
         ' Without text only the scaled default width is needed; otherwise the caption width plus
         ' its shift, but never less than that default.
         If Get_Props.No_Text Then Return DefaultSize.Width * ScaleFactor
-        Return Max(DefaultSize.Width * ScaleFactor, Str_W(Alt(Text, Ü(ToolTipText, Nothing)), Font) + Text_X_Shift())
+        Return Max(DefaultSize.Width * ScaleFactor, Str_W(Alt(Text, Ü(ToolTipText)), Font) + Text_X_Shift())
     End Function
     Function Suggest_Height()
         Return DefaultSize.Height * ScaleFactor
@@ -100,7 +100,16 @@ Public Class PictureButton
             Return Pic
         End Get
         Set(value As String)
-            If Was_Diff(Pic, value) Then UpdatePicture()
+            If Strings.Was_Diff(Pic, value) Then UpdatePicture()
+        End Set
+    End Property
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public Property _Pic As String
+        Get
+            Return PictureSpec
+        End Get
+        Set(value As String)
+            PictureSpec = value
         End Set
     End Property
 
@@ -110,7 +119,7 @@ Public Class PictureButton
             Return _Aktiv
         End Get
         Set(value As Boolean)
-            If AssignIfChanged(_Aktiv, value) Then UpdatePicture()
+            If IntHelpers.AssignIfChanged(_Aktiv, value) Then UpdatePicture()
         End Set
     End Property
 
@@ -137,7 +146,7 @@ Public Class PictureButton
     Private Last_ID As String = ""
     Sub Render_Pic(Aktiv As Boolean, Inaktiv As Boolean, Highlight As Boolean)
         Dim T = Text
-        If Text = "" AndAlso Not Get_Props.No_Text Then T = Ü(ToolTipText, Nothing).Trim
+        If Text = "" AndAlso Not Get_Props.No_Text Then T = Ü(ToolTipText).Trim
         If Get_Props.No_Text Then T = ""
         ' The key leaves out the caption, so cached bitmaps hold only background and icon, and
         ' buttons with different text can share them.
@@ -209,7 +218,7 @@ Public Class PictureButton
     Private Sub _MD(o As Object, e As MouseEventArgs) Handles Me.MouseDown
         ' Translatorservice may take the click first; the button then neither changes look nor
         ' raises Changed.
-        If Translatorservice(Me, e) Then Exit Sub
+        If Sprachfunktionen.Translatorservice(Me, e) Then Exit Sub
         Focus()
         Blink(False)
         Render_Pic(True, False, False)

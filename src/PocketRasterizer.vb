@@ -181,7 +181,7 @@ Public Class PocketRasterizer
                     ' a grid point is taken only if it holds a larger circle than every earlier
                     ' one.
                     For x = 1 To WidthPx - 2 Step 20
-                        For y = 1 To HeightPx - 2 Step 20
+                        For y As Integer = 1 To HeightPx - 2 Step 20
                             If GetPixelState(x, y) = EdgePolicy.Pocket Then
                                 While Check_Radius(x, y, bestkreis.Radius + 1)
                                     bestkreis = New _Punkt.Point4D(x, y, 0, bestkreis.Radius + 1)
@@ -193,7 +193,7 @@ Public Class PocketRasterizer
                     ' This refines within ±20 pixels of the coarse winner, trying one radius step
                     ' per candidate.
                     For x = bestkreis.X - 20 To bestkreis.X + 20
-                        For y = bestkreis.Y - 20 To bestkreis.Y + 20
+                        For y As Double = bestkreis.Y - 20 To bestkreis.Y + 20
                             If GetPixelState(x, y) = EdgePolicy.Pocket AndAlso Check_Radius(x, y, bestkreis.Radius + 1) Then
                                 bestkreis = New _Punkt.Point4D(x, y, 0, bestkreis.Radius + 1)
                             End If
@@ -320,7 +320,7 @@ Public Class PocketRasterizer
 
     Private Sub Paint_Polygons(K As List(Of Contour), F As EdgePolicy)
 
-        For Y = 0 To HeightPx - 1
+        For Y As Integer = 0 To HeightPx - 1
 
             Dim XL As New List(Of Double)
 
@@ -571,7 +571,7 @@ weiter:
                         ' The range stays 2 pixels inside the bitmap, so x - 1 and x + 2 can be
                         ' read unchecked.
                         For x = Max(BX * Blocksize, 2) To Min(BX * Blocksize + Blocksize - 1, WidthPx - 3)
-                            For y = Max(BY * Blocksize, 2) To Min(BY * Blocksize + Blocksize - 1, HeightPx - 3)
+                            For y As Integer = Max(BY * Blocksize, 2) To Min(BY * Blocksize + Blocksize - 1, HeightPx - 3)
                                 If GetPixelState(x, y) <> EdgePolicy.Empty Then
                                     ' A non-Empty pixel with Empty one before it and two after it,
                                     ' in a row or a column, lies in a strip at most two pixels
@@ -587,7 +587,7 @@ weiter:
                     End If
 
                     For x = BX * Blocksize To BX * Blocksize + Blocksize - 1
-                        For y = BY * Blocksize To BY * Blocksize + Blocksize - 1
+                        For y As Integer = BY * Blocksize To BY * Blocksize + Blocksize - 1
                             If x < WidthPx AndAlso y < HeightPx AndAlso Randpixel(x, y, EdgePolicy.Empty) Then
                                 Randpixelliste.Add(New PointLineHelpers.IntPoint(x, y))
                                 ' Marking the pixel Rand stops it being found again and gives
@@ -625,7 +625,7 @@ weiter:
 
                     If Me.PixelBits(BX)(BY) <> 0 AndAlso (Me.PixelBits(BX)(BY) And Block_Pocket) <> 0 Then
                         For x = BX * 8 To BX * 8 + 7
-                            For y = BY * 4 To BY * 4 + 3
+                            For y As Integer = BY * 4 To BY * 4 + 3
                                 If GetPixelState(x, y) <> EdgePolicy.Empty Then
                                     If GetPixelState(x - 1, y) = EdgePolicy.Empty AndAlso GetPixelState(x + 2, y) = EdgePolicy.Empty Then
                                         SetPixel(x, y, EdgePolicy.Empty)
@@ -649,7 +649,7 @@ weiter:
                 ' filter depends on Pocket being state 2 or 3.
                 If (Me.PixelBits(BX)(BY) And Block_Pocket) <> 0 Then
                     For x = BX * 8 To BX * 8 + 7
-                        For y = BY * 4 To BY * 4 + 3
+                        For y As Integer = BY * 4 To BY * 4 + 3
                             If Randpixel(x, y, Typ) Then
                                 Randpixelliste.Add(New PointLineHelpers.IntPoint(x, y))
                                 SetPixel(x, y, EdgePolicy.Rand)
@@ -728,7 +728,7 @@ weiter:
                 ' side. Later dead ends drop the last point and look for another branch from the
                 ' point before it.
                 If PI1.X = 0 Then
-                    If Not (K.Count > 10 AndAlso Distance2D(K.First, K.Last) < 3) Then
+                    If Not (K.Count > 10 AndAlso _Punkt.Distance2D(K.First, K.Last) < 3) Then
                         If K.Count > Längsteskontur.Count Then Längsteskontur = K.Copy(False, False)
                         If K.Count > 1 Then
                             If auf1.ReadAndClearFlag Then
@@ -768,7 +768,7 @@ weiter:
             ' dropped.
             If Längsteskontur.Count > K.Count Then
 
-                If Distance2D(Längsteskontur.First, Längsteskontur.Last) < 8 Then
+                If _Punkt.Distance2D(Längsteskontur.First, Längsteskontur.Last) < 8 Then
                     Längsteskontur.Add(Längsteskontur.First)
                 End If
 
@@ -778,7 +778,7 @@ weiter:
 
             Else
 
-                If Distance2D(K.First, K.Last) < 8 Then
+                If _Punkt.Distance2D(K.First, K.Last) < 8 Then
                     K.Add(K.First)
                 End If
 

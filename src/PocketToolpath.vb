@@ -367,10 +367,10 @@ Public Class PocketToolpath
 
     Public Sub Prog(T As String)
         Dim Bauteilname As String = Item.Name
-        If Items.Count > 1 Then Bauteilname = Ü("Multiple", Nothing)
+        If Items.Count > 1 Then Bauteilname = Ü("Multiple")
 
         If Contours.Any(Function(X) X.Title = T AndAlso X.Contours.Count > 0) OrElse Items.Any(Function(X) X.RoughTool = T AndAlso X.Kind <> ContourKind.Carve) Then
-            Gcode.Object_Start(T, False, False, Ü(PickString(T = T1, "OP_Pocket_Linear", "OP_Pocket_Pre"), Nothing), 2, Bauteilname, False)
+            Gcode.Object_Start(T, False, False, Ü(PickString(T = T1, "OP_Pocket_Linear", "OP_Pocket_Pre")), 2, Bauteilname, False)
             ' Contours with lanes are cut first, and walls-only contours afterwards.
             For Each SOLO In {False, True}
                 For Each RK In Contours.Where(Function(X) X.Title = T AndAlso (X.Lanes.Count = 0) = SOLO)
@@ -387,7 +387,7 @@ Public Class PocketToolpath
                 L.AddRange(X.Walls)
             Next
             If L.Count > 0 Then
-                Gcode.Object_Start(T, False, False, Ü("OP_Pocket_Wall", Nothing), 2, Bauteilname, False)
+                Gcode.Object_Start(T, False, False, Ü("OP_Pocket_Wall"), 2, Bauteilname, False)
                 Do
                     ' Anfahroptimierung
                     Dim SP As Double = Double.MaxValue

@@ -1,3 +1,4 @@
+Imports Calleza.ControlFactory
 Namespace Calleza
 ''' <summary>
 ''' Output settings for the generated machine code. Every field is read and written under a fixed
@@ -180,7 +181,7 @@ Public Class PostProcessor
             S(.ExtPpTextBox, ExternalPostProcessor, R)
             ' After reading, the external postprocessor path is kept only if Enthält finds ".exe"
             ' in it and the file exists; otherwise it is emptied.
-            If R Then If Not (Enthält(ExternalPostProcessor, ".exe") AndAlso File_Exists(ExternalPostProcessor)) Then ExternalPostProcessor = ""
+            If R Then If Not (Strings.Enthält(ExternalPostProcessor, ".exe") AndAlso File_Exists(ExternalPostProcessor)) Then ExternalPostProcessor = ""
             S(.PP_EDT_Prog_Start, TXT_Prog_Start, R)
             S(.PP_EDT_Prog_End, TXT_Prog_End, R)
             S(.PP_EDT_Operation_Start, TXT_Object_Start, R)

@@ -5,13 +5,13 @@ Partial Class PostProcessorDialog : Inherits DialogBase
     ''' Runs the setup steps in order: preset list, formatter list, then Update_PP so the controls
     ''' show the current settings, then event subscriptions.
     ''' </summary>
-    Private Sub InitializeDialog()
+    Private Sub InitializeDialog() Handles Me.Load
         Einstellungen.CAM_Setup_Changed = True
 
         List_PPs(PP_LST_Presets)
 
         For Each SF As SerialFormat In List_Values(CType(Nothing, SerialFormat))
-            PP_LST_Special_Formatter.Add(Alt(Ü("PP_LST_Special_Formatter_" & SF.ToString(), Nothing), SF.ToString()), Nothing, SF.ToString(), SF, "Segoe UI", Nothing, 0, True)
+            PP_LST_Special_Formatter.Add(Alt(Ü("PP_LST_Special_Formatter_" & SF.ToString()), SF.ToString()), Nothing, SF.ToString(), SF, "Segoe UI", Nothing, 0, True)
         Next
 
         Update_PP()
@@ -25,7 +25,7 @@ Partial Class PostProcessorDialog : Inherits DialogBase
         AddHandler Global_Events.Forward, AddressOf OnForward
     End Sub
 
-    Private Overloads Sub OnShown(o As Object, e As EventArgs)
+    Private Overloads Sub OnShown(o As Object, e As EventArgs) Handles Me.VisibleChanged
         If Visible Then Update_Layout()
     End Sub
 
@@ -33,9 +33,9 @@ Partial Class PostProcessorDialog : Inherits DialogBase
     ''' Calls RW_PP(True) when the dialog is hidden, the same call Save makes before writing the
     ''' file.
     ''' </summary>
-    Private Sub OnHidden(o As Object, e As EventArgs)
+    Private Sub OnHidden(o As Object, e As EventArgs) Handles Me.VisibleChanged
         If Visible = False Then
-            PP.RW_PP(True)
+            PP.SyncDialog(True)
         End If
     End Sub
 
@@ -75,7 +75,7 @@ Partial Class PostProcessorDialog : Inherits DialogBase
                 If DLG_Save(FileFormat.PP, "", "", "", Nothing) Then
                     ' The dialog values are written back with RW_PP(True) before saving, so
                     ' unsaved edits reach the file.
-                    PP.RW_PP(True)
+                    PP.SyncDialog(True)
                     PP.Save(D_Save.FileName)
                 End If
             Case "OK"
@@ -88,16 +88,16 @@ Partial Class PostProcessorDialog : Inherits DialogBase
     ''' C_Z.Scale. The length list is disabled while PP.Lock_Units is set.
     ''' </summary>
     Private Sub Update_PP()
-        PP.RW_PP(False)
+        PP.SyncDialog(False)
         PP_LST_Presets.Set_S(Einstellungen.Steuerungspreset, False)
         LeftCncList.Set_Tag_I(Einstellungen.Length_CNC)
         FrontCncList.Set_Tag_I(Einstellungen.Feed_CNC)
-        PP_CHK_Z_Invert.Checked = PP.C_Z.Scale < 0
+        PP_CHK_Z_Invert.Checked = PP.CoordZ.Scale < 0
         LeftCncList.Enabled = Not PP.Lock_Units
     End Sub
 
     Private Sub OnForward(e As eInfo)
-        If Gleich(e.Name, "PP_EDT_Ext_PP") AndAlso e.EVNT = UiEvent.M_Dn Then
+        If Strings.Gleich(e.Name, "PP_EDT_Ext_PP") AndAlso e.EVNT = UiEvent.M_Dn Then
             DLG_Open(FileFormat.EXE, "", "", Nothing, False)
             ExtPpTextBox.Text = D_Open.FileName
         End If

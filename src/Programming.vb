@@ -13,14 +13,14 @@ Module Programming
         End If
         If PM <> PathMode.DXF OrElse Check_Objekte() Then
             ' Only non-simulation runs advance Lizenz.Prog_Counter.
-            If Not Sim Then Clear_Circles(Post_Inc(Lizenz.Prog_Counter, 1, Integer.MaxValue))
+            If Not Sim Then Clear_Circles(IntHelpers.Post_Inc(Lizenz.Prog_Counter, 1, Integer.MaxValue))
             Gcode = New c_Gcode(True)
-            Gcode.Sim_List.Add(New c_Simitem(Ü("OP_Progstart", Nothing), 0))
+            Gcode.Sim_List.Add(New c_Simitem(Ü("OP_Progstart"), 0))
             If CNC_Starten Then
                 Length_CNC = Length_Calleza : Feed_CNC = Feed_Calleza
             End If
             If Not Sim AndAlso Not CNC_Starten Then
-                If Steuerungspreset = "" Then dlg_PPP.Anzeigen(mw, True, False)
+                If Steuerungspreset = "" Then CncPresetDialog.Anzeigen(mw, True, False)
                 ' Cancelling the save dialog exits before the busy cursor is set, so nothing needs
                 ' restoring.
                 If Not DLG_Save(FileFormat.CNC, AppPaths.Dir.Projects, Projekt_Namensvorschlag, PP.Endung, Nothing) Then Exit Sub
@@ -52,9 +52,9 @@ Module Programming
                         Textfiles.Write_Textdatei(D_Save.FileName, Gcode.Code, PP.Encoder)
                         ' The external postprocessor gets the quoted output path. A failure to
                         ' launch it is ignored.
-                        If PP.Ext_PP <> "" Then
+                        If PP.ExternalPostProcessor <> "" Then
                             Try
-                                Process.Start(PP.Ext_PP, """" + D_Save.FileName + """")
+                                Process.Start(PP.ExternalPostProcessor, """" + D_Save.FileName + """")
                             Catch ex As Exception
                             End Try
                         End If

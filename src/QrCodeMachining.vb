@@ -25,7 +25,7 @@ Public Class QrCodeMachining
             Dim C_1 As Integer = 0
             Dim C_2 As Integer = 0
 
-            For Y = 0 To BMP.Height - 1
+            For Y As Integer = 0 To BMP.Height - 1
                 For X = 0 To BMP.Width - 1
                     If BMP.Pixels(X)(Y) < 10 OrElse BMP.Pixels(X)(Y) > 245 Then
                         C_1 += 1
@@ -38,13 +38,13 @@ Public Class QrCodeMachining
             ' The image is rejected when mid-tone pixels exceed 10% of near-black and near-white
             ' ones. Example: 1000 extreme and 101 mid is rejected. IsQrCode then stays False.
             If C_2 > C_1 * 0.1 Then Exit Sub
-            For Y = 0 To BMP.Height - 1
+            For Y As Integer = 0 To BMP.Height - 1
                 For X = 0 To BMP.Width - 1
                     If BMP.Pixels(X)(Y) < 10 Then
                         SetLowerIf(X_Min, X)
                         SetLowerIf(Y_Min, Y)
-                        SetHigher(X_Max, X)
-                        SetHigher(Y_Max, Y)
+                        IntHelpers.SetHigher(X_Max, X)
+                        IntHelpers.SetHigher(Y_Max, Y)
                     End If
                 Next
             Next
@@ -89,7 +89,7 @@ Public Class QrCodeMachining
     Private Function Get_Px(IX As Integer, IY As Integer) As Boolean
         Dim X As Integer = X_Min + (IX + 0.5) * Grid
         Dim Y As Integer = Y_Min + (IY + 0.5) * Grid
-        If I_Range(X, 0, BMP.Width - 1) AndAlso I_Range(Y, 0, BMP.Height - 1) Then
+        If IntHelpers.I_Range(X, 0, BMP.Width - 1) AndAlso IntHelpers.I_Range(Y, 0, BMP.Height - 1) Then
             Get_Px = BMP.Pixels(X)(Y) < 50
         Else
             Get_Px = False : Exit Function
@@ -100,7 +100,7 @@ Public Class QrCodeMachining
     Private Sub Clear_Px(IX As Integer, IY As Integer)
         Dim X As Integer = X_Min + (IX + 0.5) * Grid
         Dim Y As Integer = Y_Min + (IY + 0.5) * Grid
-        If I_Range(X, 0, BMP.Width - 1) OrElse O_Range(Y, 0, BMP.Height - 1) Then
+        If IntHelpers.I_Range(X, 0, BMP.Width - 1) OrElse IntHelpers.O_Range(Y, 0, BMP.Height - 1) Then
             BMP.Pixels(X)(Y) = &HFF
         End If
     End Sub

@@ -58,5 +58,14 @@ Public Class RenderedPicture
     End Sub
 
     Public Property PicturePath As String
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property _Pic As String
+        Get
+            Return PicturePath
+        End Get
+        Set(value As String)
+            PicturePath = value
+        End Set
+    End Property
 End Class
 End Namespace

@@ -130,7 +130,7 @@ Module Renderer
                             ' IMG comes from resources through the vector renderer, PNG and JPG
                             ' from the image folder with the type as extension. A missing file is
                             ' skipped, but the position still advances.
-                            If Not Measureonly AndAlso Gleich(Typ, "IMG") Then G.DrawImage(New c_Vektorrenderer(IO_funktionen.Get_Res_Img(Pfad)).Render_BMP(Breite, Höhe, False, Rot, 1000, 1000), X_Pos + X_Shift, Y_Pos + Y_Shift, Breite, Höhe)
+                            If Not Measureonly AndAlso Strings.Gleich(Typ, "IMG") Then G.DrawImage(New c_Vektorrenderer(IO_funktionen.Get_Res_Img(Pfad)).Render_BMP(Breite, Höhe, False, Rot, 1000, 1000), X_Pos + X_Shift, Y_Pos + Y_Shift, Breite, Höhe)
                             If Not Measureonly AndAlso Typ.ContainsAnyOf("PNG", "JPG") AndAlso IO_funktionen.File_Exists(AppPaths.Dir.BMP & Pfad & "." & Typ) Then
                                 Dim B As New Bitmap(AppPaths.Dir.BMP & Pfad & "." & Typ)
                                 ' A missing side follows the aspect ratio: width 200 of a 400×300

@@ -37,7 +37,7 @@ Public Class c_Rotationskörper
             .Unuse_All()
             For i = 0 To .C_Lines - 1
                 If .Lines(i).Used = False AndAlso .Lines(i).Aktiv Then
-                    Automatik.Automatik(DXF, .Lines(i).P, True, i)
+                    Automatik.Automatik(DXF, .Lines(i).StartPoint, True, i)
                     If Vorschau.Count = 0 Then DebugPrint("Nichts gefunden", "", "", "", "", "", "", "", "", "", "", "") : Exit Sub
                     If Not Vorschau.Is_Closed(0.01) Then DebugPrint("Kontur nicht geschlossen", "", "", "", "", "", "", "", "", "", "", "") : Exit Sub
                     Konturen.Add(Vorschau.Copy(False, False))
@@ -173,7 +173,7 @@ Public Class c_Rotationskörper
         For i = 0 To F.Count - 2
             FL(i * 2) = F.Line(i)
             FL(i * 2 + 1) = F.Line(i)
-            Scale_Mirror_Me(FL(i * 2 + 1), -1, 1, Nothing)
+            _Linie.Scale_Mirror_Me(FL(i * 2 + 1), -1, 1, Nothing)
         Next
         Dim OC(O.Count - 1) As Point4D
         For i = 0 To O.Count - 1
@@ -269,7 +269,7 @@ Public Class c_Rotationskörper
     ''' </summary>
     Sub Calc_Räumlinien(K As Contour)
         Räumlinien.Clear()
-        For Y = -ZLimit - Z_Add + DPP_R To 0 Step DPP_R
+        For Y As Double = -ZLimit - Z_Add + DPP_R To 0 Step DPP_R
             Dim LL = K.Schnittpunktliste(Y)
             LL.Sort()
             ' Sorted intersections pair up as entry and exit. A level with an odd count gets no
@@ -299,7 +299,7 @@ Public Class c_Rotationskörper
             JMAX = Double.MinValue
             Dim YMAX As Double = Double.MinValue
             For Each LLL In L
-                SetHigher(YMAX, LLL.EndPoint.Y)
+                Double_Extensions.SetHigher(YMAX, LLL.EndPoint.Y)
             Next
             For i = 0 To L.Count - 1
                 If Ungefähr(YMAX, L(i).StartPoint.Y) Then

@@ -65,8 +65,8 @@ Public Class SensorGauge
             Refresh_Pending = True
         End If
         If Valid Then
-            ' In Nein mode the sensor never stops a job.
-            If CNC.SNS.Ignore(IDX) <> ConfirmMode.Nein Then
+            ' In No mode the sensor never stops a job.
+            If CNC.SNS.Ignore(IDX) <> ConfirmMode.No Then
                 If Not Value.I_Range(OK_Min(), OK_Max()) Then
                     ' Autoignore and a click-set Ignored both keep an out-of-range reading from
                     ' stopping the job.
@@ -101,17 +101,17 @@ Public Class SensorGauge
             Dim k As Double = Width / (Show_Max() - Show_Min())
             If Ignored OrElse Autoignore() Then
                 .FillRectangle(Brushes.White, 0, 0, Width, Height)
-                .FillRectangle(Brushes.Gainsboro, 0, 0, (Value - Show_Min()) * k, Height)
+                .FillRectangle(Brushes.Gainsboro, 0, 0, CSng((Value - Show_Min()) * k), Height)
             Else
                 ' Order matters because each fill paints over the last. The light OK band is drawn
                 ' up to OK_Max, then covered below OK_Min. The value bar then goes red above
                 ' OK_Max, blue or orange up to OK_Max, and gray or red below OK_Min.
                 .FillRectangle(RL, 0, 0, Width, Height)
-                .FillRectangle(BL, 0, 0, (OK_Max() - Show_Min()) * k, Height)
-                .FillRectangle(RL, 0, 0, (OK_Min() - Show_Min()) * k, Height)
-                If Value > OK_Max() Then .FillRectangle(Brush_Callezarot, 0, 0, (Value - Show_Min()) * k, Height)
-                If Value > OK_Min() Then .FillRectangle(PickBrush(Value.I_Range(OK_Min(), OK_Max()), Brush_Callezablau, Brushes.Orange), 0, 0, (Min(Value, OK_Max()) - Show_Min()) * k, Height)
-                If Value > Show_Min() Then .FillRectangle(PickBrush(Value.I_Range(OK_Min(), OK_Max()), Brushes.Gray, Brush_Callezarot), 0, 0, (Min(Value, OK_Min()) - Show_Min()) * k, Height)
+                .FillRectangle(BL, 0, 0, CSng((OK_Max() - Show_Min()) * k), Height)
+                .FillRectangle(RL, 0, 0, CSng((OK_Min() - Show_Min()) * k), Height)
+                If Value > OK_Max() Then .FillRectangle(Brush_Callezarot, 0, 0, CSng((Value - Show_Min()) * k), Height)
+                If Value > OK_Min() Then .FillRectangle(PickBrush(Value.I_Range(OK_Min(), OK_Max()), Brush_Callezablau, Brushes.Orange), 0, 0, CSng((Min(Value, OK_Max()) - Show_Min()) * k), Height)
+                If Value > Show_Min() Then .FillRectangle(PickBrush(Value.I_Range(OK_Min(), OK_Max()), Brushes.Gray, Brush_Callezarot), 0, 0, CSng((Min(Value, OK_Min()) - Show_Min()) * k), Height)
             End If
             If History_Min.I_Range(Show_Min(), Show_Max()) Then
                 ' Triangle base is Height/2 wide and its tip Height/4 deep. The min marker sits on

@@ -7,6 +7,14 @@ Module Sonstige
     Function Is_One_Of(ByVal T As Type, ByVal Items As Type()) As Boolean
         Return Items.Contains(T)
     End Function
+    <Runtime.CompilerServices.Extension()>
+    Function Is_One_Of(ByVal C As Char, ByVal ParamArray Items() As Char) As Boolean
+        Return Items.Contains(C)
+    End Function
+    <Runtime.CompilerServices.Extension()>
+    Function Is_None_Of(ByVal C As Char, ByVal ParamArray Items() As Char) As Boolean
+        Return Not Items.Contains(C)
+    End Function
 
     ''' <summary>
     ''' Stopping first restarts the countdown from zero, even when the interval is unchanged.

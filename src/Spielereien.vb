@@ -12,7 +12,7 @@ Module Spielereien
             ZA(ZC) = Rnd() * 20
         Next
         Debugpunkte.Clear()
-        Dim TW As New Textfile_Writer("D:\temp\Pattern" & Post_Inc(Debugcounter, 1, Integer.MaxValue) & ".xyz", TextEncoding.ASCII)
+        Dim TW As New Textfile_Writer("D:\temp\Pattern" & IntHelpers.Post_Inc(Debugcounter, 1, Integer.MaxValue) & ".xyz", TextEncoding.ASCII)
         ' Inclusive bounds give a 501 x 501 grid, so 251001 lines are written.
         For YC As Double = 0 To 500
             For XC As Double = 0 To 500

@@ -22,13 +22,13 @@ Module Sprachfunktionen
         ' Each code whose text plus "-" appears in the culture name overwrites S, so the last
         ' match in the list wins and no match keeps "en".
         For Each ll In Boolean_Extensions.PickStrings(Base, c_Sprache.Base, c_Sprache.Full)
-            SIT(S, Enthält(SYS, ll & "-"), ll)
+            SIT(S, Strings.Enthält(SYS, ll & "-"), ll)
         Next
         Return S
     End Function
     Public Function LNG_Inch() As Boolean
         ' Any culture ending in "-US" counts as inch, for example "en-US" and also "es-US".
-        Return Enthält(System.Globalization.CultureInfo.CurrentCulture.Name, "-US")
+        Return Strings.Enthält(System.Globalization.CultureInfo.CurrentCulture.Name, "-US")
     End Function
 
 
@@ -48,7 +48,7 @@ Module Sprachfunktionen
 
         ' o is late bound, so it must have an ST member at run time or this throws.
         If E.Button = MouseButtons.Right AndAlso o.ST <> "" AndAlso KEY_P(Keys.F3, True, False) Then
-            dlg_TR.Find_Translation(o.ST)
+            TranslationDialog.Find_Translation(o.ST)
             Return True
         End If
 

@@ -124,8 +124,8 @@ Public Class StlBitmap
 
             ' With rotated stock, tabs get the same rotation and shift as the model before they
             ' are rasterised.
-            If Not Preview AndAlso Not Globale_Variablen.STL.RM.A = 0 Then ' Bei drehendem Rohmaterial werden die Halteküsten vor dem drehen aufs Objekt gesetzt. Punkte der Haltebrücke sind Mittelpunkt und Endpunkt. Drehen!
-                T = Globale_Variablen.STL.RM.R(T, True)
+            If Not Preview AndAlso Not Globale_Variablen.STL.Rotation.Angle = 0 Then ' Bei drehendem Rohmaterial werden die Halteküsten vor dem drehen aufs Objekt gesetzt. Punkte der Haltebrücke sind Mittelpunkt und Endpunkt. Drehen!
+                T = Globale_Variablen.STL.Rotation.Rotate(T, True)
                 T.StartPoint -= Globale_Variablen.STL.R_Shift
                 T.EndPoint -= Globale_Variablen.STL.R_Shift
             End If
@@ -186,7 +186,7 @@ Public Class StlBitmap
         ' returned.
         If Not Double_Extensions.I_Range(P.X, 3, WidthPx - 3) OrElse Not Double_Extensions.I_Range(P.Y, 3, HeightPx - 3) Then Return 0
         For X = -3 To 3
-            For Y = -3 To 3
+            For Y As Integer = -3 To 3
                 mathematik.SetIfHigher(TopHeights(P.X + X)(P.Y + Y), Max)
                 mathematik.SetIfLower(BottomHeights(P.X + X)(P.Y + Y), Min)
             Next
@@ -232,7 +232,7 @@ Public Class StlBitmap
     End Sub
 
     Public Sub Berechne_Z()
-        For Y = Fräser.Radius + 1 To HeightPx - Fräser.Radius - 2
+        For Y As Integer = Fräser.Radius + 1 To HeightPx - Fräser.Radius - 2
             CAM_Status_Messages.CAM_MSG("STL_Offset", Nothing, Y / HeightPx, False)
             Dim Thread As New Calc_Fred(Me, Y)
             Freds.Add(New System.Threading.Thread(AddressOf Thread.Calc), Nothing)
@@ -463,12 +463,12 @@ Public Class StlBitmap
         Dim Liste As New List(Of Contour)
         Dim BMP As New BitRaster(WidthPx, HeightPx, False)
         For X = 0 To WidthPx - 1
-            For Y = 0 To HeightPx - 1
+            For Y As Integer = 0 To HeightPx - 1
                 If FinalHeights(X)(Y) > -32768 Then BMP.SetBit(X, Y)
             Next
         Next
 
-        For Each U In BMP.Trace(False, False)
+        For Each U As Contour In BMP.Trace(False, False)
             For I = 0 To U.Count - 1
                 U.Points(I) = B2P(U.Points(I))
             Next
@@ -490,7 +490,7 @@ Public Class StlBitmap
         Dim L As New List(Of Contour)
         ' Pixel size is the smaller of the tool value divided by 50 and the step height. 6 and 0.2
         ' give 0.12.
-        Dim M As Double = mathematik.Min(Tool_Wrapper.T_D(T) / 50, Globale_Variablen.TLS.GV(ToolProperty.Step_Height, T)) ' Stufenhöhe steht auf kleinem Lagerrad-Durchmesser in der Tabelle
+        Dim M As Double = mathematik.Min(Tool_Wrapper.T_D(T) / 50, Globale_Variablen.TLS.GetValue(ToolProperty.Step_Height, T)) ' Stufenhöhe steht auf kleinem Lagerrad-Durchmesser in der Tabelle
         Zugabe = Zugabe / M
 
         Rand = Tool_Wrapper.T_R(T) / M + 20
@@ -532,20 +532,20 @@ Public Class StlBitmap
         Next
 
         ' Rows beyond the profile are filled with the deepest depth found.
-        For Y = HeightPx - Rand To HeightPx - 1
+        For Y As Integer = HeightPx - Rand To HeightPx - 1
             For X = 0 To WidthPx - 1
                 TopHeights(X)(Y) = -GT * M * 100
             Next
         Next
 
         Fräser = New _Fräser(T, M, 0)
-        For Y = Rand To HeightPx - Rand
+        For Y As Integer = Rand To HeightPx - Rand
             If Fräser.Flach Then Calc_Line_Flach_XY(Y) Else Calc_Line_Rund_XY(Y)
         Next
 
         For X = Rand To WidthPx - Rand
             Dim N As New Contour
-            For Y = BFY To 0 Step -1
+            For Y As Integer = BFY To 0 Step -1
                 N.Add(New _Punkt.Point4D((X - Rand) * M, (Y - BFY) * M, -FinalHeights(X)(Y) / 100, 0))
                 ' Each column is read upward until a finished height of 0. The mirrored copy is
                 ' then joined to form the full section.
@@ -632,9 +632,9 @@ Public Class StlBitmap
         ' BottomHeights exists only in preview. Get_Anbindungshöhe and Triangle read it only then.
         If AG.Preview Then Arrayfunktionen.ReDim_I16_2D(BottomHeights, WidthPx, HeightPx, 32767)
 
-        For I = 0 To Globale_Variablen.STL.STL.Count - 1
-            If I Mod 500 = 0 Then CAM_Status_Messages.CAM_MSG("STL_Triangle", Nothing, I / Globale_Variablen.STL.STL.Count, False)
-            Triangle(Globale_Variablen.STL.STL(I))
+        For I = 0 To Globale_Variablen.STL.Vertices.Count - 1
+            If I Mod 500 = 0 Then CAM_Status_Messages.CAM_MSG("STL_Triangle", Nothing, I / Globale_Variablen.STL.Vertices.Count, False)
+            Triangle(Globale_Variablen.STL.Vertices(I))
         Next
         CAM_Status_Messages.CAM_MSG_CLR("STL_Triangle", RunState.None)
 
@@ -643,7 +643,7 @@ Public Class StlBitmap
             ' and raises an overflow.
             Dim BH As UInt16 = -Globale_Variablen.STL.Blocknullpunkt().Z * 100
             For X = 0 To WidthPx - 1
-                For Y = 0 To HeightPx - 1
+                For Y As Integer = 0 To HeightPx - 1
                     If TopHeights(X)(Y) > -32768 Then TopHeights(X)(Y) += BH
                 Next
             Next
@@ -656,7 +656,7 @@ Public Class StlBitmap
                 If Globale_Variablen.OBJ.Items.Count = 0 Then Add_Rand(Border) Else Create_Mask(Border)
             End If
             For X = 0 To WidthPx - 1
-                For Y = 0 To HeightPx - 1
+                For Y As Integer = 0 To HeightPx - 1
                     ' Masked pixels with no model become floor at the minimum level, so the tool
                     ' clears them.
                     If Mask.GetPixelState(X, Y) <> 0 AndAlso TopHeights(X)(Y) = -32768 Then TopHeights(X)(Y) = I_Min_Level
@@ -664,7 +664,7 @@ Public Class StlBitmap
             Next
             If Preview Then
                 For X = 0 To WidthPx - 1
-                    For Y = 0 To HeightPx - 1
+                    For Y As Integer = 0 To HeightPx - 1
                         If Mask.GetPixelState(X, Y) = 0 Then TopHeights(X)(Y) = -32768
                     Next
                 Next
@@ -697,7 +697,7 @@ Public Class StlBitmap
         ' and follow the computed clearance.
         If _Punkt.Distance2D(P, Q) > Job.Schrittweite_Ist * 4 Then
             Globale_Variablen.Gcode.G00_Sicher(False)
-            Globale_Variablen.STL.G00(Q)
+            Globale_Variablen.STL.RapidXY(Q)
         Else
             ZZZ = mathematik.Max(P.Z, Q.Z)
             ' P2B scales Z by 100, so the sample count grows with the height difference as well as
@@ -715,14 +715,14 @@ Public Class StlBitmap
             Next
             ' An extra 0.5 clearance is added for moves between two and four stepovers.
             If _Punkt.Distance2D(P, Q) > Job.Schrittweite_Ist * 2 Then ZZZ += 0.5
-            Globale_Variablen.STL.G01Z(ZZZ, True)
-            Globale_Variablen.STL.G01(Q, ZZZ)
+            Globale_Variablen.STL.FeedZ(ZZZ, True)
+            Globale_Variablen.STL.FeedXYZAt(Q, ZZZ)
         End If
         If Slow Then
             ' Rapid down to 0.5 plus one Z step above the target, capped at the travel height,
             ' then feed the rest.
-            Globale_Variablen.STL.G01Z(mathematik.Min(Q.Z + 0.5 + Z_Schritt, ZZZ), True)
-            Globale_Variablen.STL.G01Z(Q.Z, False)
+            Globale_Variablen.STL.FeedZ(mathematik.Min(Q.Z + 0.5 + Z_Schritt, ZZZ), True)
+            Globale_Variablen.STL.FeedZ(Q.Z, False)
         End If
     End Sub
 
@@ -782,7 +782,7 @@ Public Class StlBitmap
         Dim L As New List(Of PointLineHelpers.IntPoint)
         ' The outer ring is skipped, so neighbour reads stay inside the raster.
         For X = 1 To WidthPx - 2
-            For Y = 1 To HeightPx - 2
+            For Y As Integer = 1 To HeightPx - 2
                 If Randpixel(X, Y) Then L.Add(New PointLineHelpers.IntPoint(X, Y))
             Next
         Next
@@ -795,7 +795,7 @@ Public Class StlBitmap
 
     Public Sub Apply_Minlevel()
         For X = 0 To WidthPx - 1
-            For Y = 0 To HeightPx - 1
+            For Y As Integer = 0 To HeightPx - 1
                 If TopHeights(X)(Y) > -32768 AndAlso TopHeights(X)(Y) < I_Min_Level Then TopHeights(X)(Y) = I_Min_Level
             Next
         Next

@@ -210,7 +210,7 @@ Public Class StlModel
         If AG.Exec Then
             ' Diagonal45, Diagonal90 and Diagonal135 map to -45, 90 and -135 degrees; every other
             ' strategy maps to 0.
-            Me.Rotation = New Rotation2D(Translate(AG.Strategie, {ToolOrientation.Diagonal45, ToolOrientation.Diagonal90, ToolOrientation.Diagonal135}, {-45, 90, -135}, 0))
+            Me.Rotation = New Rotation2D(AG.Strategie.Translate({ToolOrientation.Diagonal45, ToolOrientation.Diagonal90, ToolOrientation.Diagonal135}, {-45, 90, -135}, 0))
             R_Shift = Nothing
             ' For a diagonal strategy the mesh is rotated so paths can be built axis-aligned. OBJ
             ' items get the same rotation, then the new normalisation shift, to stay aligned with
@@ -222,7 +222,7 @@ Public Class StlModel
                 OBJ.Shift_Selected(-R_Shift.X, -R_Shift.Y)
             End If
             Rohkonturen.Clear()
-            Gcode.Object_Start(AG.Tool, Schlichten, False, Ü("OP_3D" & PickString(Schlichten, "_F", "_R"), Nothing), 2, "", False)
+            Gcode.Object_Start(AG.Tool, Schlichten, False, Ü("OP_3D" & PickString(Schlichten, "_F", "_R")), 2, "", False)
 
             Dim BMP As New StlBitmap(AG, Minlevel, Border, True, False)
             BMP.Calc()
@@ -364,7 +364,7 @@ Again:
         Dim K_Curr As Integer = 0
         Dim K_Akt As Contour
 Again:
-        CAM_MSG("STL_Prog", Nothing, Post_Inc(K_Curr, 1, Integer.MaxValue) / K_Count, False)
+        CAM_MSG("STL_Prog", Nothing, IntHelpers.Post_Inc(K_Curr, 1, Integer.MaxValue) / K_Count, False)
         K_Akt = Find_Nearest_Kontur_XY(Rohkonturen, Strict)
         If K_Akt Is Nothing Then Exit Sub
         Prog_Kontur(K_Akt.Simplify_XY(BMP.Job.Präzision), BMP, False, BMP.Job.Schrittweite_Ist)
@@ -521,7 +521,7 @@ Again:
 #End Region
 #Region "Import / Export"
     Public Sub Import(D As String)
-        If PP.Is_2D Then MessageDialog.MSG("MSG_No_3D_Controller", {Einstellungen.Steuerungspreset}, True) : Exit Sub
+        If PP.Is2D Then MessageDialog.MSG("MSG_No_3D_Controller", {Einstellungen.Steuerungspreset}, True) : Exit Sub
         DXF = New DxfDocument(Nothing)
         Nullpunkt = Nothing
         OBJ.Reset()
@@ -680,8 +680,8 @@ Again:
         PreviewImage.RotateFlip(RotateFlipType.RotateNoneFlipY)
         If Reset_Screen Then
             modul_paint.Screen.Z = 1 / STZ / Super
-            modul_paint.Screen.S.X = (PreviewImage.Width / 2 / Super) - Preview.P2B(Nothing).X
-            modul_paint.Screen.S.Y = -((PreviewImage.Height / 2 / Super) - Preview.P2B(Nothing).Y)
+            modul_paint.Screen.S.X = (PreviewImage.Width / 2 / Super) - Preview.P2B(CType(Nothing, _Punkt.Point4D)).X
+            modul_paint.Screen.S.Y = -((PreviewImage.Height / 2 / Super) - Preview.P2B(CType(Nothing, _Punkt.Point4D)).Y)
         End If
         Neuzeichnen(PreviewOptimization.Normal, "")
     End Sub

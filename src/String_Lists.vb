@@ -13,6 +13,7 @@ Module String_Lists
    ''' <summary>
    ''' Returns False when B is False or S is already present.
    ''' </summary>
+   <Runtime.CompilerServices.Extension()>
    Public Function AddIfUnique(ByRef L As List(Of String), S As String, Optional B As Boolean = True) As Boolean
       If B AndAlso Not L.Contains(S) Then L.Add(S) : Return True
    End Function
@@ -38,13 +39,14 @@ Module String_Lists
       If L.Count <> 0 Then
          Dim MX As Integer = 0
          For Each T As String In L
-            SetHigher(MX, T.Length)
+            IntHelpers.SetHigher(MX, T.Length)
          Next
          For I As Integer = 0 To L.Count - 1
             L(I) = L(I).PadLeft(MX, C)
          Next
       End If
    End Sub
+   <Runtime.CompilerServices.Extension()>
    Public Function To_Str(L As List(Of String), Optional Front As String = "", Optional Back As String = "") As String
       Dim MY_TXT = New StringBuilder
       For Each T As String In L

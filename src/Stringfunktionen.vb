@@ -13,6 +13,7 @@ Module Stringfunktionen
                                       "0.000000000",
                                       "0.0000000000"}
 
+    <Runtime.CompilerServices.Extension()>
     Public Function ParseValue(S As String, Optional U As Unit2 = Unit2.None, Optional DEF As Double = 0) As Double
 
         If S = "D_MAX" Then Return Double.MaxValue
@@ -40,6 +41,7 @@ Module Stringfunktionen
 
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function FormatValue(V As Double, Optional U As Unit2 = Unit2.None, Optional Auto As String = "", Optional Append_Unit As Boolean = True, Optional Stellen As Integer = -1, Optional Fractions As Boolean = False, Optional Plusminus As Boolean = False, Optional Custom_Format As String = "") As String
 
         Try
@@ -49,12 +51,12 @@ Module Stringfunktionen
 
             U = EH.Translate_Unit(U)
 
-            With EH.L(U)
+            With EH.Entries(U)
 
                 If Stellen <> -1 Then
                     FormatValue = Format(EH.To_Unit(V, U), Format_Strs(Stellen))
                 Else
-                    FormatValue = Format(EH.To_Unit(V, U), EH.L(U).Format)
+                    FormatValue = Format(EH.To_Unit(V, U), EH.Entries(U).Format)
                 End If
 
                 If Fractions AndAlso Enum_Extensions.Contains(U, Unit2.Inch, Unit2.ft) Then FormatValue = Alt(Known_Fractions.Check(V, U), FormatValue)

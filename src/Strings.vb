@@ -8,13 +8,15 @@ Module Strings
 
 #Region "Vergleiche:"
 
+    <Runtime.CompilerServices.Extension()>
     Function Enthält(S As String, T As String) As Boolean
         Return S.IndexOf(T, StringComparison.OrdinalIgnoreCase) > -1
     End Function
     ''' <summary>
     ''' An empty entry in T always matches.
     ''' </summary>
-    Function Enthält(S As String, T() As String) As Boolean
+    <Runtime.CompilerServices.Extension()>
+    Function Enthält(S As String, ParamArray T() As String) As Boolean
         For Each t1 In T
             If S.IndexOf(t1, StringComparison.OrdinalIgnoreCase) > -1 Then Return True
         Next
@@ -49,6 +51,7 @@ Module Strings
     ''' <summary>
     ''' String.Equals treats Nothing and "" as different.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Function Gleich(S As String, T As String) As Boolean
         Return String.Equals(S, T, StringComparison.OrdinalIgnoreCase)
     End Function
@@ -60,14 +63,15 @@ Module Strings
     ''' <summary>
     ''' Compares whole strings ignoring case; there is no substring search.
     ''' </summary>
-    Function ContainsAnyOf(S As String, T() As String) As Boolean
+    <Runtime.CompilerServices.Extension()>
+    Function ContainsAnyOf(S As String, ParamArray T() As String) As Boolean
         Return T.Any(Function(x) Gleich(x, S))
     End Function
     Function ContainsEnumName(S As String, E As [Enum]) As Boolean
         Return [Enum].GetNames(E.GetType).Any(Function(x) Gleich(x, S))
     End Function
 
-    Function ContainsNoneOf(S As String, T() As String) As Boolean
+    Function ContainsNoneOf(S As String, ParamArray T() As String) As Boolean
         Return Not ContainsAnyOf(S, T)
     End Function
 
@@ -75,9 +79,11 @@ Module Strings
 
 #Region "Starts / Ends"
 
+    <Runtime.CompilerServices.Extension()>
     Function Begins_With(S As String, T As String) As Boolean
         Return S.StartsWith(T, StringComparison.OrdinalIgnoreCase)
     End Function
+    <Runtime.CompilerServices.Extension()>
     Function Begins_With(S As String, T() As String) As Boolean
         For Each t1 In T
             If S.StartsWith(t1, StringComparison.OrdinalIgnoreCase) Then Return True
@@ -86,6 +92,7 @@ Module Strings
     End Function
 
     ''' <summary>Startet mit irgendeinem String aus T() und schneidet ihn weg. Gibt den gefundenen String aus T() als Referenz zurück. Voreinstellung: Entfernt den String, wenn aber ein zu löschender Wert anzugeben ist, muss dieser positiv sein</summary>
+    <Runtime.CompilerServices.Extension()>
     Function Begins_With_S(ByRef S As String, T() As String, Optional Remove As Integer = -1) As String
         For Each t1 In T
             If S.StartsWith(t1, StringComparison.OrdinalIgnoreCase) Then
@@ -95,7 +102,7 @@ Module Strings
         Next
         Return ""
     End Function
-    Function Ends_With(S As String, T() As String) As Boolean
+    Function Ends_With(S As String, ParamArray T() As String) As Boolean
         For Each t1 In T
             If S.EndsWith(t1, StringComparison.OrdinalIgnoreCase) Then Return True
         Next
@@ -117,6 +124,7 @@ Module Strings
     Sub SIL(ByRef S As String, V As Double, ByRef M As Double, T As String)
         If V < M Then S = T : M = V
     End Sub
+    <Runtime.CompilerServices.Extension()>
     Sub SITL(ByRef S As String, B As Boolean, V As Double, ByRef M As Double, T As String)
         If B Then If V < M Then S = T : M = V
     End Sub
@@ -146,13 +154,13 @@ Module Strings
             ' Doch nur bei Klammern, sonst immer auftrennen
             Select Case c
                 Case "["c ' Klammer Auf ist immer wort-interessant!
-                    AddIfTrue(L, st <> "", st)
+                    String_Lists.AddIfTrue(L, st <> "", st)
                     st = c
                 Case "]"c ' Frühenstes Ende bei Klammer Zu!
                     L.Add(st & c)
                     st = ""
                 Case " "c : If st = "" Then Continue For
-                    AddIfTrue(L, st <> "", st)
+                    String_Lists.AddIfTrue(L, st <> "", st)
                     st = ""
                 Case Else
                     st &= c
@@ -173,7 +181,8 @@ Module Strings
         Return S.Replace(T, "")
     End Function
 
-    Function Remove(S As String, T() As String) As String
+    <Runtime.CompilerServices.Extension()>
+    Function Remove(S As String, ParamArray T() As String) As String
         For Each Ti In T
             ' Null and empty entries are skipped; String.Replace throws on an empty search string.
             If Ti <> "" Then S = S.Replace(Ti, "")
@@ -181,6 +190,7 @@ Module Strings
         Return S
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Function Remove_Double_Spaces(S As String) As String
         While S.Contains("  ")
             S = S.Replace("  ", " ")
@@ -239,9 +249,10 @@ Module Strings
 
 #Region "Zur Weiterverarbeitung umwandeln in Zahlen, Boolsch etc..."
 
+    <Runtime.CompilerServices.Extension()>
     Function SplitPart(V As String, I As Integer, Optional Lim As Char = ";"c, Optional DEF As String = "") As String
         Dim L = Split_Str(V, Lim)
-        If I_Range(I, L) Then Return L(I) Else Return DEF
+        If IntHelpers.I_Range(I, L) Then Return L(I) Else Return DEF
     End Function
     ''' <summary>
     ''' Carriage returns are removed first, so CRLF and LF text both split into rows on LF. A picks
@@ -251,6 +262,7 @@ Module Strings
     Function TablePart(V As String, A As Integer, B As Integer, Optional Lim As Char = ControlChars.Tab) As String
         Return SplitPart(SplitPart(Remove(V, vbCr), A, ControlChars.Lf, ""), B, Lim, "")
     End Function
+    <Runtime.CompilerServices.Extension()>
     Function SplitPartAsDouble(V As String, I As Integer, Optional Lim As Char = ";"c, Optional Def As Double = 0.0) As Double
         Return ParseValue(SplitPart(V, I, Lim), 0, Def)
     End Function
@@ -336,6 +348,7 @@ Module Strings
 
 #End Region
 
+    <Runtime.CompilerServices.Extension()>
     Function Alt(S As String, T As String) As String
         If S = "" Then Return T Else Return S
     End Function
@@ -374,6 +387,7 @@ Module Strings
     ''' When C is absent, S is returned unchanged, or "" with Return_Empty. Nothing stays Nothing
     ''' unless Return_Empty is set.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Function Ab_First(S As String, C As Char, Optional Return_Empty As Boolean = False) As String
         If S Is Nothing OrElse S.Contains(C) = False Then If Return_Empty Then Return "" Else Return S
         Return S.Substring(S.IndexOf(C) + 1)
@@ -435,6 +449,7 @@ Module Strings
         Return C
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Function Bis_First(S As String, C As Char, Optional Return_Empty As Boolean = False) As String
         If S Is Nothing OrElse S.Contains(C) = False Then If Return_Empty Then Return "" Else Return S
         Return S.Substring(0, S.IndexOf(C))
@@ -542,6 +557,7 @@ Module Strings
     ''' <summary>
     ''' Any non-empty text without "n" or "N" is True: "ja" → True, "nein" → False.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Function To_B(ByRef S As String, Optional D As Boolean = False) As Boolean
         If S Is Nothing OrElse S = "" Then Return D
         Return Not S.ToLowerInvariant.Contains("n")
@@ -555,6 +571,7 @@ Module Strings
     ''' Name lookup ignores case. An unknown name makes Enum.Parse throw on Nothing, which lands in
     ''' the Catch and returns DEF.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Function To_E(S As String, DEF As [Enum]) As [Enum]
         If S = "" Then Return DEF
         Try
@@ -653,6 +670,17 @@ Module Strings
     End Function
 
 
+    ''' <summary>
+    ''' Characters that belong to a value for Matheval: digits, separators, operators, brackets and
+    ''' the space, so "E30 C 5" splits into E=30 and C=5.
+    ''' </summary>
+    Function Is_Math(C As Char) As Boolean
+        Select Case C
+            Case "0"c To "9"c, "."c, ","c, "+"c, "-"c, "*"c, "/"c, "("c, ")"c, " "c : Return True
+        End Select
+        Return False
+    End Function
+
     Function Split_CMD(S As String) As List(Of CommandValue)
         Dim L = New List(Of CommandValue)
         Dim AB = True
@@ -697,7 +725,7 @@ Module Strings
     Function List_Klammern(S As String, Optional A As Char = "{"c, Optional B As Char = "}"c) As List(Of String)
         Dim L = New List(Of String)
         For Each s1 In S.Split(A)
-            AddIfTrue(L, s1.Contains(B), Bis_First(s1, B))
+            String_Lists.AddIfTrue(L, s1.Contains(B), Bis_First(s1, B))
         Next
         Return L
     End Function
@@ -716,7 +744,7 @@ Module Strings
         Dim X = 1
         Do While True
             For Each f In L
-                If f = NEU Then NEU = S & A & Pre_Inc(X, 1) & B : Continue Do
+                If f = NEU Then NEU = S & A & IntHelpers.Pre_Inc(X, 1) & B : Continue Do
             Next
             Exit Do
         Loop
@@ -777,7 +805,7 @@ Module Strings
         Dim I = 0
         For Each C In S.ToUpperInvariant
             Dim K = Asc(C)
-            SetIf(I, K >= 65 AndAlso K <= 90, I * 26 + K - 64)
+            IntHelpers.SetIf(I, K >= 65 AndAlso K <= 90, I * 26 + K - 64)
         Next
         Return I
     End Function

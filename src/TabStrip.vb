@@ -63,7 +63,7 @@ Public Class TabStrip
         For I As Integer = 0 To Min(Max_Tabs - 1, Items.Count - 1)
             ' Only the drawn text goes through Ü. SEL_TAB and the Changed event carry the entry as
             ' stored in Items.
-            Dim Text As String = Ü(Items(I), Nothing)
+            Dim Text As String = Ü(Items(I))
             ' Right-aligns the label so its right edge lands on X.
             Dim Xt As Integer = X - Str_W(Text, Me.Font)
             Dim Brush = Brushes.Black
@@ -89,7 +89,7 @@ Public Class TabStrip
                 G.DrawPath(Pen_Fixed_Border, K_2_Box(K, Nothing, 0))
             End If
             ' Rows are H_Def apart starting at Top_Margin, and _MD relies on the same spacing.
-            G.DrawString(Text, Me.Font, Brush, Xt, Post_Inc(Y, H_Def, Integer.MaxValue))
+            G.DrawString(Text, Me.Font, Brush, Xt, IntHelpers.Post_Inc(Y, H_Def, Integer.MaxValue))
         Next
     End Sub
 
@@ -105,8 +105,8 @@ Public Class TabStrip
         For Each CE In C
             ' Places the controls left to right after the tab column, with a Rand gap between
             ' them. X ends past the last control.
-            U(CE, Post_Inc(X, CE.Width + Rand(), Integer.MaxValue), Rand(), -1, -1, TriState.UseDefault, TriState.UseDefault, Nothing, Nothing, "NONE")
-            SetHigher(H, CE.Height)
+            U(CE, IntHelpers.Post_Inc(X, CE.Width + Rand(), Integer.MaxValue), Rand(), -1, -1, TriState.UseDefault, TriState.UseDefault, Nothing, Nothing, "NONE")
+            IntHelpers.SetHigher(H, CE.Height)
         Next
         U(Me, -1, -1, X + Rand(), Max(H + 2 * Rand, Top_Margin() + Items.Count * H_Def), TriState.True, TriState.UseDefault, Nothing, Nothing, "NONE")
     End Sub
@@ -140,10 +140,10 @@ Public Class TabStrip
     End Function
 
     Public Sub Adjust_Width(W As Integer)
-        If IDC(My_SZ.Width, W) Then Resize_Me()
+        If AssignIfDifferent(My_SZ.Width, W) Then Resize_Me()
     End Sub
     Public Sub Adjust_Height(H As Integer)
-        If IDC(My_SZ.Height, H) Then Resize_Me()
+        If AssignIfDifferent(My_SZ.Height, H) Then Resize_Me()
     End Sub
     Public Sub Resize_Me()
         Update_Font(Me, 1, False)

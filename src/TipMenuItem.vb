@@ -43,6 +43,25 @@ Public Class TipMenuItem : Inherits ToolStripMenuItem
             _ST = value
         End Set
     End Property
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public Property CT As String
+        Get
+            Return CaptionText
+        End Get
+        Set(value As String)
+            CaptionText = value
+        End Set
+    End Property
+
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public Property ST As String
+        Get
+            Return TipText
+        End Get
+        Set(value As String)
+            TipText = value
+        End Set
+    End Property
 
     ''' <summary>
     ''' F1 always shows the F1 tip and is consumed, so the base menu never handles it. A Shift
@@ -50,7 +69,7 @@ Public Class TipMenuItem : Inherits ToolStripMenuItem
     ''' message clears the timer.
     ''' </summary>
     Protected Overrides Function ProcessCmdKey(ByRef M As Message, K As Keys) As Boolean
-        If Enthält(K.ToString, "shift") Then
+        If Strings.Enthält(K.ToString, "shift") Then
             If M.LParam = 2752513 Then
                 If (Sekunden(Last_Shift_Press) < 0.5) Then
                     Tip_Wrapper.ShowF1Tip()
@@ -71,7 +90,7 @@ Public Class TipMenuItem : Inherits ToolStripMenuItem
 
     Private Sub _MU(o As Object, e As MouseEventArgs) Handles Me.MouseUp
         ' Nothing is raised during Startup or when Translatorservice takes the click.
-        If Not Translatorservice(Me, e) _
+        If Not Sprachfunktionen.Translatorservice(Me, e) _
         AndAlso Not Startup Then
             RaiseEvent Changed(New eInfo(Me, 0, 0, ""))
             Send_Change(New eInfo(Me, 0, 0, ""))
@@ -83,7 +102,7 @@ Public Class TipMenuItem : Inherits ToolStripMenuItem
             Font = Get_Font(1, False)
             ' The shown text comes from TipText. Any failure in here leaves the previous font and
             ' text in place.
-            Text = Ü(TipText, Nothing).Trim
+            Text = Ü(TipText).Trim
         Catch ex As Exception
         End Try
     End Sub

@@ -66,6 +66,25 @@ Public Class TipRichTextBox : Inherits RichTextBox
             _ST = value
         End Set
     End Property
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public Property CT As String
+        Get
+            Return CaptionText
+        End Get
+        Set(value As String)
+            CaptionText = value
+        End Set
+    End Property
+
+    <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+    Public Property ST As String
+        Get
+            Return TipText
+        End Get
+        Set(value As String)
+            TipText = value
+        End Set
+    End Property
 
     Public Event Changed As ChangedEventHandler
 

@@ -5,12 +5,12 @@ Public Module Tip_Wrapper
     Private Tip_L_P As String = "", Tip_L_Pic As Bitmap = Nothing
     Public F1TipId As String = "", F1TipParams As String = ""
     Public Sub Show(ID As String, Optional P As String = "")
-        If Enthält(ID, """") Then Exit Sub
+        If Strings.Enthält(ID, """") Then Exit Sub
         If Tips_Hide Then
             F1TipParams = P
-            If Was_Diff(F1TipId, ID) Then Call STP("", "", Nothing, False)
+            If Strings.Was_Diff(F1TipId, ID) Then Call STP("", "", Nothing, False)
         End If
-        If Not Tips_Hide OrElse Enthält(ID, "Forced") OrElse KEY_P(Keys.F1, True, False) Then
+        If Not Tips_Hide OrElse Strings.Enthält(ID, "Forced") OrElse KEY_P(Keys.F1, True, False) Then
             ' The same ID with the same parameters does nothing, so the timer is not restarted.
             If LastTipId <> ID OrElse Tip_L_P <> P Then Call STP(ID, P, Nothing, False)
         End If

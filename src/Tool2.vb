@@ -33,8 +33,8 @@ Public Class Tool2
         ' meaning inherited.
         For P As ToolProperty = ToolProperty.None To CType(55, ToolProperty)
             If Not TP(CInt(P)).Is_Base Then
-                If X.Items(P).D = Double.MinValue Then
-                    X.Items(P).D = _B.Items(P).D
+                If X.Items(P).Number = Double.MinValue Then
+                    X.Items(P).Number = _B.Items(P).Number
                 End If
             End If
         Next P
@@ -59,8 +59,8 @@ Public Class Tool2
         End If
     End Function
     Public Function Selected_PS() As ParameterSet
-        If TLS.PS <> "" AndAlso Items.Any(Function(ByVal x As ParameterSet) Strings.Gleich(x.Name, TLS.PS)) Then
-            Return Get_PS(TLS.PS)
+        If TLS.ActiveParamSet <> "" AndAlso Items.Any(Function(ByVal x As ParameterSet) Strings.Gleich(x.Name, TLS.ActiveParamSet)) Then
+            Return Get_PS(TLS.ActiveParamSet)
         Else
             Return Base_PS()
         End If
@@ -91,20 +91,20 @@ Public Class Tool2
     End Function
 #End Region
     Public Function Name() As String
-        Return Base_PS.Items(ToolProperty.Name).S
+        Return Base_PS.Items(ToolProperty.Name).Text
     End Function
     Public Function GetNumber() As Integer
-        Return CInt(Base_PS.Items(ToolProperty.Number).D)
+        Return CInt(Base_PS.Items(ToolProperty.Number).Number)
     End Function
     Public Function Locked() As Boolean
-        Return Base_PS.Items(ToolProperty.Locked).D = 1
+        Return Base_PS.Items(ToolProperty.Locked).Number = 1
     End Function
     Public Function GetKind() As ToolType
-        Return CType(Strings.To_E(Base_PS.Items(ToolProperty.Type).S, ToolType.Normal), ToolType)
+        Return CType(Strings.To_E(Base_PS.Items(ToolProperty.Type).Text, ToolType.Normal), ToolType)
     End Function
     Public Function Suitability(Optional ByVal PS As String = "") As Integer
         ' The value is clamped to the range 0 to Max for this property.
-        Return CInt(mathematik.Clamp(Get_PS(PS).Items(ToolProperty.Suitability).D, 0, TP(CInt(ToolProperty.Suitability)).Max))
+        Return CInt(mathematik.Clamp(Get_PS(PS).Items(ToolProperty.Suitability).Number, 0, TP(CInt(ToolProperty.Suitability)).Max))
     End Function
 #Region " Konstruktoren "
     Public Sub New()
@@ -112,9 +112,9 @@ Public Class Tool2
     End Sub
     Public Sub New(ByVal Name As String, Optional ByVal Nr As Integer = 1)
         Dim N As New ParameterSet(Nothing, "DEF_PS")
-        Strings.Set_IE(N.Items(ToolProperty.Type).S, ToolType.Normal.ToString)
-        N.Items(ToolProperty.Name).S = Name
-        N.Items(ToolProperty.Number).D = Nr
+        Strings.Set_IE(N.Items(ToolProperty.Type).Text, ToolType.Normal.ToString)
+        N.Items(ToolProperty.Name).Text = Name
+        N.Items(ToolProperty.Number).Number = Nr
         Items.Add(N)
     End Sub
     Public Function Copy(ByVal Name As String, ByVal Nr As Integer, ByVal All_PS As Boolean) As Tool2
@@ -127,8 +127,8 @@ Public Class Tool2
                 Copy.Items.Add(New ParameterSet(Copy.Items.First, Items(i).Name))
             Next
         End If
-        Copy.Items(0).Items(ToolProperty.Name).S = Name
-        Copy.Items(0).Items(ToolProperty.Number).D = Nr
+        Copy.Items(0).Items(ToolProperty.Name).Text = Name
+        Copy.Items(0).Items(ToolProperty.Number).Number = Nr
         ' Re-points every later set at the new base so none still refers to this tool's base.
         For i As Integer = 1 To Copy.Items.Count - 1
             Copy.Items(i).Base = Copy.Items(0)
@@ -181,33 +181,33 @@ Public Class Tool2
             ' fields.
             If Strings.Gleich(S, ToolType.Bohrer.ToString) Then
                 For Each P As ParameterSet In Items
-                    If P.Items(ToolProperty.Dpp_D).D = Double.MinValue Then P.Items(ToolProperty.Dpp_D).D = P.Items(ToolProperty.Dpp).D
-                    P.Items(ToolProperty.Dpp).D = P.Items(ToolProperty.Dpp_D).D
-                    P.Items(ToolProperty.Dpp_F).D = P.Items(ToolProperty.Dpp_D).D
-                    If P.Items(ToolProperty.Fz_D).D = Double.MinValue Then P.Items(ToolProperty.Fz_D).D = P.Items(ToolProperty.Fz).D
-                    P.Items(ToolProperty.Fz).D = P.Items(ToolProperty.Fz_D).D
-                    P.Items(ToolProperty.Fz_F).D = P.Items(ToolProperty.Fz_D).D
-                    P.Items(ToolProperty.F).D = P.Items(ToolProperty.Fz_D).D
-                    P.Items(ToolProperty.F_F).D = P.Items(ToolProperty.Fz_D).D
-                    If P.Items(ToolProperty.Rpm_D).D = Double.MinValue Then P.Items(ToolProperty.Rpm_D).D = P.Items(ToolProperty.Rpm).D
-                    P.Items(ToolProperty.Rpm).D = P.Items(ToolProperty.Rpm_D).D
-                    P.Items(ToolProperty.Rpm_F).D = P.Items(ToolProperty.Rpm_D).D
+                    If P.Items(ToolProperty.Dpp_D).Number = Double.MinValue Then P.Items(ToolProperty.Dpp_D).Number = P.Items(ToolProperty.Dpp).Number
+                    P.Items(ToolProperty.Dpp).Number = P.Items(ToolProperty.Dpp_D).Number
+                    P.Items(ToolProperty.Dpp_F).Number = P.Items(ToolProperty.Dpp_D).Number
+                    If P.Items(ToolProperty.Fz_D).Number = Double.MinValue Then P.Items(ToolProperty.Fz_D).Number = P.Items(ToolProperty.Fz).Number
+                    P.Items(ToolProperty.Fz).Number = P.Items(ToolProperty.Fz_D).Number
+                    P.Items(ToolProperty.Fz_F).Number = P.Items(ToolProperty.Fz_D).Number
+                    P.Items(ToolProperty.F).Number = P.Items(ToolProperty.Fz_D).Number
+                    P.Items(ToolProperty.F_F).Number = P.Items(ToolProperty.Fz_D).Number
+                    If P.Items(ToolProperty.Rpm_D).Number = Double.MinValue Then P.Items(ToolProperty.Rpm_D).Number = P.Items(ToolProperty.Rpm).Number
+                    P.Items(ToolProperty.Rpm).Number = P.Items(ToolProperty.Rpm_D).Number
+                    P.Items(ToolProperty.Rpm_F).Number = P.Items(ToolProperty.Rpm_D).Number
                 Next
             Else
                 For Each P As ParameterSet In Items
                     ' The stepover is the rounded reciprocal of T_D("") times 100, clamped to
                     ' 1..20. For example, 10 gives 10 and 2 gives 20. ContainsAnyOf matches
                     ' substrings of S.
-                    If Strings.ContainsAnyOf(S, {ToolType.Gravur.ToString, ToolType.Fase.ToString}) Then P.Items(ToolProperty.Stepover).D = mathematik.Clamp(Math.Round(1 / T_D("") * 100), 1, 20)
+                    If Strings.ContainsAnyOf(S, {ToolType.Gravur.ToString, ToolType.Fase.ToString}) Then P.Items(ToolProperty.Stepover).Number = mathematik.Clamp(Math.Round(1 / T_D("") * 100), 1, 20)
                     ' Any _F or _D value that still equals the main value is reset to
                     ' Double.MinValue, which marks it as unset again.
-                    If P.Items(ToolProperty.Dpp).D = P.Items(ToolProperty.Dpp_F).D Then P.Items(ToolProperty.Dpp_F).D = Double.MinValue
-                    If P.Items(ToolProperty.Dpp).D = P.Items(ToolProperty.Dpp_D).D Then P.Items(ToolProperty.Dpp_D).D = Double.MinValue
-                    If P.Items(ToolProperty.F).D = P.Items(ToolProperty.F_F).D Then P.Items(ToolProperty.F_F).D = Double.MinValue
-                    If P.Items(ToolProperty.Fz).D = P.Items(ToolProperty.Fz_F).D Then P.Items(ToolProperty.Fz_F).D = Double.MinValue
-                    If P.Items(ToolProperty.Fz).D = P.Items(ToolProperty.Fz_D).D Then P.Items(ToolProperty.Fz_D).D = Double.MinValue
-                    If P.Items(ToolProperty.Rpm).D = P.Items(ToolProperty.Rpm_F).D Then P.Items(ToolProperty.Rpm_F).D = Double.MinValue
-                    If P.Items(ToolProperty.Rpm).D = P.Items(ToolProperty.Rpm_D).D Then P.Items(ToolProperty.Rpm_D).D = Double.MinValue
+                    If P.Items(ToolProperty.Dpp).Number = P.Items(ToolProperty.Dpp_F).Number Then P.Items(ToolProperty.Dpp_F).Number = Double.MinValue
+                    If P.Items(ToolProperty.Dpp).Number = P.Items(ToolProperty.Dpp_D).Number Then P.Items(ToolProperty.Dpp_D).Number = Double.MinValue
+                    If P.Items(ToolProperty.F).Number = P.Items(ToolProperty.F_F).Number Then P.Items(ToolProperty.F_F).Number = Double.MinValue
+                    If P.Items(ToolProperty.Fz).Number = P.Items(ToolProperty.Fz_F).Number Then P.Items(ToolProperty.Fz_F).Number = Double.MinValue
+                    If P.Items(ToolProperty.Fz).Number = P.Items(ToolProperty.Fz_D).Number Then P.Items(ToolProperty.Fz_D).Number = Double.MinValue
+                    If P.Items(ToolProperty.Rpm).Number = P.Items(ToolProperty.Rpm_F).Number Then P.Items(ToolProperty.Rpm_F).Number = Double.MinValue
+                    If P.Items(ToolProperty.Rpm).Number = P.Items(ToolProperty.Rpm_D).Number Then P.Items(ToolProperty.Rpm_D).Number = Double.MinValue
                 Next
             End If
         End If

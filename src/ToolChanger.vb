@@ -129,7 +129,7 @@ Public Class ToolChanger
         Return Toolchanges.Any(Function(x) x.Tool = T)
     End Function
     Public Function T_Valid(T As Integer) As Boolean
-        Return I_Range(T, 1, CNT(Tools))
+        Return IntHelpers.I_Range(T, 1, CNT(Tools))
     End Function
     Public Function Measurement_Required(T As Integer) As Boolean
         ' A probe in slot 1 never needs measuring.
@@ -139,7 +139,7 @@ Public Class ToolChanger
     End Function
     Public Function S_Valid(S As Integer) As Boolean
         ' The upper bound is the smaller of the configured count and the array size.
-        Return I_Range(S, 0, Min(Socket_Count - 1, CNT(Sockets)))
+        Return IntHelpers.I_Range(S, 0, Min(Socket_Count - 1, CNT(Sockets)))
     End Function
 
     Public Function Tool_Name(T As Integer) As String
@@ -323,7 +323,7 @@ Public Class ToolChanger
     End Sub
     Public Function Pressure_Sensor_Available() As Boolean
         ' The analog input is 1-based, and 0 disables the pressure check.
-        Return I_Range(Air_Pressure_In, 1, CNC.FW.ADC_CNT)
+        Return IntHelpers.I_Range(Air_Pressure_In, 1, CNC.FW.ADC_CNT)
     End Function
 
     Public Sub Unload_Tool(L As Boolean, Immediate_Reload As Boolean)
@@ -459,7 +459,7 @@ Public Class ToolChanger
 
         ' When reading, the release output gets a spindle lock value if none greater than 0 is
         ' set.
-        If S.Reading AndAlso I_Range(Out_Release - 1, CNC.OP.Spindle_Lock) AndAlso CNC.OP.Spindle_Lock(Out_Release - 1) <= 0 Then CNC.OP.Spindle_Lock(Out_Release - 1) = 2
+        If S.Reading AndAlso IntHelpers.I_Range(Out_Release - 1, CNC.OP.Spindle_Lock) AndAlso CNC.OP.Spindle_Lock(Out_Release - 1) <= 0 Then CNC.OP.Spindle_Lock(Out_Release - 1) = 2
         S.ReadWriteDouble(Clamp_Delay, "ATC tool release delay")
         S.ReadWriteDouble(Blow_Time, "ATC blow time")
         S.ReadWriteDouble(Cover_OP, "ATC cover output")
@@ -481,7 +481,7 @@ Public Class ToolChanger
     End Sub
 
     Public Sub Tool_List_Import()
-        Dim FF As FileFormat = FileFormat.ss_Tool_List
+        Dim FF As FileFormat = FileFormat.TL
         Dim Pfad As String = ""
         If Not DLG_Open(FF, Pfad) Then Exit Sub
         ' All names and lengths are cleared, so every tool needs measuring after an import.

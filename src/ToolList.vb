@@ -51,7 +51,7 @@ Public Class ToolList
         For Each TP As TechParameter In Tool_Init.TP
             ' Headers are read again so that a language, unit or tool change is reflected in the
             ' column widths.
-            TP.Header_Str = M_Sprache.Ü("TP_" & TP.Kind.ToString & "_Header", Nothing)
+            TP.Header_Str = M_Sprache.Ü("TP_" & TP.Kind.ToString & "_Header")
         Next
         Measure()
     End Sub
@@ -123,8 +123,8 @@ Public Class ToolList
             ' Each full row height of drag swaps the tool with its neighbour and moves the start
             ' point by one row. With H_Def() = 20, a 45 pixel drag down moves the tool two places
             ' over successive moves.
-            If Abs(Drag_Pos) >= H_Def() Then
-                Dim DIR As Integer = Sign(Drag_Pos)
+            If Math.Abs(Drag_Pos) >= H_Def() Then
+                Dim DIR As Integer = Math.Sign(Drag_Pos)
                 Dim I2 As Integer = E_T_Nr + DIR
                 If IntHelpers.I_Range(I2, 0, TLS.Count - 1) AndAlso IntHelpers.I_Range(E_T_Nr, 0, TLS.Count - 1) Then
                     Swap(TLS.Items(I2), TLS.Items(E_T_Nr))

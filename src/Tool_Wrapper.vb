@@ -15,11 +15,11 @@ Module Tool_Wrapper
     End Function
 
     Public Function T_Nr(ByVal T As String) As Integer
-        Return TLS.GV(ToolProperty.Number, T)
+        Return TLS.GetValue(ToolProperty.Number, T)
     End Function
 
     Public Function T_D(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Diameter, T)
+        Return TLS.GetValue(ToolProperty.Diameter, T)
     End Function
 
     Public Function T_R(ByVal T As String) As Double
@@ -31,7 +31,7 @@ Module Tool_Wrapper
     ''' T_D_Final is 9.
     ''' </summary>
     Public Function T_Wirbelzusatzbreite(ByVal T As String) As Double       'T in %, Alle weiteren Parameter unabhängig von T_Stepover
-        If T_Wirbeln(T) Then Return T_D(T) * TLS.GV(ToolProperty.T_Width, T) / 100 Else Return 0
+        If T_Wirbeln(T) Then Return T_D(T) * TLS.GetValue(ToolProperty.T_Width, T) / 100 Else Return 0
     End Function
 
     Public Function T_D_Final(ByVal T As String) As Double        'Zusatz, also Gesamtbreite inkl. T_Stepover
@@ -43,16 +43,16 @@ Module Tool_Wrapper
     End Function
 
     Public Function T_Wirbeln(ByVal T As String) As Boolean
-        Return TLS.GV(ToolProperty.T_Stepover, T) > 0
+        Return TLS.GetValue(ToolProperty.T_Stepover, T) > 0
     End Function
 
     ''' <summary>
     ''' When both flags are set, D takes precedence over F.
     ''' </summary>
     Public Function T_DPP(ByVal T As String, Optional ByVal F As Boolean = False, Optional ByVal D As Boolean = False) As Double
-        If D Then Return TLS.GV(ToolProperty.Dpp_D, T)
-        If F Then Return TLS.GV(ToolProperty.Dpp_F, T)
-        Return TLS.GV(ToolProperty.Dpp, T)
+        If D Then Return TLS.GetValue(ToolProperty.Dpp_D, T)
+        If F Then Return TLS.GetValue(ToolProperty.Dpp_F, T)
+        Return TLS.GetValue(ToolProperty.Dpp, T)
     End Function
 
     ''' <summary>
@@ -73,7 +73,7 @@ Module Tool_Wrapper
     End Function
 
     Public Function T_Stepover_Raw(ByVal T As String) As Double        'Alle weiteren Parameter in % in Bezug auf Fräserradius
-        Return TLS.GV(ToolProperty.Stepover, T)
+        Return TLS.GetValue(ToolProperty.Stepover, T)
     End Function
 
     ''' <summary>
@@ -81,23 +81,23 @@ Module Tool_Wrapper
     ''' 40 % of D 6 gives 2.4; 1 % of D 3 gives 0.03, raised to 0.05.
     ''' </summary>
     Public Function T_Stepover(ByVal T As String, Optional ByVal Max As Double = 100, Optional ByVal Min As Double = 1) As Double        'Alle weiteren Parameter in % in Bezug auf Fräserradius
-        Return mathematik.Max(Clamp(TLS.GV(ToolProperty.Stepover, T), Min, Max) / 100 * T_D(T), 0.05)
+        Return mathematik.Max(Clamp(TLS.GetValue(ToolProperty.Stepover, T), Min, Max) / 100 * T_D(T), 0.05)
     End Function
 
     Public Function T_Wirbel_Stepover(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.T_Stepover, T) / 100 * T_D(T)
+        Return TLS.GetValue(ToolProperty.T_Stepover, T) / 100 * T_D(T)
     End Function
 
     Public Function T_Step_Height(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Step_Height, T)
+        Return TLS.GetValue(ToolProperty.Step_Height, T)
     End Function
 
     Public Function T_Angle(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Angle, T)
+        Return TLS.GetValue(ToolProperty.Angle, T)
     End Function
 
     Public Function T_Flutes(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Flutes, T)
+        Return TLS.GetValue(ToolProperty.Flutes, T)
     End Function
 
     ''' <summary>
@@ -130,60 +130,60 @@ Module Tool_Wrapper
     End Sub
 
     Public Function T_F(ByVal T As String, Optional ByVal F As Boolean = False, Optional ByVal D As Boolean = False) As Double
-        If D Then Return TLS.GV(ToolProperty.Fz, T)
-        If F Then Return TLS.GV(ToolProperty.F_F, T)
-        Return TLS.GV(ToolProperty.F, T)
+        If D Then Return TLS.GetValue(ToolProperty.Fz, T)
+        If F Then Return TLS.GetValue(ToolProperty.F_F, T)
+        Return TLS.GetValue(ToolProperty.F, T)
     End Function
 
     ''' <summary>
     ''' When both flags are set, D takes precedence over F.
     ''' </summary>
     Public Function T_FZ(ByVal T As String, Optional ByVal F As Boolean = False, Optional ByVal D As Boolean = False) As Double
-        If D Then Return TLS.GV(ToolProperty.Fz_D, T)
-        If F Then Return TLS.GV(ToolProperty.Fz_F, T)
-        Return TLS.GV(ToolProperty.Fz, T)
+        If D Then Return TLS.GetValue(ToolProperty.Fz_D, T)
+        If F Then Return TLS.GetValue(ToolProperty.Fz_F, T)
+        Return TLS.GetValue(ToolProperty.Fz, T)
     End Function
 
     ''' <summary>
     ''' When both flags are set, D takes precedence over F.
     ''' </summary>
     Public Function T_RPM(ByVal T As String, Optional ByVal F As Boolean = False, Optional ByVal D As Boolean = False) As Double
-        If D Then Return TLS.GV(ToolProperty.Rpm_D, T)
-        If F Then Return TLS.GV(ToolProperty.Rpm_F, T)
-        Return TLS.GV(ToolProperty.Rpm, T)
+        If D Then Return TLS.GetValue(ToolProperty.Rpm_D, T)
+        If F Then Return TLS.GetValue(ToolProperty.Rpm_F, T)
+        Return TLS.GetValue(ToolProperty.Rpm, T)
     End Function
 
     Public Function T_R_Edge(ByVal T As String) As Double                                           'Werte in mm
-        Return TLS.GV(ToolProperty.R_Edge, T)
+        Return TLS.GetValue(ToolProperty.R_Edge, T)
     End Function
 
     Public Function T_Plunge_Angle(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Plunge_Angle, T)
+        Return TLS.GetValue(ToolProperty.Plunge_Angle, T)
     End Function
     ''' <summary>
     ''' The comparison is exact, so only a stored 90 counts.
     ''' </summary>
     Public Function T_Plunge_Senkrecht(ByVal T As String) As Boolean
-        Return TLS.GV(ToolProperty.Plunge_Angle, T) = 90
+        Return TLS.GetValue(ToolProperty.Plunge_Angle, T) = 90
     End Function
 
     Public Function T_Typ(ByVal T As String, Optional ByVal Ignore_Empty As Boolean = False) As ToolType
         ' An empty name skips the lookup only when Ignore_Empty is set.
         If Ignore_Empty AndAlso T = "" Then Return ToolType.Normal
-        Return TLS.Get_TI(T).Typ()
+        Return TLS.Get_TI(T).GetKind()
     End Function
     Public Function T_Laser(ByVal T As String) As Boolean
-        Return TLS.Get_TI(T).Typ() = ToolType.Laser
+        Return TLS.Get_TI(T).GetKind() = ToolType.Laser
     End Function
     Public Function T_Lead_In(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Lead_In, T)
+        Return TLS.GetValue(ToolProperty.Lead_In, T)
     End Function
     Public Function T_Pierce_Time(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Pierce_Time, T)
+        Return TLS.GetValue(ToolProperty.Pierce_Time, T)
     End Function
 
     Public Function T_Tab_Rounded(ByVal T As String) As Boolean                                     'Tabs Boden rund?
-        Return TLS.GV(ToolProperty.Round_Tabs, T) = 1
+        Return TLS.GetValue(ToolProperty.Round_Tabs, T) = 1
     End Function
 
     ''' <summary>
@@ -191,15 +191,15 @@ Module Tool_Wrapper
     ''' </summary>
     Public Function T_Fasenabstand(ByVal T As String) As Double         'Abstand des Mittelpunktes des Fasers von der Kontur
         Select Case T_Typ(T)
-            Case ToolType.Gravur : Return TLS.GV(ToolProperty.Diameter, T) * 0.1
-            Case ToolType.Fase : Return Max(TLS.GV(ToolProperty.Offset, T), TLS.GV(ToolProperty.Tip_Dia, T) / 2)
-            Case ToolType.Profil : Return TLS.GV(ToolProperty.Tip_Dia, T) / 2
+            Case ToolType.Gravur : Return TLS.GetValue(ToolProperty.Diameter, T) * 0.1
+            Case ToolType.Fase : Return Max(TLS.GetValue(ToolProperty.Offset, T), TLS.GetValue(ToolProperty.Tip_Dia, T) / 2)
+            Case ToolType.Profil : Return TLS.GetValue(ToolProperty.Tip_Dia, T) / 2
             Case Else : Return 0
         End Select
     End Function
 
     Public Function T_Tip_Dia(ByVal T As String) As Double
-        Return TLS.GV(ToolProperty.Tip_Dia, T)
+        Return TLS.GetValue(ToolProperty.Tip_Dia, T)
     End Function
 
     ''' <summary>

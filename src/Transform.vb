@@ -161,17 +161,17 @@ Public Class Transform
         If Any_Selected() Then
             Select Case WorkMode
                 Case MachiningMode.T_Move
-                    Dim M_L As Segment2 = Rahmen.Nearest_Line(Maus.Q)
-                    If SCR_Dist(OBJ.Nearest_Item(Maus.Q, False, True, True, False).Abstand) < 15 OrElse SCR_Dist(DXF.Abstand_Closest_Selected_Line(Maus.Q)) < 15 Then C = Cursor_Move_XY
-                    If SCR_Dist(_Linie.Distance2D(M_L, Maus.Q)) < 15 Then
+                    Dim M_L As Segment2 = Rahmen.Nearest_Line(Maus.EndPoint)
+                    If SCR_Dist(OBJ.Nearest_Item(Maus.EndPoint, False, True, True, False).Abstand) < 15 OrElse SCR_Dist(DXF.Abstand_Closest_Selected_Line(Maus.EndPoint)) < 15 Then C = Cursor_Move_XY
+                    If SCR_Dist(_Linie.Distance2D(M_L, Maus.EndPoint)) < 15 Then
                         If Math.Abs(_Linie.DeltaX(M_L)) < Math.Abs(_Linie.DeltaY(M_L)) Then C = Cursor_Move_X Else C = Cursor_Move_Y
                     End If
-                    If SCR_Dist(Maus.Q, Rahmen.Nearest_P(Maus.Q)) < 15 Then C = Cursor_Rotate
-                    If SCR_Dist(Maus.Q, P_Ref) < 25 Then C = Cursor_Move_XY
+                    If SCR_Dist(Maus.EndPoint, Rahmen.Nearest_P(Maus.EndPoint)) < 15 Then C = Cursor_Rotate
+                    If SCR_Dist(Maus.EndPoint, P_Ref) < 25 Then C = Cursor_Move_XY
                 Case MachiningMode.T_Flip
                     ' CX is the horizontal screen distance from the vertical axis through P_Ref,
                     ' and CY is the distance from the horizontal axis.
-                    Dim CX As Double = SCR_Dist_ABS(P_Ref.X - Maus.Q.X), CY As Double = SCR_Dist_ABS(P_Ref.Y - Maus.Q.Y)
+                    Dim CX As Double = SCR_Dist_ABS(P_Ref.X - Maus.EndPoint.X), CY As Double = SCR_Dist_ABS(P_Ref.Y - Maus.EndPoint.Y)
                     If Min(CX, CY) < 15 Then
                         If CX < CY Then C = Cursor_Move_X Else C = Cursor_Move_Y
                     End If

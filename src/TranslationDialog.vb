@@ -95,7 +95,7 @@ Public Class TranslationDialog
             Case "SAVE"
                 ' The current edit is stored before writing, so the file includes it.
                 Call Save(1)
-                If DLG_Save(FileFormat.FF_TR_Text, "", "", "", Nothing) Then
+                If DLG_Save(FileFormat.DAT, "", "", "", Nothing) Then
                     Sprache.Save(D_Save.FileName, True)
                 End If
             Case "OPEN"
@@ -104,7 +104,7 @@ Public Class TranslationDialog
                 Current_ID = ""
                 Current_Tag = ""
                 Scroll_To = ""
-                If DLG_Open(FileFormat.FF_TR_Text, "", "", Nothing, False) Then
+                If DLG_Open(FileFormat.DAT, "", "", Nothing, False) Then
                     Call Sprache.Read(New BinaryFile(D_Open.FileName, True, False, False, True))
                     Call LST_Update()
                     Call Sprache.Save(Sprache.File_EXP(False), True)
@@ -193,7 +193,7 @@ Public Class TranslationDialog
             Else
                 ' The base text is not editable as a translation; a difference from the stored
                 ' base only raises a warning, and B is never saved.
-                If Was_Diff(TR_EDT_B.Text, Sprache_Basis.Get_Raw(Current_ID)) Then
+                If Strings.Was_Diff(TR_EDT_B.Text, Sprache_Basis.Get_Raw(Current_ID)) Then
                     Call MessageDialog.MSG("MSG_TR_No_Translation", Nothing, True)
                 End If
             End If
@@ -303,7 +303,7 @@ Public Class TranslationDialog
     Private Sub LST_Add(ByVal Level As Int32, ByVal ID As String, ByVal TXT As String, ByVal Tag As String)
         ' The node Name is the ";"-joined path of level names with spaces turned into "_", e.g.
         ' "Main;File_Menu;Save". Levels must stay within 0 to LVL_Max.
-        LVL_Names(Level) = Replace(TXT, {" "}, {"_"})
+        LVL_Names(Level) = Strings.Replace(TXT, {" "}, {"_"})
         Dim TRP As String = Verketten(LVL_Names, ";", False, 0, Level - 1)
         Dim TRC As String = Verketten(LVL_Names, ";", False, 0, Level)
 
@@ -343,7 +343,7 @@ Public Class TranslationDialog
 
         For Each i As TreeNode In L
             ' This is a depth-first search that returns the first node whose field 1 matches.
-            If Gleich(SplitPart(i.Tag.ToString(), 1, ";"c, ""), S) Then Return i
+            If Strings.Gleich(SplitPart(i.Tag.ToString(), 1, ";"c, ""), S) Then Return i
             Dim SubN As TreeNode = LST_Search(S, i.Nodes)
             If SubN IsNot Nothing Then Return SubN
         Next
@@ -361,15 +361,15 @@ Public Class TranslationDialog
             ' Prefixes: I= searches the ID, C= the first tag field, T= both language texts.
             ' Without a prefix the whole tag and both texts are searched.
             If TR_EDT_Filter.Text.ToUpperInvariant().StartsWith("I=") Then
-                Return Enthält(SplitPart(Node.Tag.ToString(), 1, ";"c, ""), TR_EDT_Filter.Text.Substring(2).Trim())
+                Return Strings.Enthält(SplitPart(Node.Tag.ToString(), 1, ";"c, ""), TR_EDT_Filter.Text.Substring(2).Trim())
             ElseIf TR_EDT_Filter.Text.ToUpperInvariant().StartsWith("C=") Then
-                Return Enthält(SplitPart(Node.Tag.ToString(), 0, ";"c, ""), TR_EDT_Filter.Text.Substring(2).Trim())
+                Return Strings.Enthält(SplitPart(Node.Tag.ToString(), 0, ";"c, ""), TR_EDT_Filter.Text.Substring(2).Trim())
             ElseIf TR_EDT_Filter.Text.ToUpperInvariant().StartsWith("T=") Then
-                Return Enthält(Sprache.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text.Substring(2).Trim()) OrElse Enthält(Sprache_Basis.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text.Substring(2).Trim())
+                Return Strings.Enthält(Sprache.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text.Substring(2).Trim()) OrElse Strings.Enthält(Sprache_Basis.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text.Substring(2).Trim())
             Else
-                If Enthält(Node.Tag.ToString(), TR_EDT_Filter.Text) Then
+                If Strings.Enthält(Node.Tag.ToString(), TR_EDT_Filter.Text) Then
                     Return 1
-                ElseIf Enthält(Sprache.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text) OrElse Enthält(Sprache_Basis.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text) Then
+                ElseIf Strings.Enthält(Sprache.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text) OrElse Strings.Enthält(Sprache_Basis.Get_Raw(SplitPart(Node.Tag.ToString(), 1, ";"c, "")), TR_EDT_Filter.Text) Then
                     Return 1
                 End If
             End If

@@ -48,6 +48,54 @@ Public Class CustomPictureBox : Inherits PictureBox
     Public Shadows Property DefaultSize As New Size(1, 1)
     <ComponentModel.DisplayName("_04_LO")>
     Public Property LayoutName As String = ""
+    <ComponentModel.DisplayName("_05_OPS")>
+    Public Property Options As String = ""
+    ' Old designer names of the properties above; kept out of the designer's serialization.
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property CT As String
+        Get
+            Return ControlText
+        End Get
+        Set(value As String)
+            ControlText = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property ST As String
+        Get
+            Return ToolTipText
+        End Get
+        Set(value As String)
+            ToolTipText = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property SZ As Size
+        Get
+            Return DefaultSize
+        End Get
+        Set(value As Size)
+            DefaultSize = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property LYO As String
+        Get
+            Return LayoutName
+        End Get
+        Set(value As String)
+            LayoutName = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property OPS As String
+        Get
+            Return Options
+        End Get
+        Set(value As String)
+            Options = value
+        End Set
+    End Property
     Public Props As _Props
     Public Function Get_Props() As _Props
         If LayoutName = "" Then Return Nothing
@@ -97,6 +145,54 @@ Public Class cB_USER : Inherits UserControl
     Public Shadows Property DefaultSize As New Size(1, 1)
     <ComponentModel.DisplayName("_04_LO")>
     Public Property LayoutName As String = ""
+    <ComponentModel.DisplayName("_05_OPS")>
+    Public Property Options As String = ""
+    ' Old designer names of the properties above; kept out of the designer's serialization.
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property CT As String
+        Get
+            Return ControlText
+        End Get
+        Set(value As String)
+            ControlText = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property ST As String
+        Get
+            Return ToolTipText
+        End Get
+        Set(value As String)
+            ToolTipText = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property SZ As Size
+        Get
+            Return DefaultSize
+        End Get
+        Set(value As Size)
+            DefaultSize = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property LYO As String
+        Get
+            Return LayoutName
+        End Get
+        Set(value As String)
+            LayoutName = value
+        End Set
+    End Property
+    <System.ComponentModel.Browsable(False), System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
+    Public Property OPS As String
+        Get
+            Return Options
+        End Get
+        Set(value As String)
+            Options = value
+        End Set
+    End Property
     Public Props As _Props
     Public Function Get_Props() As _Props
         ' Unlike CustomPictureBox, there is no LayoutName guard here.

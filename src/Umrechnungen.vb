@@ -73,12 +73,12 @@ Module Umrechnungen
 
     Public Function On_SCR(P As Point4D) As Boolean
         'Beide Koordinaten DrawArea zugehörig
-        On_SCR = I_Range(X2SI(P.X), 0, modul_paint.Screen.W) AndAlso I_Range(Y2SI(P.Y), 0, modul_paint.Screen.H)
+        On_SCR = IntHelpers.I_Range(X2SI(P.X), 0, modul_paint.Screen.W) AndAlso IntHelpers.I_Range(Y2SI(P.Y), 0, modul_paint.Screen.H)
     End Function
 
     Public Function On_SCR(P As Point4D, R As Double) As Boolean
 
-        On_SCR = I_Range(X2SI(P.X), -R, modul_paint.Screen.W + R) AndAlso I_Range(Y2SI(P.Y), -R, modul_paint.Screen.H + R)
+        On_SCR = Double_Extensions.I_Range(X2SI(P.X), -R, modul_paint.Screen.W + R) AndAlso Double_Extensions.I_Range(Y2SI(P.Y), -R, modul_paint.Screen.H + R)
 
     End Function
 
@@ -111,7 +111,7 @@ Module Umrechnungen
     'Klicktoleranz
 
     Public Function SCR_Dist(P As Point4D, Q As Point4D) As Double
-        SCR_Dist = SCR_Dist(Distance2D(P, Q))
+        SCR_Dist = SCR_Dist(_Punkt.Distance2D(P, Q))
     End Function
 
     Public Function Click_OK(P As Point4D, Q As Point4D, Optional Abstand As Double = 20) As Boolean

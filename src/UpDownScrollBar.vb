@@ -80,7 +80,7 @@ Public Class UpDownScrollBar : Inherits CustomPictureBox
         ' Only a press and release at the same Y count as a click. It steps one toward the
         ' pointer, and not at all on the slider's top edge.
         If e.Y = Y_Start Then
-            Value = Value + (Sign(e.Y - Slider_Pos))
+            Value = Value + (Math.Sign(e.Y - Slider_Pos))
             Send_Change()
         End If
     End Sub
@@ -88,7 +88,7 @@ Public Class UpDownScrollBar : Inherits CustomPictureBox
     Public Sub HandleMouseWheel(o As Object,
                    e As MouseEventArgs) Handles Me.MouseWheel
         ' Wheel up (positive Delta) lowers Value and moves the slider up.
-        Value = Value - Sign(e.Delta)
+        Value = Value - Math.Sign(e.Delta)
         Send_Change()
     End Sub
     '== Width =========================================================================

@@ -36,7 +36,7 @@ Module Update
                     ' and line ends are normalised to CRLF.
                     Dim C = Zwischen(Internet.Download_Str("changelog12.php", 500), "<a id=""start"">", "<a id=""ende"">", 0, 0)
                     C = Remove(C, {"<ul>" + vbCrLf, "</ul>" + vbCrLf, "<br>"})
-                    C = Replace(C, {"<b>", "<b class=""red"">", "</b>", "<li>", "</li>"}, {"[b]", "[br]", "[]", "[-]", "[]"})
+                    C = Strings.Replace(C, {"<b>", "<b class=""red"">", "</b>", "<li>", "</li>"}, {"[b]", "[br]", "[]", "[-]", "[]"})
                     C = Remove_Zwischen(C, "<"c, ">"c)
                     C = C.Replace(vbLf, vbCrLf)
                     MessageDialog.MSG_Modal("MSG_Update", {CStr(akt), C})

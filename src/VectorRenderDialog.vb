@@ -9,7 +9,7 @@ Namespace Calleza
         End Sub
         Private Sub L(ByVal o As Object, ByVal e As System.EventArgs) Handles MyBase.Load
             For k = 0 To UBound(Farben)
-                For n = 0 To 1
+                For n As Integer = 0 To 1
                     Dim pic As New Windows.Forms.PictureBox
                     ' Row 0 of swatches sets the outline colour and row 1 the fill; Color_Change
                     ' reads this "row;index" tag back, so the format must stay in step.
@@ -43,7 +43,7 @@ Namespace Calleza
             End If
         End Sub
         Private Sub Set_Back(ByVal e As eInfo) Handles VR_btn_Back.Changed
-            For n = 0 To OBJ.Items.Count - 1
+            For n As Integer = 0 To OBJ.Items.Count - 1
                 If OBJ.Items(n).Selected Then
                     OBJ.Move_2_End(n)
                 End If
@@ -83,7 +83,7 @@ Namespace Calleza
                             ' Moves the combined box to the origin and scales it to a height of
                             ' 100. For example, a height of 25 gives a factor of 4.
                             .T_Shift_Scale(-MM.MinCorner, 100 / MM.Size.Y)
-                            .Simplify_2_Bogen(0.01).Load(BF, False, True)
+                            .Simplify_2_Bogen(0.01).Serialize(BF, False, True)
                         End With
                     End If
                 Next

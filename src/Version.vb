@@ -10,8 +10,12 @@ Public Module Version
     Public Const c_Sub_Build As Integer = 0
     Public Const c_Debugversion As Boolean = False
 
-    ''' <summary>True builds the companion CNC program from the same sources.</summary>
+    ''' <summary>True in the companion CNC program (CNC.vbproj defines CNC_ONLY).</summary>
+#If CNC_ONLY Then
+    Public Const CNC_Only As Boolean = True
+#Else
     Public Const CNC_Only As Boolean = False
+#End If
     Public Const HWProg As Boolean = False
 
     ''' <summary>First file version that holds the mitre data of a machining item.</summary>

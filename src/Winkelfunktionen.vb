@@ -43,10 +43,12 @@ Module Winkelfunktionen
 #End Region
 #Region "Winkelaktionen"
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Winkel(ByVal P As Point4D, ByVal Q As Point4D) As Double
         Return Atan2(Q.Y - P.Y, Q.X - P.X)
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Winkel(ByVal L As Segment2) As Double
         Return Winkel(L.StartPoint, L.EndPoint)
     End Function

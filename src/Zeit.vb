@@ -46,7 +46,7 @@ Module Zeit
             .Stop()
             ' The first Discard_Time_Measurements calls, shared across all watches, are ignored.
             ' At 0 every call counts.
-            If Post_Dec(Discard_Time_Measurements, 1, Int32.MinValue) <= 0 Then
+            If IntHelpers.Post_Dec(Discard_Time_Measurements, 1, Int32.MinValue) <= 0 Then
                 Watch_Tick_Sums(I) += .ElapsedTicks
                 Watch_Tick_Count(I) += 1
                 If Force OrElse Watch_Tick_Count(I) Mod Mod_Potenz(Watch_Tick_Count(I)) = 0 Then

@@ -140,7 +140,7 @@ Public Class _Char
 
     Public Function Is_Braille() As Boolean
         ' Requires TypeFace to be set.
-        Return Enthält(TypeFace.FNT, "Braille")
+        Return Strings.Enthält(TypeFace.FNT, "Braille")
     End Function
 End Class
 End Namespace

@@ -167,7 +167,7 @@ Public Class _Code_List
   Public Sub Check_Refresh()
     If Items.Count = 0 Then Exit Sub
     ' Falls back to the first line when the selection is outside Items.
-    If O_Range(Selected_Index, Items) Then Selected_Index = 0
+    If IntHelpers.O_Range(Selected_Index, Items) Then Selected_Index = 0
     If I_Same(Selected_Index, CNC.Aktuelle_Zeile) Then Exit Sub
     ' Puts the selection three rows below the top, or as close as the scroll range allows.
     ScrollBar.Value = Clamp(Selected_Index - 3, 0, ScrollBar.Max)
@@ -230,7 +230,7 @@ Public Class _Code_List
     Dim Y As Int32 = (Zeile - ScrollBar.Value) * H_Zeile
     ' One pixel short so the separator drawn above each row stays visible.
     G.FillRectangle(PickObject(Zeile = Selected_Index, Brushes.CornflowerBlue, Brushes.LightSteelBlue), 0, Y, BMP.Width, H_Zeile - 1)
-    If Not O_Range(Zeile, Items) Then
+    If Not IntHelpers.O_Range(Zeile, Items) Then
       Dim C As c_Code_Line = Items.Item(Zeile)
       G.DrawString(Zeile + 1 & ":", F_CMNT, Brushes.DimGray, X, Y - 2 * ScaleFactor, Rechtsbündig)
       If C.CMD = "" AndAlso C.Comment <> "" Then
@@ -291,7 +291,7 @@ Public Class _Code_List
 
   Private Sub Send_Change()
 #If Not _Clean Then
-    If I_Range(Selected_Index, Items) Then
+    If IntHelpers.I_Range(Selected_Index, Items) Then
       Dim EI As New eInfo(Me, 0, 0, "") With {.Index = Selected_Index}
       RaiseEvent Changed(EI)
       Global_Events.Send_Change(EI)

@@ -197,6 +197,14 @@ Public Class _Lima
     Next
     Return False
   End Function
+  ''' <summary>
+  ''' Writes or reads the lines and the grid size; on reading, the grid is rebuilt from them.
+  ''' </summary>
+  Public Sub OS(F As BinaryFile)
+    F.IOLines(Lines)
+    F.IOInt(Size)
+    If F.IsReading AndAlso Size > 0 Then Init(0, Size)
+  End Sub
   Public Sub Hash(H As _Hash)
     For Each L As _Linie.Segment2 In Lines
       H.H(L)

@@ -72,11 +72,13 @@ Public Module _Linie
     ''' <summary>
     ''' Matches in either orientation, so a reversed copy counts as identical.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function XY_Identisch(L As Segment2, M As Segment2, Optional T As Double = 0.001, Optional Ignore_Layer As Boolean = False) As Boolean
         If L.Layer <> M.Layer AndAlso Not Ignore_Layer Then Return False
         Return (XY_Gleich(L.StartPoint, M.StartPoint, T) AndAlso XY_Gleich(L.EndPoint, M.EndPoint, T)) OrElse (XY_Gleich(L.StartPoint, M.EndPoint, T) AndAlso XY_Gleich(L.EndPoint, M.StartPoint, T))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Mitte(L As Segment2) As Point4D
         ' Radius is averaged too, unlike most helpers here.
         Return New Point4D((L.StartPoint.X + L.EndPoint.X) / 2, (L.StartPoint.Y + L.EndPoint.Y) / 2, (L.StartPoint.Z + L.EndPoint.Z) / 2, (L.StartPoint.Radius + L.EndPoint.Radius) / 2)
@@ -87,6 +89,7 @@ Public Module _Linie
     ''' is on the line. This is enough after a line intersection, where the point is already on both
     ''' lines.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function P_Auf_L_Schnell(L As Segment2, P As Point4D, Optional T As Double = 1E-06) As Boolean
         If P.X > L.StartPoint.X + T AndAlso P.X > L.EndPoint.X + T Then Return False
         If P.X < L.StartPoint.X - T AndAlso P.X < L.EndPoint.X - T Then Return False
@@ -121,6 +124,7 @@ Public Module _Linie
     ''' <summary>
     ''' Crossings within 0.00001 of either end of M are rejected; L's ends are not tested this way.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function Schneidet_Innen(L As Segment2, M As Segment2) As Boolean
         Dim S As Point4D
         S = Geradenschnitt(L, M)
@@ -134,6 +138,7 @@ Public Module _Linie
     ''' <summary>
     ''' Same as Linienschnitt, but marks "none" with Double.MaxValue instead of Double.MinValue.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function Linienschnitt_Alt(L As Segment2, M As Segment2, Optional Kolinear As Boolean = False) As Point4D
         Linienschnitt_Alt = Geradenschnitt_Alt(L, M)
         If Linienschnitt_Alt.X = Double.MaxValue OrElse Not P_Auf_L_Schnell(L, Linienschnitt_Alt) OrElse Not P_Auf_L_Schnell(M, Linienschnitt_Alt) Then
@@ -156,14 +161,14 @@ Public Module _Linie
         Dim B As Boolean = AbsDeltaX(L) > AbsDeltaY(L)
         Dim K1 As Double = SlopeRatio(L, B, 1.0)
         Dim K2 As Double = SlopeRatio(M, B, -1.0)
-        If Abs(K1 - K2) < 0.00001 Then
+        If Math.Abs(K1 - K2) < 0.00001 Then
             ' Equal slopes alone allow parallel offset lines; the slope of the longest endpoint
             ' connection must match too, so all four points lie on one line.
             Dim LL = Longest_Endpoint_Connection(L, M)
             If DeltaX(LL) = 0 AndAlso DeltaY(LL) = 0 Then Return New Point4D(Double.MinValue)
             Dim K3 = SlopeRatio(LL, B, -K1)
             ' The reported point is the middle of the gap or overlap between the nearest two ends.
-            If Abs(K1 - K3) < 0.00001 Then Return Mitte(Shortest_Endpoint_Connection(L, M))
+            If Math.Abs(K1 - K3) < 0.00001 Then Return Mitte(Shortest_Endpoint_Connection(L, M))
         End If
         Return New Point4D(Double.MaxValue)
     End Function
@@ -174,11 +179,11 @@ Public Module _Linie
         Dim B As Boolean = AbsDeltaX(L) > AbsDeltaY(L)
         Dim D1 As Double = SlopeRatio(L, B, 1.0)
         Dim D2 As Double = SlopeRatio(M, B, -1.0)
-        If Abs(D1 - D2) < 0.00001 Then
+        If Math.Abs(D1 - D2) < 0.00001 Then
             Dim LL As Segment2 = Longest_Endpoint_Connection(L, M)
             If DeltaX(LL) = 0 AndAlso DeltaY(LL) = 0 Then Return New Point4D(Double.MaxValue)
             Dim DX_A As Double = SlopeRatio(LL, B, -D1)
-            If Abs(D1 - DX_A) < 0.00001 Then Return Mitte(Shortest_Endpoint_Connection(L, M))
+            If Math.Abs(D1 - DX_A) < 0.00001 Then Return Mitte(Shortest_Endpoint_Connection(L, M))
         End If
         Return New Point4D(Double.MaxValue)
     End Function
@@ -191,7 +196,7 @@ Public Module _Linie
         Dim G As Double = Double.MinValue
         Longest_Endpoint_Connection = Nothing
         For Each PL In {L.StartPoint, L.EndPoint}
-            For Each PM In {M.StartPoint, M.EndPoint}
+            For Each PM As Point4D In {M.StartPoint, M.EndPoint}
                 SIH(Longest_Endpoint_Connection, _Punkt.SquaredDistance2D(PL, PM), G, New Segment2(PL, PM))
             Next
         Next
@@ -201,7 +206,7 @@ Public Module _Linie
         Dim G As Double = Double.MaxValue
         Shortest_Endpoint_Connection = Nothing
         For Each PL In {L.StartPoint, L.EndPoint}
-            For Each PM In {M.StartPoint, M.EndPoint}
+            For Each PM As Point4D In {M.StartPoint, M.EndPoint}
                 SIL(Shortest_Endpoint_Connection, _Punkt.SquaredDistance2D(PL, PM), G, New Segment2(PL, PM))
             Next
         Next
@@ -231,6 +236,7 @@ Public Module _Linie
     ''' marker; nearly parallel lines give very large coordinates. Example: (0,0)-(2,2) and
     ''' (0,2)-(2,0) give Nenner -8 and the point (1,1).
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function Geradenschnitt(L As Segment2, M As Segment2) As Point4D
         Dim Nenner As Double
         Dim A1 As Double
@@ -242,6 +248,7 @@ Public Module _Linie
         Return New Point4D(((L.StartPoint.X - L.EndPoint.X) * A2 - (M.StartPoint.X - M.EndPoint.X) * A1) / Nenner, ((M.EndPoint.Y - M.StartPoint.Y) * A1 - (L.EndPoint.Y - L.StartPoint.Y) * A2) / Nenner, 0, 0)
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Geradenschnitt_Alt(L As Segment2, M As Segment2) As Point4D
         Dim A1 As Double = L.EndPoint.Y - L.StartPoint.Y
         Dim A2 As Double = M.EndPoint.Y - M.StartPoint.Y
@@ -265,6 +272,7 @@ Public Module _Linie
     ''' The direction (dy, -dx) is L's direction turned by 90 degrees and has L's length, so a
     ''' zero-length L gives a zero-length perpendicular.
     ''' </summary>
+    <Runtime.CompilerServices.Extension()>
     Public Function Senkrechte(L As Segment2, P As Point4D) As Segment2
         Return New Segment2(P.X, P.Y, P.X + DeltaY(L), P.Y - DeltaX(L))
     End Function
@@ -297,6 +305,7 @@ Public Module _Linie
         Return New Segment2(P.X, P.Y, P.X + DeltaX(L), P.Y + DeltaY(L))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Interp_X(L As Segment2, X As Double) As Point4D
         ' A vertical segment returns its start point unchanged, Z included.
         If L.EndPoint.X - L.StartPoint.X = 0 Then Return L.StartPoint
@@ -322,10 +331,12 @@ Public Module _Linie
         Return Interp_2D(L, Pos / Length2D(L))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Interp_3D(L As Segment2, F As Double) As Point4D
         Return New Point4D(L.StartPoint.X + (L.EndPoint.X - L.StartPoint.X) * F, L.StartPoint.Y + (L.EndPoint.Y - L.StartPoint.Y) * F, L.StartPoint.Z + (L.EndPoint.Z - L.StartPoint.Z) * F, L.StartPoint.Radius + (L.EndPoint.Radius - L.StartPoint.Radius) * F)
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Interp_P3D(L As Segment2, Pos As Double) As Point4D
         ' There is no zero-length guard here; a zero 3D length makes the factor infinite or NaN.
         Return Interp_3D(L, Pos / Length3D(L))
@@ -366,6 +377,7 @@ Public Module _Linie
         Return L.EndPoint.Y
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function SquaredLength2D(L As Segment2) As Double
         Return (L.StartPoint.X - L.EndPoint.X) * (L.StartPoint.X - L.EndPoint.X) + (L.StartPoint.Y - L.EndPoint.Y) * (L.StartPoint.Y - L.EndPoint.Y)
     End Function
@@ -374,6 +386,7 @@ Public Module _Linie
         Return Sqrt((L.StartPoint.X - L.EndPoint.X) * (L.StartPoint.X - L.EndPoint.X) + (L.StartPoint.Y - L.EndPoint.Y) * (L.StartPoint.Y - L.EndPoint.Y))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Length3D(L As Segment2) As Double
         Return Sqrt((L.StartPoint.X - L.EndPoint.X) * (L.StartPoint.X - L.EndPoint.X) + (L.StartPoint.Y - L.EndPoint.Y) * (L.StartPoint.Y - L.EndPoint.Y) + (L.StartPoint.Z - L.EndPoint.Z) * (L.StartPoint.Z - L.EndPoint.Z))
     End Function
@@ -388,6 +401,7 @@ Public Module _Linie
         Return P_Linienwinkel(L.StartPoint, L.EndPoint, M.EndPoint - (M.StartPoint - L.EndPoint))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Distance2D(L As Segment2, P As Point4D) As Double
         Return Sqrt(SquaredDistance2D(L, P))
     End Function
@@ -400,10 +414,12 @@ Public Module _Linie
         Return mathematik.Min(Sqrt(SquaredDistance2D(L, M.StartPoint)), Sqrt(SquaredDistance2D(L, M.EndPoint)), Sqrt(SquaredDistance2D(M, L.StartPoint)), Sqrt(SquaredDistance2D(M, L.EndPoint)))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function SA2D(L As Segment2, M As Segment2) As Double
         Return mathematik.Min(SquaredDistance2D(L, M.StartPoint), SquaredDistance2D(L, M.EndPoint), SquaredDistance2D(M, L.StartPoint), SquaredDistance2D(M, L.EndPoint))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function SquaredDistance2D(L As Segment2, P As Point4D) As Double
         ' For a zero-length L the foot is the Double.MinValue marker, which fails the box test, so
         ' the endpoint distance is used.
@@ -416,6 +432,7 @@ Public Module _Linie
         End If
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Endpunktabstand(L As Segment2, P As Point4D) As Double
         Return mathematik.Min(_Punkt.Distance2D(L.StartPoint, P), _Punkt.Distance2D(L.EndPoint, P))
     End Function
@@ -433,6 +450,7 @@ Public Module _Linie
         Return P.X.I_Range(L.StartPoint.X, L.EndPoint.X)
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Umdrehen(L As Segment2) As Segment2
         Return New Segment2(L.EndPoint, L.StartPoint)
     End Function
@@ -465,7 +483,7 @@ Public Module _Linie
     End Function
 
     Public Function AbsDeltaX(L As Segment2) As Double
-        Return Abs(L.EndPoint.X - L.StartPoint.X)
+        Return Math.Abs(L.EndPoint.X - L.StartPoint.X)
     End Function
 
     Public Function DeltaY(L As Segment2) As Double
@@ -473,7 +491,7 @@ Public Module _Linie
     End Function
 
     Public Function AbsDeltaY(L As Segment2) As Double
-        Return Abs(L.EndPoint.Y - L.StartPoint.Y)
+        Return Math.Abs(L.EndPoint.Y - L.StartPoint.Y)
     End Function
 
     Public Function DeltaZ(L As Segment2) As Double
@@ -568,11 +586,15 @@ Public Module _Linie
     ''' <summary>
     ''' Strictly lower only, so ties keep the first candidate.
     ''' </summary>
-    Public Sub SIL(ByRef L As Segment2, T As Double, ByRef M As Double, S As Segment2)
+    <Runtime.CompilerServices.Extension()>
+    Public Function SIL(ByRef L As Segment2, T As Double, ByRef M As Double, S As Segment2) As Boolean
+        ' Returns whether L was replaced.
         If T < M Then
             M = T : L = S
+            Return True
         End If
-    End Sub
+        Return False
+    End Function
     Public Function Cuts_Z(L As Segment2, Z As Double) As Boolean
         ' Inclusive at both ends and works in either Z direction.
         Return (Z >= L.StartPoint.Z AndAlso Z <= L.EndPoint.Z) OrElse (Z >= L.EndPoint.Z AndAlso Z <= L.StartPoint.Z)
@@ -589,12 +611,12 @@ Public Module _Linie
         Dim P() As Point4D = {L1.StartPoint, L1.EndPoint, L2.StartPoint, L2.EndPoint}
         Dim L As Segment2 = Nothing
         Dim S As Double = Double.MinValue
-        For N = 0 To 3
+        For N As Integer = 0 To 3
             For M = N + 1 To 3
                 SIH(L, _Punkt.SquaredDistance2D(P(N), P(M)), S, New Segment2(P(N), P(M)))
             Next
         Next
-        For N = 0 To 3
+        For N As Integer = 0 To 3
             ' The Double.MinValue segment is detected by NDEF.
             If Not P_auf_L(L, P(N), T) Then Return New Segment2(Double.MinValue)
         Next

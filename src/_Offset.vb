@@ -6,7 +6,7 @@ Public Class _Offset
     Public Sub New(Typ As ContourKind, Gravuroffsetrichtung As LeftRight, R As Double, K As Contour, Umdrehen As Boolean, Fase As Boolean)
         ' AndAlso binds tighter, so this means zero radius, or a centred engraving. Neither uses
         ' the cache.
-        If R = 0 OrElse Typ = ContourKind.Engraving AndAlso Gravuroffsetrichtung = LeftRight.Mitte Then
+        If R = 0 OrElse Typ = ContourKind.Engraving AndAlso Gravuroffsetrichtung = LeftRight.Direct Then
             Offset = K.Copy(False, False)
             Return
         End If

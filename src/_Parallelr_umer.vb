@@ -12,7 +12,7 @@ Public Class _Parallelräumer
     Public ArcClearingContours As New List(Of c_Bogenkontur)
     Public Boundaries As New List(Of Contour)
     Public Boundaysegments As New List(Of Contour)
-    Public Eintauchpunkt As New Contour(Nothing)
+    Public Eintauchpunkt As New Contour(CType(Nothing, Point4D))
     Public Zustellung#
 
     Public Sub New(ByVal Parent As MachiningItem)
@@ -402,7 +402,7 @@ Public Class _Parallelräumer
         Dim R As Contour = Nothing
         Dim D# = Double.MaxValue
         For Each T As Contour In (From X In K Where Not X.Used AndAlso X.Tag_I = Level)
-            Konturen.SetIfLower(R, T.Abstand(Last_Pos, Double.MaxValue), D, T)
+            mathematik.SetIfLower(R, T.Abstand(Last_Pos, Double.MaxValue), D, T)
         Next
         If R IsNot Nothing Then Last_Pos = R.Last
 
@@ -449,7 +449,7 @@ Public Class _Parallelräumer
         Dim R As Contour = Nothing
         Dim D# = Double.MaxValue
         For Each T As Contour In (From X In ClearingContours Where Not X.Used AndAlso X.Tag_I = Last.Tag_I - 1)
-            Konturen.SetIfLower(R, Last.Abstand(T.First, Double.MaxValue), D, T)
+            mathematik.SetIfLower(R, Last.Abstand(T.First, Double.MaxValue), D, T)
         Next
         If R Is Nothing Then R = Find_At_Level(Innermost_Level(), ClearingContours)
         Return R

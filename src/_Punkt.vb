@@ -197,13 +197,16 @@ Public Module _Punkt
         Return P / VL
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Winkel_Abstand(ByVal P As Point4D, ByVal A As Double, ByVal D As Double) As Point4D
         Return New Point4D(P.X + D * Cos(A), P.Y + D * Sin(A), P.Z)
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Distance2D(ByVal P As Point4D, ByVal Q As Point4D) As Double
         Return Math.Sqrt((P.X - Q.X) * (P.X - Q.X) + (P.Y - Q.Y) * (P.Y - Q.Y))
     End Function
+    <Runtime.CompilerServices.Extension()>
     Public Function Distance3D(ByVal P As Point4D, ByVal Q As Point4D) As Double
         Return Math.Sqrt((P.X - Q.X) * (P.X - Q.X) + (P.Y - Q.Y) * (P.Y - Q.Y) + (P.Z - Q.Z) * (P.Z - Q.Z))
     End Function
@@ -212,6 +215,7 @@ Public Module _Punkt
         Return Math.Sqrt((P.X - Q.X) * (P.X - Q.X) + (P.Y - Q.Y) * (P.Y - Q.Y) + (P.Z - Q.Z) * (P.Z - Q.Z) + (P.Radius - Q.Radius) * (P.Radius - Q.Radius))
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function SquaredDistance2D(ByVal P As Point4D, ByVal Q As Point4D) As Double
         Return (P.X - Q.X) * (P.X - Q.X) + (P.Y - Q.Y) * (P.Y - Q.Y)
     End Function
@@ -256,10 +260,12 @@ Public Module _Punkt
         ' Ignores Radius.
         Return P.X = 0 AndAlso P.Y = 0 AndAlso P.Z = 0
     End Function
+    <Runtime.CompilerServices.Extension()>
     Public Function Valid(ByVal P As Point4D) As Boolean
         Return P.X.Valid AndAlso P.Y.Valid AndAlso P.Z.Valid AndAlso P.Radius.Valid
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Public Function IsDefined(ByVal P As Point4D) As Boolean
         Return P.X <> Double.MinValue AndAlso P.Y <> Double.MinValue AndAlso P.Z <> Double.MinValue
     End Function
@@ -282,14 +288,16 @@ Public Module _Punkt
     End Function
 
     'Set if Condition
-    Public Sub UpdateNearest(ByRef P As Point4D, ByVal Q As Point4D, ByVal R As Point4D, ByRef M As Double)
+    Public Function UpdateNearest(ByRef P As Point4D, ByVal Q As Point4D, ByVal R As Point4D, ByRef M As Double) As Boolean
         ' M is the running minimum squared distance from Q, so start it at Double.MaxValue. The
-        ' strict < keeps the first of equal candidates.
+        ' strict < keeps the first of equal candidates. Returns whether P was replaced.
         If SquaredDistance2D(Q, R) < M Then
             M = SquaredDistance2D(Q, R)
             P = R
+            Return True
         End If
-    End Sub
+        Return False
+    End Function
     Public Sub SITC(ByRef P As Point4D, ByVal B As Boolean, ByVal Q As Point4D, ByVal R As Point4D, ByRef M As Double)
         ' Same as UpdateNearest, but a candidate is only considered when B is True.
         If B AndAlso SquaredDistance2D(Q, R) < M Then
@@ -300,6 +308,7 @@ Public Module _Punkt
 
 #End Region
 
+    <Runtime.CompilerServices.Extension()>
     Public Function Interp_Pos(ByVal P As Point4D, ByVal Q As Point4D, ByVal Pos As Double) As Point4D
         Return _Linie.Interp_P3D(New _Linie.Segment2(P, Q), Pos)
     End Function

@@ -11,7 +11,7 @@ Public Class _Schrift
             If Load Then
                 Dim Namen = List_Res("Font_")
 
-                For Each N In Namen
+                For Each N As String In Namen
                     Dim F As New BinaryFile(Get_Res(N), False, "")
 
                     ReadFontData(F)

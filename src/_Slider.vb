@@ -70,7 +70,7 @@ Public Class _Slider :Inherits CustomPictureBox
             Set(value As Double)
                 ' The value is clamped to Min..Max and repaints only on change. Changed is never
                 ' raised here.
-                If Was_Diff(_Value, Clamp(value, Min, Max)) Then Refresh()
+                If Double_Extensions.Was_Diff(_Value, Clamp(value, Min, Max)) Then Refresh()
             End Set
         End Property
         '== Gesamtabweichung====================================================
@@ -125,7 +125,7 @@ Public Class _Slider :Inherits CustomPictureBox
             ' measured from the handle's left edge. Right sets 100 and middle sets 0, both then
             ' clamped to Min..Max.
             If e.X = X_Start Then
-                If e.Button = Windows.Forms.MouseButtons.Left Then Value += Sign(e.X - Box_Pos)
+                If e.Button = Windows.Forms.MouseButtons.Left Then Value += Math.Sign(e.X - Box_Pos)
                 If e.Button = Windows.Forms.MouseButtons.Right Then Value = 100
                 If e.Button = Windows.Forms.MouseButtons.Middle Then Value = 0
                 Send_Change()
@@ -137,7 +137,7 @@ Public Class _Slider :Inherits CustomPictureBox
             My.Forms.CncDialog.Wheel_Dir = New _Punkt.Point4D
 
             ' Unlike UpDownScrollBar, wheel up raises Value.
-            Value = Me.Value + Sign(e.Delta)
+            Value = Me.Value + Math.Sign(e.Delta)
             Send_Change()
         End Sub
         '== Paint ======================================================================= 
@@ -165,7 +165,7 @@ Public Class _Slider :Inherits CustomPictureBox
         Private Sub Send_Change()
             ' V_Old starts at Double.MinValue, so the first call after construction reports. Both
             ' the local Changed event and the global Send_Change receive the value.
-            If Was_Diff(V_Old, Value) Then
+            If Double_Extensions.Was_Diff(V_Old, Value) Then
                 RaiseEvent Changed(New eInfo(Me, Value, 0, ""))
                 Global_Events.Send_Change(New eInfo(Me, Value, 0, ""))
             End If

@@ -20,7 +20,7 @@ Public Class c_Automatik
         If Automatik(DXF, P, False) Then Exit Sub
         ' Engravings and carves may be open; every other contour kind must close within 0.1.
         Vorschau_Valid = Enum_Extensions.Contains(Konturtyp, ContourKind.Engraving, ContourKind.Carve) OrElse Vorschau.Is_Closed(0.1)
-        If Was_Diff(Last_Vorschau, Vorschau.Hash_Str) Then Neuzeichnen(PreviewOptimization.Overlay, "")
+        If Strings.Was_Diff(Last_Vorschau, Vorschau.Hash_Str) Then Neuzeichnen(PreviewOptimization.Overlay, "")
     End Sub
 
     ''' <summary>Mausklick in die Zeichenfläche ausgelöst</summary>
@@ -31,7 +31,7 @@ Public Class c_Automatik
         ' this check.
         If Not Vorschau_Valid AndAlso Vorschau.Count > 0 Then MessageDialog.MSG("MSG_Automode_Fail", Nothing, True) : Exit Sub
         If WorkMode = MachiningMode.Text Then
-            If ToolMode = TextMode.Buchstaben Then
+            If ToolMode = TextMode.Start Then
                 If Vorschau.Count > 0 Then
                     OBJ.Fertig(Vorschau, Konturtyp, True)
                 Else

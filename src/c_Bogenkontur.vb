@@ -193,7 +193,7 @@ Public Class c_Kreispixelliste
         Dim DD(2 * R + 2, 2 * R + 2) As Byte
         For x = 0 To Math.Abs(R)
             Dim tsx As Integer = SinAcos(Math.Abs(x))
-            For y = 0 To tsx
+            For y As Integer = 0 To tsx
                 DD(R + y + 1, R + x + 1) = 1
                 DD(R - y + 1, R + x + 1) = 1
                 DD(R + y + 1, R - x + 1) = 1
@@ -205,7 +205,7 @@ Public Class c_Kreispixelliste
                 Dim LL As PixelBucket = Get_Liste(PX, PY)
                 For x = 0 To Math.Abs(R)
                     Dim tsx As Integer = SinAcos(Math.Abs(x))
-                    For y = 0 To tsx
+                    For y As Integer = 0 To tsx
                         ' An offset whose pixel, shifted by (PX, PY), lies outside the disk is
                         ' newly covered when the centre moves by (PX, PY). Bucket (0,0) therefore
                         ' stays empty.

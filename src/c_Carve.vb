@@ -39,10 +39,10 @@ Public Class c_Carve
                 Dim All_Walls As Boolean = True
                 If Walls IsNot Nothing Then
                     For Each KM In Walls
-                        If VK.Radius > Distance2D(VK, KM.Nearest_P(VK)) * 1.01 Then All_Walls = False
+                        If VK.Radius > _Punkt.Distance2D(VK, KM.Nearest_P(VK)) * 1.01 Then All_Walls = False
                     Next
                 End If
-                If All_Walls AndAlso VK.Radius < Distance2D(VK, DXF.Matrix.Nearest_Point(VK, False)) * 1.01 Then
+                If All_Walls AndAlso VK.Radius < _Punkt.Distance2D(VK, DXF.Matrix.Nearest_Point(VK, False)) * 1.01 Then
                     If VK.Radius <= R + 0.02 Then
                         O.Add({New Point4D(VK.X - VK.Radius, VK.Y, 0, 0), VK, New Point4D(VK.X + VK.Radius, VK.Y, 0, 0)})
                     Else
@@ -95,7 +95,7 @@ Public Class c_Carve
             If Flag_ESC Then Return New Contour
             Dim L = K.Line(I)
 
-            If Distance2D(L.StartPoint, Reference) >= drw_max Then                                            'Kollisionspunkte, entlang der Objektlinie
+            If _Punkt.Distance2D(L.StartPoint, Reference) >= drw_max Then                                            'Kollisionspunkte, entlang der Objektlinie
                 Call SetIfHigher(CP(Mitte(L), Winkel(L)).Radius, KO_R)
                 Reference = L.StartPoint
                 If KO_R = Double.MaxValue Then Exit For
@@ -214,7 +214,7 @@ Public Class c_Carve
 
         For I = 1 To PU.Count - 1                                               'Alle Punkte, welche in Bilaufrichtung stehen... interessant?
             Dim Nxt As Point4D = PU.Points(I)
-            Dim d As Double = Distance2D(RefP, Nxt)
+            Dim d As Double = _Punkt.Distance2D(RefP, Nxt)
             Dim dR As Double = d + Nxt.Radius - RefP.Radius
             If Not Closed OrElse K.Is_Inside(Nxt) = Inside Then             'Offene Konturen immer, geschlossen nur wenn Punkt auf gleicher Seite liegt
                 If d > 0.025 Then                                   'Minimaler Abstand, nächster Punkt
@@ -283,7 +283,7 @@ WRITE_TAG:
         ' The cached neighbourhood is reused while the found circle stays at least 0.1 inside it.
         ' CP_R starts at -1, so the first call always scans every line in PL and then caches the
         ' drawing lines within R·4 + 10 of the new centre.
-        If CP_R - Distance2D(CP, CP_P) - R < 0.1 Then                     'Umfeld des zu suchenden Punktes neu ermitteln, wenn neben der halben MaxR liegt
+        If CP_R - _Punkt.Distance2D(CP, CP_P) - R < 0.1 Then                     'Umfeld des zu suchenden Punktes neu ermitteln, wenn neben der halben MaxR liegt
             For Each L In PL
                 SetIfLower(Max_R(RM.Rotate(L, False)), R)
             Next
@@ -306,11 +306,11 @@ WRITE_TAG:
             CC = RM.Unrotate(New Point4D(0, R, 0, R), False)
         End If
 
-        If CC_R - Distance2D(CC, CC_P) - R < 0.1 Then                     'Umfeld des zu suchenden Punktes neu ermitteln, wenn neben der halben MaxR liegt
+        If CC_R - _Punkt.Distance2D(CC, CC_P) - R < 0.1 Then                     'Umfeld des zu suchenden Punktes neu ermitteln, wenn neben der halben MaxR liegt
             ' Only the grid cells next to P are searched, and the circle found here never exceeds
             ' R.
             For X = M.SegmentX(P.X, -1) To M.SegmentX(P.X, +1)
-                For Y = M.SegmentY(P.Y, -1) To M.SegmentY(P.Y, +1)
+                For Y As Integer = M.SegmentY(P.Y, -1) To M.SegmentY(P.Y, +1)
                     For Each I In M.Matrix(X, Y)
                         SetIfLower(Max_R(RM.Rotate(M.Lines(I), False)), R)
                     Next

@@ -47,7 +47,7 @@ Public Class c_Carveprogger
         ReDim Z_LVL(Me.K.Count - 1)
         Init(Z_LVL, 1)
         Gcode.Anfahren(Me.K.First, False, False)
-        Gcode.G00_Z(Z_Start - 0.5)
+        Gcode.RapidMoveZ(Z_Start - 0.5)
         Dim I0 As Integer = 0
         ' Forward and backward passes alternate, each lowering the visited points by one level.
         ' This stops when a forward pass finds no point still limited by its level.

@@ -45,6 +45,18 @@ Public Class c_DXF_Matrix
     Public Function Cell_Center(ByVal X As Int32, ByVal Y As Int32) As Point4D
         Return New Point4D((X + 0.5) * RX + MX, (Y + 0.5) * RY + MY, 0, 0)
     End Function
+    ''' <summary>
+    ''' UX and UY are upper bounds: A gets UX + 1 rows of UY + 1 fresh entries (new lists, False).
+    ''' </summary>
+    Private Shared Sub Create(Of T As New)(ByRef A As T()(), ByVal UX As Int32, ByVal UY As Int32)
+        ReDim A(UX)
+        For X As Int32 = 0 To UX
+            ReDim A(X)(UY)
+            For Y As Int32 = 0 To UY
+                A(X)(Y) = New T
+            Next
+        Next
+    End Sub
     Public Sub Update_All()
         ' Range is never Int32.MinValue in the calls shown, so this forces Get_I to rebuild
         ' against the new cells.
@@ -59,8 +71,8 @@ Public Class c_DXF_Matrix
         For I = 0 To DXF.C_Lines - 1
             With DXF.Lines(I)
                 For X = CellX(Min(.StartPoint.X, .EndPoint.X)) To CellX(Max(.StartPoint.X, .EndPoint.X))
-                    For Y = CellY(Min(.StartPoint.Y, .EndPoint.Y)) To CellY(Max(.StartPoint.Y, .EndPoint.Y))
-                        AddIfTrue(LineCells(X)(Y), SquaredDistance2D(DXF.Lines(I), Cell_Center(X, Y)) < DA, I)
+                    For Y As Integer = CellY(Min(.StartPoint.Y, .EndPoint.Y)) To CellY(Max(.StartPoint.Y, .EndPoint.Y))
+                        Lists.AddIfTrue(LineCells(X)(Y), _Linie.SquaredDistance2D(DXF.Lines(I), Cell_Center(X, Y)) < DA, I)
                     Next
                 Next
             End With
@@ -70,7 +82,7 @@ Public Class c_DXF_Matrix
         ' Returns True only if every cell from 10 to Size - 10 on both axes is empty, meaning all
         ' lines lie in the outer band.
         For X = 10 To Size - 10
-            For Y = 10 To Size - 10
+            For Y As Integer = 10 To Size - 10
                 If LineCells(X)(Y).Count <> 0 Then Return False
             Next
         Next
@@ -92,11 +104,11 @@ Public Class c_DXF_Matrix
 
         LS = New List(Of Int32)
         For X = Clamp(IX - Range, 0, Size - 1) To Clamp(IX + Range, 0, Size - 1)
-            For Y = Clamp(IY - Range, 0, Size - 1) To Clamp(IY + Range, 0, Size - 1)
+            For Y As Integer = Clamp(IY - Range, 0, Size - 1) To Clamp(IY + Range, 0, Size - 1)
                 For Each I In LineCells(X)(Y)
                     If DXF.Lines(I).Aktiv Then
                         ' A line usually spans several cells, so duplicates are filtered here.
-                        AddIfUnique(LS, I)
+                        Lists.AddIfUnique(LS, I)
                     End If
                 Next
             Next
@@ -125,7 +137,7 @@ Public Class c_DXF_Matrix
 
         LS = New List(Of Int32)
         For Each I In Get_I(P, Range)
-            AddIfUnique(LS, I)
+            Lists.AddIfUnique(LS, I)
         Next
 
         LU_List = LS
@@ -158,10 +170,10 @@ Public Class c_DXF_Matrix
 
         For S = 0 To 10
             For Each L In Get_L(P, S)
-                If (Not Endpunkte_Only OrElse L.StartPoint.Radius = 1) AndAlso SIL(NP, SquaredDistance2D(P, L.StartPoint), BA, L) Then
+                If (Not Endpunkte_Only OrElse L.StartPoint.Radius = 1) AndAlso _Linie.SIL(NP, _Punkt.SquaredDistance2D(P, L.StartPoint), BA, L) Then
 
                 End If
-                If (Not Endpunkte_Only OrElse L.EndPoint.Radius = 1) AndAlso SIL(NP, SquaredDistance2D(P, L.EndPoint), BA, L) Then
+                If (Not Endpunkte_Only OrElse L.EndPoint.Radius = 1) AndAlso _Linie.SIL(NP, _Punkt.SquaredDistance2D(P, L.EndPoint), BA, L) Then
 
                 End If
             Next
@@ -205,7 +217,7 @@ Public Class c_DXF_Matrix
         For S = 0 To 10 Step 2
             For Each I In Get_I(P, S)
                 With DXF.Lines(I)
-                    If SITL(NI, Ingore_Used OrElse Not .Used, SquaredDistance2D(DXF.Lines(I), P), BA, I) Then
+                    If IntHelpers.SITL(NI, Ingore_Used OrElse Not .Used, _Linie.SquaredDistance2D(DXF.Lines(I), P), BA, I) Then
 
                     End If
                 End With
@@ -222,11 +234,11 @@ Public Class c_DXF_Matrix
             ' Each line competes for whichever slot currently holds the larger best distance. The
             ' first line goes to slot 2.
             If BA1 > BA2 Then
-                If SetTrackedLower(NI1, SquaredDistance2D(DXF.Lines(I), P), BA1, I) Then
+                If SetTrackedLower(NI1, _Linie.SquaredDistance2D(DXF.Lines(I), P), BA1, I) Then
 
                 End If
             Else
-                If SetTrackedLower(NI2, SquaredDistance2D(DXF.Lines(I), P), BA2, I) Then
+                If SetTrackedLower(NI2, _Linie.SquaredDistance2D(DXF.Lines(I), P), BA2, I) Then
 
                 End If
             End If
@@ -250,9 +262,9 @@ Public Class c_DXF_Matrix
         For Each L In FL
             ' Endpoints contained in TK are skipped. The P <> N test below rejects zero-length
             ' branches.
-            For Each N In {L.StartPoint, L.EndPoint}.Where(Function(x) Not TK.Incl_P(x))
+            For Each N As Point4D In {L.StartPoint, L.EndPoint}.Where(Function(x) Not TK.Incl_P(x))
                 Dim NK As New Contour({P, N})
-                If Not Enthält(NZ, NK) AndAlso P <> N Then NZ.Add(NK)
+                If Not Lists.Enthält(NZ, NK) AndAlso P <> N Then NZ.Add(NK)
             Next
         Next
         Return NZ
@@ -265,16 +277,16 @@ Public Class c_DXF_Matrix
         For Each L In Get_L(Winkel_S, 1)
             ' A squared distance of 0.0000001 is a join tolerance of about 0.00032 units. Points
             ' already in K or TK are skipped so the branch cannot loop.
-            If SquaredDistance2D(Winkel_S, L.EndPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.StartPoint) < 179 AndAlso Not K.Incl_P(L.StartPoint) AndAlso Not TK.Incl_P(L.StartPoint) Then
-                AddIfUnique(Neue_Punkte, L.StartPoint)
+            If _Punkt.SquaredDistance2D(Winkel_S, L.EndPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.StartPoint) < 179 AndAlso Not K.Incl_P(L.StartPoint) AndAlso Not TK.Incl_P(L.StartPoint) Then
+                Lists.AddIfUnique(Neue_Punkte, L.StartPoint)
             End If
-            If SquaredDistance2D(Winkel_S, L.StartPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.EndPoint) < 179 AndAlso Not K.Incl_P(L.EndPoint) AndAlso Not TK.Incl_P(L.EndPoint) Then
-                AddIfUnique(Neue_Punkte, L.EndPoint)
+            If _Punkt.SquaredDistance2D(Winkel_S, L.StartPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.EndPoint) < 179 AndAlso Not K.Incl_P(L.EndPoint) AndAlso Not TK.Incl_P(L.EndPoint) Then
+                Lists.AddIfUnique(Neue_Punkte, L.EndPoint)
             End If
         Next
 
         ' Auffächern
-        For N = 1 To Neue_Punkte.Count - 1
+        For N As Integer = 1 To Neue_Punkte.Count - 1
             Zweige.Add(K.Copy(False, False))
             Zweige.Last.Add(Neue_Punkte(N))
         Next
@@ -293,7 +305,7 @@ Public Class c_DXF_Matrix
         ' The budget is 150 ms, but it drops to 50 ms if any of the last five mouse moves was
         ' above 20 px.
         For Z = LMT.Count - 1 To Max(LMT.Count - 5, 0) Step -1
-            SetIf(Max_MS, LMT(Z) > 20, 50)
+            IntHelpers.SetIf(Max_MS, LMT(Z) > 20, 50)
         Next
 
 
@@ -302,7 +314,7 @@ Public Class c_DXF_Matrix
         Do
             ' The clock is read only on every 20th pass to keep the loop cheap. The search also
             ' stops at more than 500 open branches, or when none are left.
-            If Zweige.Count = 0 OrElse (Post_Inc(Loop_Count, 1, Int32.MaxValue) Mod 20 = 0 AndAlso (Millisekunden(t1) > Max_MS OrElse Zweige.Count > 500)) Then Exit Do
+            If Zweige.Count = 0 OrElse (IntHelpers.Post_Inc(Loop_Count, 1, Int32.MaxValue) Mod 20 = 0 AndAlso (Millisekunden(t1) > Max_MS OrElse Zweige.Count > 500)) Then Exit Do
 
             Dim Zweig = Shortest(Zweige, Int32.MinValue)
 
@@ -315,11 +327,11 @@ Public Class c_DXF_Matrix
             Dim Neue As New Point4D(Double.MinValue)
             Dim Erweitert = False
             For Each L In Get_L(Winkel_S, 1)
-                If SquaredDistance2D(Winkel_S, L.EndPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.StartPoint) < 179 AndAlso Not Zweig.Incl_P(L.StartPoint) Then
+                If _Punkt.SquaredDistance2D(Winkel_S, L.EndPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.StartPoint) < 179 AndAlso Not Zweig.Incl_P(L.StartPoint) Then
                     ' Points contained in TK are accepted only when this line holds the target.
                     If Not TK.Incl_P(L.StartPoint) OrElse P_auf_L(L, Ziel, 0.000001) Then Neue = L.StartPoint
                 End If
-                If SquaredDistance2D(Winkel_S, L.StartPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.EndPoint) < 179 AndAlso Not Zweig.Incl_P(L.EndPoint) Then
+                If _Punkt.SquaredDistance2D(Winkel_S, L.StartPoint) <= 0.0000001 AndAlso P_Linienwinkel(Winkel_P, Winkel_S, L.EndPoint) < 179 AndAlso Not Zweig.Incl_P(L.EndPoint) Then
                     If Not TK.Incl_P(L.EndPoint) OrElse P_auf_L(L, Ziel, 0.000001) Then Neue = L.EndPoint
                 End If
 
@@ -352,7 +364,7 @@ Public Class c_DXF_Matrix
         Loop
 
         ' Kontur nicht gefunden: von Start und Ziel aus gleichzeitig suchen
-        Dim MI As Double = Distance2D(Start, Ziel) * 5
+        Dim MI As Double = _Punkt.Distance2D(Start, Ziel) * 5
 
         For Iteration = 2 To 3
             t1 = Now
@@ -393,7 +405,7 @@ Public Class c_DXF_Matrix
                         End If
                     Next
                 End If
-            Loop Until Post_Inc(Loop_Count, 1, Int32.MaxValue) Mod 20 = 0 AndAlso Millisekunden(t1) > Max_MS
+            Loop Until IntHelpers.Post_Inc(Loop_Count, 1, Int32.MaxValue) Mod 20 = 0 AndAlso Millisekunden(t1) > Max_MS
         Next
 
 
@@ -422,8 +434,8 @@ Public Class c_DXF_Matrix
                         ' In pass RR = 0 a line must match the layer, and its start Z must be
                         ' within 0.001. Pass RR = 1 drops both conditions.
                         If Not .Used AndAlso (RR = 1 OrElse (Math.Abs(.StartPoint.Z - P.Z) < 0.001 AndAlso .Layer = Layer)) Then
-                            If SquaredDistance2D(P, .StartPoint) <= RD OrElse SquaredDistance2D(P, .EndPoint) <= RD Then
-                                If SquaredDistance2D(P, .StartPoint) < SquaredDistance2D(P, .EndPoint) Then
+                            If _Punkt.SquaredDistance2D(P, .StartPoint) <= RD OrElse _Punkt.SquaredDistance2D(P, .EndPoint) <= RD Then
+                                If _Punkt.SquaredDistance2D(P, .StartPoint) < _Punkt.SquaredDistance2D(P, .EndPoint) Then
                                     Alle.Add(New c_Fortsetzung(.StartPoint, .EndPoint, I, 1))
                                 Else
                                     Alle.Add(New c_Fortsetzung(.EndPoint, .StartPoint, I, -1))
@@ -443,7 +455,7 @@ Public Class c_DXF_Matrix
                     For Each F In Alle
                         ' With several candidates, the one whose direction best matches the last
                         ' line of Vorschau wins.
-                        Dim W = Distance2D(Dir_Vec(New Segment2(F.LastPoint, F.Point), 1), Dir_Vec(Vorschau.L_Line, 1))
+                        Dim W = _Punkt.Distance2D(Dir_Vec(New Segment2(F.LastPoint, F.Point), 1), Dir_Vec(Vorschau.L_Line, 1))
                         If W < BW Then
                             BW = W
                             B = F
@@ -454,7 +466,7 @@ Public Class c_DXF_Matrix
                         ' Candidates whose LastPoint is no farther from P than the chosen one's
                         ' are also marked used, so they are not offered again.
                         For Each F In Alle
-                            If SquaredDistance2D(P, F.LastPoint) <= SquaredDistance2D(P, B.LastPoint) Then DXF.Lines(F.Index).Used = True
+                            If _Punkt.SquaredDistance2D(P, F.LastPoint) <= _Punkt.SquaredDistance2D(P, B.LastPoint) Then DXF.Lines(F.Index).Used = True
                         Next
                     End If
 
@@ -469,10 +481,10 @@ Public Class c_DXF_Matrix
         For Each NI In Get_I(P, 1)
             With DXF.Lines(NI)
                 If Not .Used Then
-                    If SetIfLower(SquaredDistance2D(P, .StartPoint), WXY) Then
+                    If SetIfLower(_Punkt.SquaredDistance2D(P, .StartPoint), WXY) Then
                         Ergebnis = New c_Fortsetzung(.StartPoint, .EndPoint, NI, 1)
                     End If
-                    If SetIfLower(SquaredDistance2D(P, .EndPoint), WXY) Then
+                    If SetIfLower(_Punkt.SquaredDistance2D(P, .EndPoint), WXY) Then
                         Ergebnis = New c_Fortsetzung(.EndPoint, .StartPoint, NI, -1)
                     End If
                 End If
@@ -511,7 +523,7 @@ Public Class c_DXF_Matrix
 
         ' anliegende werte fixieren
         For X = 0 To Size - 1
-            For Y = 0 To Size - 1
+            For Y As Integer = 0 To Size - 1
                 Dim P = Cell_Center(X, Y)
                 If Not Matrix_Lines(X)(Y) Then
                     ' A cell is selected if any of its four corners lies on the requested side of
@@ -528,12 +540,12 @@ Public Class c_DXF_Matrix
 
         Dim Lines As New List(Of Segment2)
         For X = 0 To Size - 1
-            For Y = 0 To Size - 1
+            For Y As Integer = 0 To Size - 1
                 If Matrix_Lines(X)(Y) Then
                     For Each I In LineCells(X)(Y)
                         ' Without Unique, a line is listed once for each selected cell it is filed
                         ' in.
-                        If DXF.Lines(I).Aktiv Then If Unique Then AddIfUnique(Lines, DXF.Lines(I)) Else Lines.Add(DXF.Lines(I))
+                        If DXF.Lines(I).Aktiv Then If Unique Then Lists.AddIfUnique(Lines, DXF.Lines(I)) Else Lines.Add(DXF.Lines(I))
                     Next
                 End If
             Next
@@ -543,10 +555,10 @@ Public Class c_DXF_Matrix
     Public Function Get_Umfeld(ByVal P As Point4D, ByVal R As Double) As List(Of Segment2)
         Dim Liste As New List(Of Segment2)
         For X = CellX(P.X - R) To CellX(P.X + R)
-            For Y = CellY(P.Y - R) To CellY(P.Y + R)
+            For Y As Integer = CellY(P.Y - R) To CellY(P.Y + R)
                 For Each I In LineCells(X)(Y)
                     ' A line spanning several cells in range is added once per cell.
-                    If DXF.Lines(I).Aktiv AndAlso Distance2D(DXF.Lines(I), P) <= R Then Liste.Add(DXF.Lines(I))
+                    If DXF.Lines(I).Aktiv AndAlso _Linie.Distance2D(DXF.Lines(I), P) <= R Then Liste.Add(DXF.Lines(I))
                 Next
             Next
         Next
@@ -556,7 +568,7 @@ Public Class c_DXF_Matrix
         Dim Liste As New List(Of Segment2)
         ' Only the single cell containing P is searched.
         For Each I In LineCells(CellX(P.X))(CellY(P.Y))
-            AddIfTrue(Liste, (DXF.Lines(I).Aktiv AndAlso P_auf_L(DXF.Lines(I), P, 0.000001)), DXF.Lines(I))
+            Lists.AddIfTrue(Liste, (DXF.Lines(I).Aktiv AndAlso P_auf_L(DXF.Lines(I), P, 0.000001)), DXF.Lines(I))
         Next
         Return Liste
     End Function

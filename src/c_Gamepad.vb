@@ -150,7 +150,7 @@ Public Class c_Gamepad
 
         With CNC
 
-            If Not .Modus(ControlMessage.Unlocked) AndAlso Not .Modus(ControlMessage.Manual) Then
+            If Not .Modus(ControlMessage.Frei) AndAlso Not .Modus(ControlMessage.Manual) Then
                 Exit Sub
             End If
 
@@ -210,9 +210,9 @@ Public Class c_Gamepad
             ' Left lowers the spindle override by 0.5 and right raises it by 0.25 per step,
             ' clamped to 0..200. The delay starts at 35 ms and shrinks by 1 per step to a minimum
             ' of 2 ms, so holding accelerates.
-            While IntHelpers.Contains(State.PointOfView, 27000, 9000) AndAlso Not CNC.HR.S_EN
+            While IntHelpers.Contains(State.PointOfView, 27000, 9000) AndAlso Not CNC.HR.SpindleOverrideEnabled
 
-                CNC.S_OVR = Clamp(CNC.S_OVR + Translate(State.PointOfView, {27000, 9000}, {-0.5, 0.25}, 0), 0, 200)
+                CNC.S_OVR = Clamp(CNC.S_OVR + IntHelpers.Translate(State.PointOfView, {27000, 9000}, {-0.5, 0.25}, 0), 0, 200)
 
                 DoEvents_Sleep(Max(G.Post_Dec(1, Integer.MinValue), 2))
                 State = GP_State()
@@ -291,12 +291,12 @@ Public Class c_Gamepad
 
         With CNC
 
-            If Not .HR.F_EN Then
-                .F_OVR = Clamp(.F_OVR + Translate(State.PointOfView, {18000, 0}, {-0.5, 0.25}, 0), 0, 100)
+            If Not .HR.FeedOverrideEnabled Then
+                .F_OVR = Clamp(.F_OVR + IntHelpers.Translate(State.PointOfView, {18000, 0}, {-0.5, 0.25}, 0), 0, 100)
             End If
 
-            If Not .HR.S_EN Then
-                .S_OVR = Clamp(.S_OVR + Translate(State.PointOfView, {27000, 9000}, {-0.5, 0.25}, 0), 0, 200)
+            If Not .HR.SpindleOverrideEnabled Then
+                .S_OVR = Clamp(.S_OVR + IntHelpers.Translate(State.PointOfView, {27000, 9000}, {-0.5, 0.25}, 0), 0, 200)
             End If
 
         End With
@@ -315,10 +315,10 @@ Public Class c_Gamepad
     Private Function C(V As Integer, Optional Faktor As Double = 100) As Double
         Const D As Double = 0.1
         Dim DV As Double = (V - Center) / (32768)
-        If Abs(DV) < D Then
+        If Math.Abs(DV) < D Then
             C = 0
         Else
-            C = (Abs(DV) - D) * (Faktor / (1 - D)) * Sign(DV)
+            C = (Math.Abs(DV) - D) * (Faktor / (1 - D)) * Math.Sign(DV)
         End If
     End Function
 
@@ -337,17 +337,17 @@ Public Class c_Gamepad
     Private Function Speed(S As JoyinfoEX, Dir As Point4D) As Double
         With CNC
 
-            Dim F1 As Double = .GP.F1 / 100
-            Dim F2 As Double = .GP.F2 / 100
-            ' The Z slider blends between GP.F1 and GP.F2 percent of the axis maximum feed.
-            Dim FC As Double = F1 + Abs((C(S.Z, 1))) * (F2 - F1)
+            Dim F1 As Double = .GP.Feed1 / 100
+            Dim F2 As Double = .GP.Feed2 / 100
+            ' The Z slider blends between GP.Feed1 and GP.Feed2 percent of the axis maximum feed.
+            Dim FC As Double = F1 + Math.Abs((C(S.Z, 1))) * (F2 - F1)
 
             ' The 1.0001 keeps E - 1 above zero when EXP is 0, where the curve is nearly linear.
             ' With EXP = 1 and half deflection, the factor is (sqrt 3 - 1) / 2, about 0.37.
             Dim E As Double = 1.0001 + .GP.EXP * 2
-            Dim FX As Double = (E ^ Abs(Dir.X / 100) - 1) / (E - 1)
-            Dim FY As Double = (E ^ Abs(Dir.Y / 100) - 1) / (E - 1)
-            Dim FZ As Double = (E ^ Abs(Dir.Z / 100) - 1) / (E - 1)
+            Dim FX As Double = (E ^ Math.Abs(Dir.X / 100) - 1) / (E - 1)
+            Dim FY As Double = (E ^ Math.Abs(Dir.Y / 100) - 1) / (E - 1)
+            Dim FZ As Double = (E ^ Math.Abs(Dir.Z / 100) - 1) / (E - 1)
             Return VEC_L(New Point4D(FX * .Fmax(Axis.X) * FC, FY * .Fmax(Axis.Y) * FC, FZ * .Fmax(Axis.Z) * FC, 0))
 
         End With
@@ -358,7 +358,7 @@ Public Class c_Gamepad
         With CNC
 
             ' If another owner holds the lock, no motion starts.
-            If Not .Lock(ControlMessage.GP) Then
+            If Not .Lock(ControlMessage.Gamepad) Then
                 Exit Sub
             End If
 
@@ -378,12 +378,12 @@ Public Class c_Gamepad
                 Else
                     Direction = Dir(State)
                     For A As Axis = Axis.X To Axis.Z
-                        ' Each axis may change by at most GP.SNS per poll, and a reversal must
+                        ' Each axis may change by at most GP.Sensitivity per poll, and a reversal must
                         ' pass through zero first, so motion never flips sign in one step.
-                        If Abs(Direction(A) - Old_Dir(A)) > .GP.SNS Then
-                            Direction(A) = Old_Dir(A) + Sign(Direction(A) - Old_Dir(A)) * .GP.SNS
+                        If Math.Abs(Direction(A) - Old_Dir(A)) > .GP.Sensitivity Then
+                            Direction(A) = Old_Dir(A) + Math.Sign(Direction(A) - Old_Dir(A)) * .GP.Sensitivity
                         End If
-                        If Direction(A) <> 0 AndAlso Old_Dir(A) <> 0 AndAlso Sign(Direction(A)) <> Sign(Old_Dir(A)) Then
+                        If Direction(A) <> 0 AndAlso Old_Dir(A) <> 0 AndAlso Math.Sign(Direction(A)) <> Math.Sign(Old_Dir(A)) Then
                             Direction(A) = 0
                         End If
 

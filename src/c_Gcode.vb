@@ -47,10 +47,10 @@ Public Class c_Gcode
         Return Format_Gcode_Number(V, Unit2.Length_CNC, Scale, Format)
     End Function
     Public Function Format_F(V As Double) As String
-        Return Format_Gcode_Number(V, Unit2.Feed_CNC, PP.C_F.Scale, PP.C_F.Format)
+        Return Format_Gcode_Number(V, Unit2.Feed_CNC, PP.CoordF.Scale, PP.CoordF.Format)
     End Function
     Public Function Format_S(V As Double) As String
-        Return Format_Gcode_Number(V, Unit2.rpm, PP.C_S.Scale, PP.C_S.Format)
+        Return Format_Gcode_Number(V, Unit2.rpm, PP.CoordS.Scale, PP.CoordS.Format)
     End Function
     Public Function Sonderzeichen_Ersetzen(S As String) As String
         If S Is Nothing OrElse S = "" Then Return ""
@@ -68,10 +68,10 @@ Public Class c_Gcode
     End Sub
 
     Private Sub Add_Code(S$)
-        If PP.C_N.Enable AndAlso Not S.Contains("<!N>") AndAlso PP.Special_Formatter = SerialFormat.Default_ Then
+        If PP.CoordN.Enable AndAlso Not S.Contains("<!N>") AndAlso PP.Special_Formatter = SerialFormat.Off Then
             ' Lines containing <!N> get no line number and the marker is removed. Special
             ' formatters number lines themselves.
-            Code.Add(PP.C_N.Name + Format(IntHelpers.Post_Inc(N_Last, CInt(PP.C_N.Scale), Integer.MaxValue), PP.C_N.Format).PadLeft(PP.C_N.Format.Length, " "c) + PP.Delimiter + S)
+            Code.Add(PP.CoordN.Name + Format(IntHelpers.Post_Inc(N_Last, CInt(PP.CoordN.Scale), Integer.MaxValue), PP.CoordN.Format).PadLeft(PP.CoordN.Format.Length, " "c) + PP.Delimiter + S)
         Else
             Code.Add(S.Replace("<!N>", ""))
         End If
@@ -90,7 +90,7 @@ Public Class c_Gcode
             ' Tool-change text is written only between two different tools, never for the first
             ' tool.
             If Line_L.Tool = "" OrElse TLS.Tools_Verschieden(T, Line_L.Tool) Then
-                Sim_List.Add(New c_Simitem(Ü("OP_Toolchange", Nothing) & ": " & T_No_Klammer_Name(T), 1))
+                Sim_List.Add(New c_Simitem(Ü("OP_Toolchange") & ": " & T_No_Klammer_Name(T), 1))
                 String_Lists.AddIfUnique(Tool_List, T_No_Klammer_Name(T), True)
                 If Line_L.Tool <> "" Then Parse_Tool_Str(PP.TXT_Tool_Change, T)
             End If
@@ -130,13 +130,13 @@ Public Class c_Gcode
 
 
     Private Sub Tool_Before_Use(T$)
-        If TLS.GV(ToolProperty.Cool_Mist, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Mist_on)
-        If TLS.GV(ToolProperty.Cool_Flood, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Flood_on)
+        If TLS.GetValue(ToolProperty.Cool_Mist, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Mist_on)
+        If TLS.GetValue(ToolProperty.Cool_Flood, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Flood_on)
     End Sub
     Private Sub Tool_After_Use(T$)
         If T <> "" Then
-            If TLS.GV(ToolProperty.Cool_Mist, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Mist_off)
-            If TLS.GV(ToolProperty.Cool_Flood, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Flood_off)
+            If TLS.GetValue(ToolProperty.Cool_Mist, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Mist_off)
+            If TLS.GetValue(ToolProperty.Cool_Flood, T) = 1 Then Parse_Tool_Str(PP.TXT_Cool_Flood_off)
         End If
     End Sub
     Public Sub Prog_Start(T$)
@@ -174,8 +174,8 @@ Public Class c_Gcode
 
         ' Only the first 101 lines are searched for the <tools> and <time> placeholders. Text
         ' before "<" and after ">" on the <tools> line becomes the wrapper for each tool line.
-        For N = 0 To mathematik.Min(100, Code.Count - 1)
-            If Enthält(Code(N), "<tools>") Then
+        For N As Integer = 0 To mathematik.Min(100, Code.Count - 1)
+            If Strings.Enthält(Code(N), "<tools>") Then
                 Rahmen_L = Bis_First(Code(N), "<"c, False)
                 Rahmen_R = Ab_Last(Code(N), ">"c, False)
             End If
@@ -185,16 +185,16 @@ Public Class c_Gcode
         If Rahmen_L.Trim = "" Then Rahmen_L &= "("
 
         Dim TT$ = ""
-        For Each S In Tool_List
+        For Each S As String In Tool_List
             TT &= Rahmen_L & Sonderzeichen_Ersetzen(S) & Rahmen_R & vbNewLine
         Next
         TT = TT.TrimEnd
         Dim ZT$ = Sonderzeichen_Ersetzen(Zeit_Str(Prog_Time))
 
-        For N = 0 To mathematik.Min(100, Code.Count - 1)
+        For N As Integer = 0 To mathematik.Min(100, Code.Count - 1)
             ' The whole placeholder line is replaced by one entry that holds all tool lines
             ' separated by newlines.
-            If Enthält(Code(N), "<tools>") Then Code(N) = TT
+            If Strings.Enthält(Code(N), "<tools>") Then Code(N) = TT
             Replace_Me(Code(N), "<time>", ZT)
 
         Next
@@ -218,7 +218,7 @@ Public Class c_Gcode
         Replace_Me(S, "<d>", CStr(T_D(T)))
         ' The tool comment is quoted, inner quotes are removed, and line breaks become <NL>, so
         ' the split below cannot break it across lines.
-        Replace_Me(S, "<i>", """" & TLS.GS(ToolProperty.Comment, T, False, -1).Replace("""", "").Replace(vbNewLine, "<NL>").Replace(vbCr, "<NL>").Replace(vbLf, "<NL>") & """")
+        Replace_Me(S, "<i>", """" & TLS.GetString(ToolProperty.Comment, T, False, -1).Replace("""", "").Replace(vbNewLine, "<NL>").Replace(vbCr, "<NL>").Replace(vbLf, "<NL>") & """")
         Replace_Me(S, "<f>", Format_F(Me.FeedXY))
         Replace_Me(S, "<s>", Format_S(Me.RPM))
 
@@ -231,7 +231,7 @@ Public Class c_Gcode
         ' Lines marked <!L> are dropped for laser tools; for other tools only the marker is
         ' removed.
         For Each z In Split_Str(Sonderzeichen_Ersetzen(S), vbCrLf, False, False)
-            If Not L OrElse Not Enthält(z, "<!L>") Then Me.Write_Code_Line(Remove(z, "<!L>"))
+            If Not L OrElse Not Strings.Enthält(z, "<!L>") Then Me.Write_Code_Line(Remove(z, "<!L>"))
         Next
     End Sub
 
@@ -336,7 +336,7 @@ Public Class c_Gcode
         Me.G01(P.X, P.Y, P.Z, Fast)
     End Sub
     Public Sub Prog_Kontur(K As Contour, PZ As Double)
-        For p = 0 To K.Count - 1
+        For p As Integer = 0 To K.Count - 1
             Me.G01_XYZ(K.Points(p), PZ)
         Next
     End Sub
@@ -352,7 +352,7 @@ Public Class c_Gcode
             ' With relative IJ the centre offset gets Nullpunkt added here because formatting
             ' subtracts it again, so the written value is M minus the current position. Example:
             ' M.X=10, Pos.X=4, Nullpunkt.X=2 gives 8, written as 6.
-            Me.MoveCore(If(CW, 2, 3), P.X, P.Y, PZ, PickDouble(PP.IJ_Rel, M.X - Pos.X + Nullpunkt.X, M.X), PickDouble(PP.IJ_Rel, M.Y - Pos.Y + Nullpunkt.Y, M.Y), PickDouble(Fast, FeedXY, FeedZ), RPM)
+            Me.MoveCore(If(CW, 2, 3), P.X, P.Y, PZ, PickDouble(PP.IJRelative, M.X - Pos.X + Nullpunkt.X, M.X), PickDouble(PP.IJRelative, M.Y - Pos.Y + Nullpunkt.Y, M.Y), PickDouble(Fast, FeedXY, FeedZ), RPM)
         End If
         ' Arc points are always generated. With arcs enabled they only feed the preview;
         ' otherwise, or while Flooper buffers, they are written as G01 segments.
@@ -379,7 +379,7 @@ Public Class c_Gcode
         If Startwinkel <> Double.MinValue Then WS = Startwinkel
         Dim ZStart = Pos.Z
         Me.LinearMoveXY(_Punkt.Winkel_Abstand(M, WS, R), Fast)
-        For N = 1 To Teilungen
+        For N As Integer = 1 To Teilungen
             Me.G23(M, _Punkt.Winkel_Abstand(M, WS + Winkel / Teilungen * N * PickDouble(CW, -1, 1), R), CW, ZStart + (PZ - ZStart) / Teilungen * N, Fast)
         Next
     End Sub
@@ -388,7 +388,7 @@ Public Class c_Gcode
 
         ' Past a million moves in default path mode, the user is asked whether to continue.
         ' Declining sets Escape, which makes every later MoveCore return at once.
-        If Line_C > 1000000 AndAlso ReadInvertedAndSetFlag(Time_Warning) AndAlso PM = PathMode.Default_ AndAlso Not MessageDialog.Yes_No("MSG_Prog_Time_Warning", Nothing) Then
+        If Line_C > 1000000 AndAlso ReadInvertedAndSetFlag(Time_Warning) AndAlso PM = PathMode.DXF AndAlso Not MessageDialog.Yes_No("MSG_Prog_Time_Warning", Nothing) Then
             Escape = True
         End If
 
@@ -402,20 +402,20 @@ Public Class c_Gcode
         If Simulating Then Me.Line_L = CLL : Exit Sub
 
 
-        CLL.TextX = Me.Format_Weg(PX - Nullpunkt.X, PP.C_X.Scale, PP.C_X.Format)
-        CLL.TextY = Me.Format_Weg(PY - Nullpunkt.Y, PP.C_Y.Scale, PP.C_Y.Format)
+        CLL.TextX = Me.Format_Weg(PX - Nullpunkt.X, PP.CoordX.Scale, PP.CoordX.Format)
+        CLL.TextY = Me.Format_Weg(PY - Nullpunkt.Y, PP.CoordY.Scale, PP.CoordY.Format)
         ' Z scale is negated because internal Z is positive below the surface. With Z_Up_Dn, any Z
         ' at or above 0 writes Z_Up and anything deeper writes Z_Dn.
-        CLL.TextZ = Me.Format_Weg(PZ - Nullpunkt.Z, -PP.C_Z.Scale, PP.C_Z.Format)
-        If PP.Z_Up_Dn AndAlso PZ <= 0 Then CLL.TextZ = PP.Z_Up
-        If PP.Z_Up_Dn AndAlso PZ > 0 Then CLL.TextZ = PP.Z_Dn
-        CLL.TextI = Me.Format_Weg(I - Nullpunkt.X, PP.C_I.Scale, PP.C_I.Format)
-        CLL.TextJ = Me.Format_Weg(J - Nullpunkt.Y, PP.C_J.Scale, PP.C_J.Format)
+        CLL.TextZ = Me.Format_Weg(PZ - Nullpunkt.Z, -PP.CoordZ.Scale, PP.CoordZ.Format)
+        If PP.PlotAxisZ AndAlso PZ <= 0 Then CLL.TextZ = PP.ZUpCode
+        If PP.PlotAxisZ AndAlso PZ > 0 Then CLL.TextZ = PP.ZDownCode
+        CLL.TextI = Me.Format_Weg(I - Nullpunkt.X, PP.CoordI.Scale, PP.CoordI.Format)
+        CLL.TextJ = Me.Format_Weg(J - Nullpunkt.Y, PP.CoordJ.Scale, PP.CoordJ.Format)
         CLL.TextFeed = Me.Format_F(F)
         ' Rapid feed text uses F_G00Z when Z changes and F_G00 otherwise. F = -1 marks that no
         ' numeric feed applies.
-        If G = 0 AndAlso (PP.F_G00 <> "" OrElse PP.F_G00Z <> "") Then
-            CLL.TextFeed = PickString(Line_L.Point.Z <> PZ, PP.F_G00Z, PP.F_G00)
+        If G = 0 AndAlso (PP.RapidFeedXY <> "" OrElse PP.RapidFeedZ <> "") Then
+            CLL.TextFeed = PickString(Line_L.Point.Z <> PZ, PP.RapidFeedZ, PP.RapidFeedXY)
             F = -1
         End If
         CLL.TextSpeed = Me.Format_S(S)
@@ -424,11 +424,11 @@ Public Class c_Gcode
 
         ' Each axis is compared by its formatted text, not its value. A change smaller than the
         ' output precision writes nothing, and a disabled axis never triggers a line.
-        Dim CX As Boolean = ReadAndClearFlag(Force_Output) OrElse CLL.TextX <> Me.Line_L.TextX AndAlso PP.C_X.Enable
-        Dim CY As Boolean = ReadAndClearFlag(Force_Output) OrElse CLL.TextY <> Me.Line_L.TextY AndAlso PP.C_Y.Enable
-        Dim CZ As Boolean = ReadAndClearFlag(Force_Output) OrElse CLL.TextZ <> Me.Line_L.TextZ AndAlso PP.C_Z.Enable
+        Dim CX As Boolean = ReadAndClearFlag(Force_Output) OrElse CLL.TextX <> Me.Line_L.TextX AndAlso PP.CoordX.Enable
+        Dim CY As Boolean = ReadAndClearFlag(Force_Output) OrElse CLL.TextY <> Me.Line_L.TextY AndAlso PP.CoordY.Enable
+        Dim CZ As Boolean = ReadAndClearFlag(Force_Output) OrElse CLL.TextZ <> Me.Line_L.TextZ AndAlso PP.CoordZ.Enable
 
-        If PP.Is_2D AndAlso Pos.X = Double.MinValue AndAlso Pos.Y = Double.MinValue Then CX = False : CY = False : CZ = False
+        If PP.Is2D AndAlso Pos.X = Double.MinValue AndAlso Pos.Y = Double.MinValue Then CX = False : CY = False : CZ = False
 
         If CX OrElse CY OrElse CZ Then
             ' Blanking the last texts makes every axis differ, so the first move after Set_FS
@@ -436,18 +436,18 @@ Public Class c_Gcode
             If ReadAndClearFlag(Force_Coordinates) Then Me.Line_L.TextX = "" : Me.Line_L.TextY = "" : Me.Line_L.TextZ = ""
             ' Feed is forced only on non-rapid moves, so the first cutting move writes F.
             If G <> 0 AndAlso ReadAndClearFlag(Me.Force_Feed) Then Me.Line_L.TextFeed = ""
-            CLL.TextCode = PP.CMDS(G)
+            CLL.TextCode = PP.Commands(G)
 
             Dim W As New c_Gcode_Writer
             ' The command word is modal and is repeated only when it changes or CMD_Repeat is set.
             If PP.CMD_Repeat OrElse CLL.TextCode <> Me.Line_L.TextCode Then W.Add(CLL.TextCode, PP.CMD_Order)
-            W.Check(PP.C_X, PX, CLL.TextX, Me.Line_L.TextX)
-            W.Check(PP.C_Y, PY, CLL.TextY, Me.Line_L.TextY)
-            W.Check(PP.C_Z, PZ, CLL.TextZ, Me.Line_L.TextZ)
-            If G >= 2 Then W.Check(PP.C_I, I, CLL.TextI, Me.Line_L.TextI)
-            If G >= 2 Then W.Check(PP.C_J, J, CLL.TextJ, Me.Line_L.TextJ)
-            W.Check(PP.C_F, F, CLL.TextFeed, Me.Line_L.TextFeed)
-            W.Check(PP.C_S, S, CLL.TextSpeed, Me.Line_L.TextSpeed)
+            W.Check(PP.CoordX, PX, CLL.TextX, Me.Line_L.TextX)
+            W.Check(PP.CoordY, PY, CLL.TextY, Me.Line_L.TextY)
+            W.Check(PP.CoordZ, PZ, CLL.TextZ, Me.Line_L.TextZ)
+            If G >= 2 Then W.Check(PP.CoordI, I, CLL.TextI, Me.Line_L.TextI)
+            If G >= 2 Then W.Check(PP.CoordJ, J, CLL.TextJ, Me.Line_L.TextJ)
+            W.Check(PP.CoordF, F, CLL.TextFeed, Me.Line_L.TextFeed)
+            W.Check(PP.CoordS, S, CLL.TextSpeed, Me.Line_L.TextSpeed)
             W.Write_Output_Str()
             ' Line_L changes only when a line is written, so later comparisons are always against
             ' the last output line.
@@ -512,7 +512,7 @@ Public Class c_Gcode
                 G.DrawLine(Pen_Dashed_Crimson, 0, Y2SS(RM.Transform(Me.Sim_Area.MinCorner).Y), Sim_BMP.Width, Y2SS(RM.Transform(Me.Sim_Area.MinCorner).Y))
                 G.DrawString(Ü("Max_CNC_Prog_Depth", FormatValue(-Me.Sim_Area.MinCorner.Z, Einstellungen.Length_Calleza, "", True, -1, False, False, "")), ControlFactory.Font_Def, Brushes.Crimson, 10, Y2SS(RM.Transform(Me.Sim_Area.MinCorner).Y))
             End If
-            For N = 0 To DXF.C_Lines - 1
+            For N As Integer = 0 To DXF.C_Lines - 1
                 Draw_L(G, RM, DXF.Lines(N).StartPoint, DXF.Lines(N).EndPoint, Pens.Gray)
             Next
 
@@ -520,7 +520,7 @@ Public Class c_Gcode
             ' most the selected item's level, or at the program end.
             If Not mw.T_Sim.Enabled AndAlso Not mw.Sim_Maus_Scroll Then
                 Sim_Pos = Gcode.Prog_Length
-                For N = mw.Sim_Start_Item + 1 To Me.Sim_List.Count - 1
+                For N As Integer = mw.Sim_Start_Item + 1 To Me.Sim_List.Count - 1
                     If Me.Sim_List(N).Level <= Me.Sim_List(mw.Sim_Start_Item).Level Then
                         Sim_Pos = Sim(Me.Sim_List(N).Index - 1).Pos
                         Exit For
@@ -594,9 +594,9 @@ Public Class c_Gcode
             ' A known DXF thickness is offered as the default, and the answer is stored as
             ' positive.
             If Z0_Unten AndAlso Enum_Extensions.DoesNotContain(PM, New [Enum]() {PathMode.STL_FREI, PathMode.STL_BLOCK}) Then
-                If DXF_Thickness() <> -1 Then Standards.SD("MSG_Thickness", DXF_Thickness())
-                Nullpunkt.Z = Math.Abs(MessageDialog.Wert("MSG_Thickness", Standards.GD("MSG_Thickness", 3), Unit2.Length, 0.01, 1000000.0, Nothing))
-                Standards.SD("MSG_Thickness", Nullpunkt.Z)
+                If DXF_Thickness() <> -1 Then Standards.SetDouble("MSG_Thickness", DXF_Thickness())
+                Nullpunkt.Z = Math.Abs(MessageDialog.Wert("MSG_Thickness", Standards.GetDouble("MSG_Thickness", 3), Unit2.Length, 0.01, 1000000.0, Nothing))
+                Standards.SetDouble("MSG_Thickness", Nullpunkt.Z)
             End If
         End If
     End Sub
@@ -619,7 +619,7 @@ Public Class c_Gcode
     End Sub
 #Region "Special formatter"
     Public Sub Special_Formatter()
-        If PP.Special_Formatter = SerialFormat.Default_ Then Exit Sub
+        If PP.Special_Formatter = SerialFormat.Off Then Exit Sub
         Try
             ' Code is replaced only at the end. On any exception it stays unchanged.
             Dim Code_N As New List(Of String), Send_S As Boolean = True
@@ -663,11 +663,11 @@ Public Class c_Gcode
                     If Begins_With(Me.Code(C), {"G00", "G01", "G02", "G03"}) AndAlso S_Dwell <> 0 Then Code_N.Add("G04 S" & S_Dwell)
                 End If
             Next
-            If PP.C_N.Enable Then
+            If PP.CoordN.Enable Then
                 Dim N% = 1
                 ' Numbering restarts at 1 and steps by C_N.Scale.
                 For C = 0 To Code_N.Count - 1
-                    Code_N(C) = PP.C_N.Name + Format(IntHelpers.Post_Inc(N, CInt(PP.C_N.Scale), Integer.MaxValue), PP.C_N.Format).PadLeft(PP.C_N.Format.Length, " "c) + PP.Delimiter + Code_N(C)
+                    Code_N(C) = PP.CoordN.Name + Format(IntHelpers.Post_Inc(N, CInt(PP.CoordN.Scale), Integer.MaxValue), PP.CoordN.Format).PadLeft(PP.CoordN.Format.Length, " "c) + PP.Delimiter + Code_N(C)
                 Next
             End If
             Me.Code = Code_N
@@ -727,7 +727,7 @@ Public Class c_Gcode
         Dim SL = (Tiefe.ZPosition - Tiefe.PreviousZ) / EA / 2
 
         Dim S As Double = 0
-        For N = 0 To B.Count - 1
+        For N As Integer = 0 To B.Count - 1
             Dim K = B.Arcs(N)
             S += K.Länge
             If S < EA Then

@@ -8,7 +8,7 @@ Public Class c_Intpuma
     Size = Clamp(Delta, 0, 500)
     ReDim Matrix(Size - 1, Size - 1)
     For X = 0 To Size - 1
-      For Y = 0 To Size - 1
+      For Y As Integer = 0 To Size - 1
         Matrix(X, Y) = New List(Of PointLineHelpers.IntPoint)
       Next
     Next

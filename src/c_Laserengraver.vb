@@ -50,12 +50,12 @@ Public Class c_Laserengraver
         ' The two outermost rows and columns of the bicubic image take the nearest-neighbour
         ' values, so border pixels burn with the darkness that Create_Segmente tested.
         For X = 0 To Me.W - 1
-            For Y = 0 To 1
+            For Y As Integer = 0 To 1
                 Abbild_HQ.Pixels(X)(Y) = Abbild_LQ.Pixels(X)(Y)
                 Abbild_HQ.Pixels(X)(Me.H - Y - 1) = Abbild_LQ.Pixels(X)(Me.H - Y - 1)
             Next
         Next
-        For Y = 0 To Me.H - 1
+        For Y As Integer = 0 To Me.H - 1
             For X = 0 To 1
                 Abbild_HQ.Pixels(X)(Y) = Abbild_LQ.Pixels(X)(Y)
                 Abbild_HQ.Pixels(Me.W - X - 1)(Y) = Abbild_LQ.Pixels(Me.W - X - 1)(Y)
@@ -215,11 +215,11 @@ Public Class c_Laserengraver
         Else
             Prog_Fast()
         End If
-        Gcode.G00(0, 0, 0)
+        Gcode.RapidMove(0, 0, 0)
     End Sub
     Private Sub Move(X As Double, Y As Double, S As Double)
         ' The power fraction goes back to the 0..100 range given to the constructor.
-        Gcode.G0X(1, X * Grid, Y * Grid, 0, 0, 0, F, S * 100)
+        Gcode.MoveCore(1, X * Grid, Y * Grid, 0, 0, 0, F, S * 100)
     End Sub
     Private Sub Move_Fast(P As _Punkt.Point4D)
         Gcode.G00_XYZ(P.X * Grid, P.Y * Grid, 0)

@@ -26,7 +26,7 @@ Public Class c_Lizenz
     Private Function Send_Request(ByVal K As String, ByVal I As String, ByVal A As String, Optional ByVal M As String = "") As String
         If Not Internet.Available Then Return ""
         If I Is Nothing OrElse I = "" Then Return ""
-        Dim R_Adr As String = Replace("reg_v12_srv.php?k=<K>&v=12&i=<I>&a=<A>&m=<M>", {"<K>", "<I>", "<A>", "<M>"}, {K, I, A, M})
+        Dim R_Adr As String = Strings.Replace("reg_v12_srv.php?k=<K>&v=12&i=<I>&a=<A>&m=<M>", {"<K>", "<I>", "<A>", "<M>"}, {K, I, A, M})
         Return Internet.Download_Str(R_Adr, 5000)
     End Function
 
@@ -49,7 +49,7 @@ Public Class c_Lizenz
 
     Private Sub TH_REQ()
         Try
-            Async_WC.DownloadStringAsync(New Uri(Internet.Horst() + Replace("reg_v12_srv.php?k=<K>&v=12&i=<I>&a=<A>&m=<M>", {"<K>", "<I>", "<A>", "<M>"}, {TH_K, TH_I, TH_A, TH_M})))
+            Async_WC.DownloadStringAsync(New Uri(Internet.Horst() + Strings.Replace("reg_v12_srv.php?k=<K>&v=12&i=<I>&a=<A>&m=<M>", {"<K>", "<I>", "<A>", "<M>"}, {TH_K, TH_I, TH_A, TH_M})))
         Catch ex As Exception
 
         End Try
@@ -195,13 +195,13 @@ Mach_D_Registry:
     End Sub
 
     Public Sub Check_Key(ByVal K As String)
-        Key = Replace(K, {" ", "-"}, {"_", "_"})
+        Key = Strings.Replace(K, {" ", "-"}, {"_", "_"})
         If Key = "" Then Exit Sub
         If Key Is Nothing OrElse Key.Length < 4 Then MessageDialog.MSG(MSG_Unknown, {Key}, True) : Exit Sub
         If Key.Gleich("Offline") Then MessageDialog.MSG(MSG_Offline, {Key, Computer_ID()}, True) : Exit Sub
         Entered_Key = Key
 
-        Dim Reg As String = Replace(Key.ToUpperInvariant(), {"-", " ", "o", "O", "i", "I"}, {"_", "_", "0", "0", "1", "1"})
+        Dim Reg As String = Strings.Replace(Key.ToUpperInvariant(), {"-", " ", "o", "O", "i", "I"}, {"_", "_", "0", "0", "1", "1"})
 
         If Reg.StartsWith("REG_") Then
             If Not Internet.Download_Str("online.php", 2000) = "online" Then

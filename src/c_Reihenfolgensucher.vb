@@ -76,7 +76,7 @@ Public Class c_Reihenfolgensucher
                     ' Holes and circular pockets at the same start point (within 0.01), with the
                     ' same tool and matching or continuing depths, are taken together, shallowest
                     ' total depth first.
-                    Dim C As List(Of MachiningItem) = OBJ.Items.Where(Function(x) Not x.Selected AndAlso x.Order_Soll = Order AndAlso Enum_Extensions.Contains(x.Kind, ContourKind.Hole, ContourKind.Circular_Pocket) AndAlso x.RoughTool = Res.Item.RoughTool AndAlso (x.Tiefe_Start = Res.Item.Tiefe_Start OrElse x.Tiefe_Start.Ungefähr(Res.Item.Tiefe_Gesamt)) AndAlso Distance2D(x.Startpunkt, Res.Item.Startpunkt) < 0.01).ToList
+                    Dim C As List(Of MachiningItem) = OBJ.Items.Where(Function(x) Not x.Selected AndAlso x.Order_Soll = Order AndAlso Enum_Extensions.Contains(x.Kind, ContourKind.Hole, ContourKind.Circular_Pocket) AndAlso x.RoughTool = Res.Item.RoughTool AndAlso (x.Tiefe_Start = Res.Item.Tiefe_Start OrElse x.Tiefe_Start.Ungefähr(Res.Item.Tiefe_Gesamt)) AndAlso _Punkt.Distance2D(x.Startpunkt, Res.Item.Startpunkt) < 0.01).ToList
                     C.Sort(Function(A, B) A.Tiefe_Gesamt.CompareTo(B.Tiefe_Gesamt))
 
                     For Each OBJ As MachiningItem In C
@@ -112,7 +112,7 @@ Public Class c_Anfahrinfo
 
     Public Sub New(Item As MachiningItem, P_Last As Point4D, P_Start As Point4D, P_Ende As Point4D)
         Me.P_Ende = P_Ende
-        Abstand = Distance2D(P_Start, P_Last)
+        Abstand = _Punkt.Distance2D(P_Start, P_Last)
         Delta = P_Start - P_Last
         Me.Item = Item
     End Sub

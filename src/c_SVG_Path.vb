@@ -78,10 +78,10 @@ Public Class c_SVG_Path
                 Case "S" 'shorthand/smooth curveto
                     ' S and T take their first control point from Mirror of the previous reference
                     ' about Pos.
-                    Bezier(Pos, Mirror(Pos, L_CTRL_P), PA(0), PA(2))
+                    Bezier(Pos, _Punkt.Mirror(Pos, L_CTRL_P), PA(0), PA(2))
                     IDX += 4
                 Case "s"
-                    Bezier(Pos, Mirror(Pos, L_CTRL_P), PR(0), PR(2))
+                    Bezier(Pos, _Punkt.Mirror(Pos, L_CTRL_P), PR(0), PR(2))
                     IDX += 4
                 Case "Q" 'quadratic Bezier curveto
                     ' The Double.MinValue point stands for no second control point; Bezier uses
@@ -92,10 +92,10 @@ Public Class c_SVG_Path
                     Bezier(Pos, PR(0), PR(2), New _Punkt.Point4D(Double.MinValue))
                     IDX += 4
                 Case "T" 'Smooth quadratic Bezier curveto
-                    Bezier(Pos, Mirror(Pos, L_CTRL_P), PA(0), New _Punkt.Point4D(Double.MinValue))
+                    Bezier(Pos, _Punkt.Mirror(Pos, L_CTRL_P), PA(0), New _Punkt.Point4D(Double.MinValue))
                     IDX += 2
                 Case "t"
-                    Bezier(Pos, Mirror(Pos, L_CTRL_P), PR(0), New _Punkt.Point4D(Double.MinValue))
+                    Bezier(Pos, _Punkt.Mirror(Pos, L_CTRL_P), PR(0), New _Punkt.Point4D(Double.MinValue))
                     IDX += 2
                 Case "A" 'elliptical arc
                     ' Parameters: rx, ry, axis rotation, large arc flag, sweep flag, then the end

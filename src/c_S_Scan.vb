@@ -31,21 +31,21 @@ Public Class c_S_Scan
             ' With empty bounds, Punkte stays unallocated and Points stays empty.
             If LIMA.Bounds.IS_Empty Then Exit Sub
 
-            Min_X = LIMA.Bounds.MI.X
-            Min_Y = LIMA.Bounds.MI.Y
+            Min_X = LIMA.Bounds.MinCorner.X
+            Min_Y = LIMA.Bounds.MinCorner.Y
 
             ' Example: DX 95 with Raster 10 gives LX 10 and RX 9.5. Each axis has LX + 1 nodes, 0
             ' to LX.
-            LX = Math.Ceiling(LIMA.Bounds.DX / Raster)
-            LY = Math.Ceiling(LIMA.Bounds.DY / Raster)
+            LX = Math.Ceiling(LIMA.Bounds.Width / Raster)
+            LY = Math.Ceiling(LIMA.Bounds.Height / Raster)
 
-            RX = LIMA.Bounds.DX / LX
-            RY = LIMA.Bounds.DY / LY
+            RX = LIMA.Bounds.Width / LX
+            RY = LIMA.Bounds.Height / LY
 
             ReDim_Double_2D(Punkte, LX, LY, 0)
 
             For X = 0 To LX
-                For Y = 0 To LY
+                For Y As Integer = 0 To LY
                     Add_P(LIMA.Nearest_P(Punkt(X, Y)))
 
                     ' Above 1000 points the list is cleared and a locking message is raised.
@@ -87,7 +87,7 @@ Public Class c_S_Scan
     End Function
     Public Sub Create_Grid()
         For X = 0 To LX
-            For Y = 0 To LY
+            For Y As Integer = 0 To LY
                 Punkte(X)(Y) = Nearest_Measurement(Punkt(X, Y))
             Next
         Next

@@ -149,7 +149,7 @@ Public Class c_Setting
     End Function
     Public Sub Comment(Optional S As String = "")
         If Not Writing Then Return
-        Values("Comment" & Post_Inc(Comments, 1, Integer.MaxValue)) = S
+        Values("Comment" & IntHelpers.Post_Inc(Comments, 1, Integer.MaxValue)) = S
     End Sub
 
     Public Function CheckType(T As String) As Boolean
@@ -158,7 +158,7 @@ Public Class c_Setting
         ReadWriteString(AT, "Setting type")
 
         ' A file without a type is accepted; only a different non-empty type fails.
-        If AT <> "" AndAlso Ungleich(AT, T) Then
+        If AT <> "" AndAlso Strings.Ungleich(AT, T) Then
             MessageDialog.MSG("MSG_Wrong_Setting_Type", {FilePath}, True)
             Return False
         End If
@@ -179,7 +179,7 @@ Public Class c_Setting
         ' The four {PP_...} placeholders are replaced by texts from Ü.
         If ReadString.Contains("{") Then
             For Each KÜ In {"PP_Default_Prog_Start_Txt", "PP_Default_OP_Start_Txt", "PP_M00_TC_Txt", "PP_M06_TC_Txt"}
-                Replace_Me(ReadString, "{" & KÜ & "}", Ü(KÜ, Nothing))
+                Replace_Me(ReadString, "{" & KÜ & "}", Ü(KÜ))
             Next
         End If
     End Function
@@ -303,11 +303,11 @@ Public Class c_Setting
         Next
     End Sub
     Public Sub AVR_ADDR(ByRef V As Integer, K As String)
-        V = ADDR(ReadString(K))
+        V = AVR.ADDR(ReadString(K))
     End Sub
     Public Sub AVR_ADDR(ByRef V As Integer(), K As String)
         For Z = 0 To UBound(V)
-            V(Z) = ADDR(SplitPart(ReadString(K), Z, ";"c, ""))
+            V(Z) = AVR.ADDR(SplitPart(ReadString(K), Z, ";"c, ""))
         Next
     End Sub
     Public Sub ReadWriteEnum(ByRef E As [Enum], K As String, Optional Valid As [Enum]() = Nothing, Optional Def As [Enum] = Nothing)

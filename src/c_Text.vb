@@ -52,7 +52,7 @@ Public Class c_Text
             If Text(I).Character = "<" Then SUM = "<"
             ' SUM restarts at each "<", and a ">" with no "<" before it is ignored. For example,
             ' "ab<A1>" gives "2;<A1>" because 5 - 4 + 1 = 2.
-            If Text(I).Character = ">" AndAlso Enthält(SUM, "<") Then
+            If Text(I).Character = ">" AndAlso Strings.Enthält(SUM, "<") Then
                 Serienbrief_Get_Klammern.Add(I - SUM.Length + 1 & ";" & SUM)
             End If
         Next
@@ -261,11 +261,11 @@ Public Class c_Text
         If No_Update = False Then Update()
     End Sub
     Public Sub Check_Replaces()
-        If Was_Diff(Replace_Font, FontName) Then
+        If Strings.Was_Diff(Replace_Font, FontName) Then
             Replace_List.Clear()
 
             Dim TMP As New Dictionary(Of String, String)
-            For Each B In Schrift.BS
+            For Each B In Schrift.Chars
                 If B.TypeFace.FNT = FontName AndAlso B.Replaces <> "" AndAlso Not TMP.ContainsKey(B.Replaces) Then TMP.Add(B.Replaces, B.Character)
             Next
 

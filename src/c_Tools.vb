@@ -54,16 +54,16 @@ Public Class c_Tools
       Case ToolProperty.H_Cut : If TI.GetKind <> ToolType.Profil Then Return 0
       ' In 2D mode every tool plunges at 90 degrees and the step depth is 10000, which the 2D
       ' check in GetString shows as "---".
-      Case ToolProperty.Plunge_Angle : If TI.GetKind.Contains(ToolType.Bohrer, ToolType.Gewinde, ToolType.Laser) OrElse PP.Is_2D Then Return 90
-      Case ToolProperty.Dpp, ToolProperty.Dpp_F, ToolProperty.Dpp_D : If PP.Is_2D Then Return 10000
+      Case ToolProperty.Plunge_Angle : If TI.GetKind.Contains(ToolType.Bohrer, ToolType.Gewinde, ToolType.Laser) OrElse PP.Is2D Then Return 90
+      Case ToolProperty.Dpp, ToolProperty.Dpp_F, ToolProperty.Dpp_D : If PP.Is2D Then Return 10000
       Case ToolProperty.T_Stepover, ToolProperty.T_Width, ToolProperty.T_Osc
         If TI.GetKind.Contains(ToolType.Bohrer, ToolType.Gewinde, ToolType.Gravur, ToolType.Fase, ToolType.Profil, ToolType.Laser) Then Return 0
     End Select
     Return Ret
   End Function
   Public Function GetString(P As ToolProperty, Optional T As String = "", Optional Append_Unit As Boolean = False, Optional Stellen As Integer = -1) As String
-    If PP.Is_2D AndAlso P.Contains(ToolProperty.Dpp, ToolProperty.Dpp_F, ToolProperty.Dpp_D, ToolProperty.Plunge_Angle) Then Return "---"
-    If Tool_Init.TP(P).Data = DrawType.S Then Return Get_TI(T).Base_PS.Items(P).S
+    If PP.Is2D AndAlso P.Contains(ToolProperty.Dpp, ToolProperty.Dpp_F, ToolProperty.Dpp_D, ToolProperty.Plunge_Angle) Then Return "---"
+    If Tool_Init.TP(P).Data = DrawType.S Then Return Get_TI(T).Base_PS.Items(P).Text
     If Tool_Init.TP(P).Data = DrawType.D Then Return FormatValue(GetValueForTool(P, Get_TI(T)), Tool_Init.TP(P).Unit, "", Append_Unit, Stellen, P.Contains(ToolProperty.Diameter, ToolProperty.Dpp, ToolProperty.Dpp_F, ToolProperty.Dpp_D), False, "")
     Return ""
   End Function
@@ -81,7 +81,7 @@ Public Class c_Tools
   End Sub
   Public Sub Create_New_Tool(All_PS As Boolean, Optional S As String = "Tool_New")
     ' The translated name is made unique among existing tool names.
-    Dim NAme As String = Make_Unique(Ü(S, Nothing), (From X As Tool2 In Items Select TN = X.Name).ToList, " ", "")
+    Dim NAme As String = Make_Unique(Ü(S), (From X As Tool2 In Items Select TN = X.Name).ToList, " ", "")
     Dim NR As Integer = Next_Tool_Number()
     Dim NTI As Tool2
     ' The first tool is created blank; later ones copy the selected tool, with or without all
@@ -99,7 +99,7 @@ Public Class c_Tools
     ' One more than the highest existing number; an empty list gives 1.
     Next_Tool_Number = 1
     For Each T As Tool2 In Items
-      SetHigher(Next_Tool_Number, T.GetNumber + 1)
+      IntHelpers.SetHigher(Next_Tool_Number, T.GetNumber + 1)
     Next
   End Function
 
@@ -161,7 +161,7 @@ Public Class c_Tools
               If (Not Tool_Init.TP(TP).Is_Base) OrElse j = 0 Then
                 ' Double.MinValue marks an unset value and is not copied, so the parameter keeps
                 ' its default.
-                If (TP <> Nothing) AndAlso (Tmp <> Double.MinValue) Then P.Items(TP).D = Tmp
+                If (TP <> Nothing) AndAlso (Tmp <> Double.MinValue) Then P.Items(TP).Number = Tmp
               End If
             Next
           Next
@@ -176,11 +176,11 @@ Public Class c_Tools
           ' Tip_Dia of 0 stays 0.
           If BPS.Get_D(ToolProperty.Angle) <> 180 Then
             If BPS.Get_D(ToolProperty.Offset) = 0 AndAlso BPS.Get_D(ToolProperty.Tip_Dia) = 0 Then
-              BPS.Items(ToolProperty.Type).S = ToolType.Gravur.ToString
+              BPS.Items(ToolProperty.Type).Text = ToolType.Gravur.ToString
             Else
-              BPS.Items(ToolProperty.Type).S = ToolType.Fase.ToString
+              BPS.Items(ToolProperty.Type).Text = ToolType.Fase.ToString
             End If
-            BPS.Items(ToolProperty.Tip_Dia).D *= Tan(BPS.Get_D(ToolProperty.Angle) / 2) * 2
+            BPS.Items(ToolProperty.Tip_Dia).Number *= Tan(BPS.Get_D(ToolProperty.Angle) / 2) * 2
           End If
         Next
         MessageDialog.MSG("MSG_Tool_File_Old", Nothing, True)
@@ -276,9 +276,9 @@ Public Class c_Tools
     Send_Tool_Change()
     Dim LL As New List(Of String)
     For Each X As Tool2 In Items
-      AddIfTrue(LL, X.Is_Leftover, X.Name)
+      String_Lists.AddIfTrue(LL, X.Is_Leftover, X.Name)
     Next
-    If LL.Count > 0 Then MessageDialog.MSG_Modal("MSG_Tools_Leftover", To_Str(LL, "[-]", "[]"))
+    If LL.Count > 0 Then MessageDialog.MSG_Modal("MSG_Tools_Leftover", String_Lists.To_Str(LL, "[-]", "[]"))
   End Sub
 
   Public Sub Import(D As String)
@@ -358,7 +358,7 @@ Public Class c_Tools
             Else
               ' Because ';' separates columns, text values encode newline as <NL> and semicolon as
               ' <SK>.
-              P.Set_S(PX(i), Replace(LE2(i), {"<NL>", "<SK>"}, {vbNewLine, ";"}))
+              P.Set_S(PX(i), Strings.Replace(LE2(i), {"<NL>", "<SK>"}, {vbNewLine, ";"}))
             End If
           End If
           If i = Image_Column Then T.Add_IMG(LE2(i))
@@ -387,7 +387,7 @@ Public Class c_Tools
   End Sub
   Public Function PS_Name_Translate(S As String) As String
     ' The translation is looked up once and cached.
-    If C_DEF_PS_Translated = "" Then C_DEF_PS_Translated = Ü("DEF_PS", Nothing)
+    If C_DEF_PS_Translated = "" Then C_DEF_PS_Translated = Ü("DEF_PS")
     Return S.Replace("DEF_PS", C_DEF_PS_Translated)
   End Function
   Public Function PS_List(Optional T As String = "") As List(Of String)
@@ -473,13 +473,13 @@ Public Class c_Tools
     Dim SID As ToolProperty = SES(Rank)
     If SID = ToolProperty.Suitability Then
       ' Undefined or zero suitability sorts as 5.
-      Dim XD As Double = X.Relevant_PS(SID).Items(SID).D : If XD < 1 Then XD = 5
-      Dim YD As Double = Y.Relevant_PS(SID).Items(SID).D : If YD < 1 Then YD = 5
+      Dim XD As Double = X.Relevant_PS(SID).Items(SID).Number : If XD < 1 Then XD = 5
+      Dim YD As Double = Y.Relevant_PS(SID).Items(SID).Number : If YD < 1 Then YD = 5
       XS = CMP_Str(XD) : YS = CMP_Str(YD)
     Else
-      If Tool_Init.TP(SID).Data = DrawType.S Then XS = CMP_Str(X.Base_PS.Items(SID).S) : YS = CMP_Str(Y.Base_PS.Items(SID).S)
+      If Tool_Init.TP(SID).Data = DrawType.S Then XS = CMP_Str(X.Base_PS.Items(SID).Text) : YS = CMP_Str(Y.Base_PS.Items(SID).Text)
       ' Numbers are formatted and then digit-padded so that text comparison follows numeric order.
-      If Tool_Init.TP(SID).Data = DrawType.D Then XS = CMP_Str(FormatValue(X.Relevant_PS(SID).Items(SID).D, Unit2.Float_4, "", False, 5, False, False, "")) : YS = CMP_Str(FormatValue(Y.Relevant_PS(SID).Items(SID).D, Unit2.Float_4, "", False, 5, False, False, ""))
+      If Tool_Init.TP(SID).Data = DrawType.D Then XS = CMP_Str(FormatValue(X.Relevant_PS(SID).Items(SID).Number, Unit2.Float_4, "", False, 5, False, False, "")) : YS = CMP_Str(FormatValue(Y.Relevant_PS(SID).Items(SID).Number, Unit2.Float_4, "", False, 5, False, False, ""))
     End If
     If XS = YS Then
       'Der nächst nötige Sort-Rang
@@ -538,7 +538,7 @@ Public Class c_Tools
   Public Property ActiveParamSet As String
     Set(value As String)
       ' Setting the same set name again skips recalculation and notification.
-      If Not Was_Diff(_PS, value) Then Exit Property
+      If Not Strings.Was_Diff(_PS, value) Then Exit Property
       OBJ.Neuberechnen(True, True, True, False, False, "")
       Send_Tool_Change()
     End Set
@@ -582,7 +582,7 @@ Public Class c_Tools
     Return Items.FindIndex(Function(x) x.Name.Gleich(T))
   End Function
   Public Function Index_2_Name(I As Integer) As String
-    If Not I_Range(I, Items) Then DebugPrint("TLS.Index_2_Name Fehler", "", "", "", "", "", "", "", "", "", "", "") : Return ""
+    If Not IntHelpers.I_Range(I, Items) Then DebugPrint("TLS.Index_2_Name Fehler", "", "", "", "", "", "", "", "", "", "", "") : Return ""
     Return Items(I).Name
   End Function
   Public Function Number_2_Name(Nr As Integer) As String
@@ -592,13 +592,13 @@ Public Class c_Tools
     Return ""
   End Function
   Public Sub Select_Index(I As Integer)
-    If O_Range(I, Items) Then DebugPrint("TLS.Select_Index Fehler", "", "", "", "", "", "", "", "", "", "", "")
-    If (Not Was_Diff(Tool, Index_2_Name(I))) Then Exit Sub
+    If IntHelpers.O_Range(I, Items) Then DebugPrint("TLS.Select_Index Fehler", "", "", "", "", "", "", "", "", "", "", "")
+    If (Not Strings.Was_Diff(Tool, Index_2_Name(I))) Then Exit Sub
     Send_Tool_Change()
   End Sub
   Public Sub Delete(T As String)
     ' A used tool or the last remaining tool cannot be deleted.
-    If T = "" OrElse O_Range(Get_Index(T), Items) Then Exit Sub
+    If T = "" OrElse IntHelpers.O_Range(Get_Index(T), Items) Then Exit Sub
     If T_Used(T, False) Then MessageDialog.MSG("MSG_Tool_Used", Nothing, True) : Exit Sub
     If Count() = 1 Then MessageDialog.MSG("MSG_Last_Tool", Nothing, True) : Exit Sub
     Enter_Safe_State()

@@ -122,7 +122,7 @@ Public Class c_USB
         End If
 
         If IsCnc Then
-            If CNC.Modus(ControlMessage.Unlocked) Then
+            If CNC.Modus(ControlMessage.Frei) Then
                 CNC.Shutdown("Unlocked", Nothing)
                 Exit Sub
             End If

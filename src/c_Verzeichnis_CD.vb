@@ -435,7 +435,7 @@ Public Module Zipper
 
     Sub Zip_Settings()
         Dim F As String = ""
-        If DLG_Save(FileFormat.ZIP_Files,
+        If DLG_Save(FileFormat.ZIP,
                     F,
                     "Einstellungen Calleza V12",
                     "zip",
@@ -453,7 +453,7 @@ Public Module Zipper
 
     Sub UNZip_Settings()
         Dim F As String = ""
-        If DLG_Open(FileFormat.ZIP_Files,
+        If DLG_Open(FileFormat.ZIP,
                     F,
                     "",
                     Nothing,

@@ -135,7 +135,7 @@ Partial Class dlg_3D
         Me.D3_BTN_F_Z.PictureSpec = "Konturfolgend"
         Me.D3_BTN_F_Z.AccessibleDescription = ""
         Me.D3_BTN_F_Z.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_F_Z.ControlText = "B;Z;F"
+        Me.D3_BTN_F_Z.ControlText = "B;AlongZ;F"
         Me.D3_BTN_F_Z.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_F_Z.LayoutName = "X=5;Y=2"
         Me.D3_BTN_F_Z.Location = New System.Drawing.Point(160, 20)
@@ -169,7 +169,7 @@ Partial Class dlg_3D
         Me.D3_BTN_R_Z.PictureSpec = "Konturfolgend"
         Me.D3_BTN_R_Z.AccessibleDescription = ""
         Me.D3_BTN_R_Z.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_R_Z.ControlText = "B;Z;R"
+        Me.D3_BTN_R_Z.ControlText = "B;AlongZ;R"
         Me.D3_BTN_R_Z.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_R_Z.LayoutName = "X=5;Y=2"
         Me.D3_BTN_R_Z.Location = New System.Drawing.Point(160, 20)
@@ -367,7 +367,7 @@ Partial Class dlg_3D
         Me.D3_BTN_R_Y.PictureSpec = "HT_Lines;90"
         Me.D3_BTN_R_Y.AccessibleDescription = ""
         Me.D3_BTN_R_Y.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_R_Y.ControlText = "B;XY_90;R"
+        Me.D3_BTN_R_Y.ControlText = "B;Diagonal90;R"
         Me.D3_BTN_R_Y.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_R_Y.LayoutName = "X=2;Y=2"
         Me.D3_BTN_R_Y.Location = New System.Drawing.Point(40, 20)
@@ -384,7 +384,7 @@ Partial Class dlg_3D
         Me.D3_BTN_F_Y.PictureSpec = "HT_Lines;90"
         Me.D3_BTN_F_Y.AccessibleDescription = ""
         Me.D3_BTN_F_Y.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_F_Y.ControlText = "B;XY_90;F"
+        Me.D3_BTN_F_Y.ControlText = "B;Diagonal90;F"
         Me.D3_BTN_F_Y.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_F_Y.LayoutName = "X=2;Y=2"
         Me.D3_BTN_F_Y.Location = New System.Drawing.Point(40, 20)
@@ -538,7 +538,7 @@ Partial Class dlg_3D
         Me.D3_BTN_R_XY_135.PictureSpec = "HT_Lines_XY;90"
         Me.D3_BTN_R_XY_135.AccessibleDescription = ""
         Me.D3_BTN_R_XY_135.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_R_XY_135.ControlText = "B;XY_135;R"
+        Me.D3_BTN_R_XY_135.ControlText = "B;Diagonal135;R"
         Me.D3_BTN_R_XY_135.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_R_XY_135.LayoutName = "X=4;Y=2"
         Me.D3_BTN_R_XY_135.Location = New System.Drawing.Point(120, 20)
@@ -555,7 +555,7 @@ Partial Class dlg_3D
         Me.D3_BTN_R_XY_45.PictureSpec = "HT_Lines_XY"
         Me.D3_BTN_R_XY_45.AccessibleDescription = ""
         Me.D3_BTN_R_XY_45.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_R_XY_45.ControlText = "B;XY_45;R"
+        Me.D3_BTN_R_XY_45.ControlText = "B;Diagonal45;R"
         Me.D3_BTN_R_XY_45.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_R_XY_45.LayoutName = "X=3;Y=2"
         Me.D3_BTN_R_XY_45.Location = New System.Drawing.Point(80, 20)
@@ -572,7 +572,7 @@ Partial Class dlg_3D
         Me.D3_BTN_F_XY_135.PictureSpec = "HT_Lines_XY;90"
         Me.D3_BTN_F_XY_135.AccessibleDescription = ""
         Me.D3_BTN_F_XY_135.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_F_XY_135.ControlText = "B;XY_135;F"
+        Me.D3_BTN_F_XY_135.ControlText = "B;Diagonal135;F"
         Me.D3_BTN_F_XY_135.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_F_XY_135.LayoutName = "X=4;Y=2"
         Me.D3_BTN_F_XY_135.Location = New System.Drawing.Point(120, 20)
@@ -589,7 +589,7 @@ Partial Class dlg_3D
         Me.D3_BTN_F_XY_45.PictureSpec = "HT_Lines_XY"
         Me.D3_BTN_F_XY_45.AccessibleDescription = ""
         Me.D3_BTN_F_XY_45.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_F_XY_45.ControlText = "B;XY_45;F"
+        Me.D3_BTN_F_XY_45.ControlText = "B;Diagonal45;F"
         Me.D3_BTN_F_XY_45.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_F_XY_45.LayoutName = "X=3;Y=2"
         Me.D3_BTN_F_XY_45.Location = New System.Drawing.Point(80, 20)
@@ -1096,7 +1096,7 @@ Partial Class dlg_3D
         Me.D3_BTN_N_L.PictureSpec = "NP_L"
         Me.D3_BTN_N_L.AccessibleDescription = ""
         Me.D3_BTN_N_L.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_N_L.ControlText = "N;L"
+        Me.D3_BTN_N_L.ControlText = "N;Left2"
         Me.D3_BTN_N_L.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_N_L.LayoutName = "X=1;Y=1"
         Me.D3_BTN_N_L.Location = New System.Drawing.Point(0, 0)
@@ -1113,7 +1113,7 @@ Partial Class dlg_3D
         Me.D3_BTN_N_C.PictureSpec = "NP_C"
         Me.D3_BTN_N_C.AccessibleDescription = ""
         Me.D3_BTN_N_C.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_N_C.ControlText = "N;C"
+        Me.D3_BTN_N_C.ControlText = "N;Center2"
         Me.D3_BTN_N_C.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_N_C.LayoutName = "X=2;Y=1"
         Me.D3_BTN_N_C.Location = New System.Drawing.Point(40, 0)
@@ -1130,7 +1130,7 @@ Partial Class dlg_3D
         Me.D3_BTN_N_R.PictureSpec = "NP_R"
         Me.D3_BTN_N_R.AccessibleDescription = ""
         Me.D3_BTN_N_R.Align = Calleza.Alignment2.Center2
-        Me.D3_BTN_N_R.ControlText = "N;R"
+        Me.D3_BTN_N_R.ControlText = "N;Right2"
         Me.D3_BTN_N_R.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.D3_BTN_N_R.LayoutName = "X=3;Y=1"
         Me.D3_BTN_N_R.Location = New System.Drawing.Point(80, 0)

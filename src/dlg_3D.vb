@@ -41,7 +41,7 @@ Partial Public Class dlg_3D
         ControlFactory.V(D3_UD_Zugabe_F, STL.Schlichten.Aufmass, R)
 
         ' Nullpunkt
-        ControlFactory.UPD({D3_BTN_N_L, D3_BTN_N_C, D3_BTN_N_R}, STL.NP)
+        ControlFactory.UPD({D3_BTN_N_L, D3_BTN_N_C, D3_BTN_N_R}, STL.OriginPosition)
 
         ' Arbeitsbereich
         ControlFactory.I(D3_LST_Arbeitsbereich, STL.Arbeitsbereich, R)
@@ -93,8 +93,8 @@ Partial Public Class dlg_3D
         ' Konfig einlesen
         RW_Config(True, False)
 
-        ' The first field of the control text picks the action, e.g. "B;XY_135;F" gives "B", with
-        ' strategy "XY_135" and pass "F" in the later fields.
+        ' The first field of the control text picks the action, e.g. "B;Diagonal135;F" gives "B", with
+        ' strategy "Diagonal135" and pass "F" in the later fields.
         Select Case Bis_First(E.ContourType, ";"c, False)
 
             ' Start
@@ -126,7 +126,7 @@ Partial Public Class dlg_3D
 
             ' Nullpunkt
             Case "N"
-                STL.NP = To_E(SplitPart(E.ContourType, 1, ";"c, ""), LeftCenterRight.Left2)
+                STL.OriginPosition = To_E(SplitPart(E.ContourType, 1, ";"c, ""), LeftCenterRight.Left2)
                 STL.Create_Preview(True, True)
 
             ' Border setzen
@@ -229,7 +229,7 @@ Partial Public Class dlg_3D
         ' The border only grows, to at least 1.5 tool diameters, e.g. border 2, roughing 6,
         ' finishing 3 gives max(2, 9, 4.5) = 9.
         D3_UD_Border.Value = mathematik.Max(STL.Border, D_Roughing * 1.5, D_Finishing * 1.5, Double.MinValue)
-        If Was_Diff(STL.Border, D3_UD_Border.Value) Then STL.Create_Preview(True, True)
+        If Double_Extensions.Was_Diff(STL.Border, D3_UD_Border.Value) Then STL.Create_Preview(True, True)
     End Sub
 
     ' Globales Change-Ereignis anmelden

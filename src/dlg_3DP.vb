@@ -17,7 +17,7 @@ Public Class dlg_3DP
 	Public Sub Init_Me()
 		STL.Umrisse.Clear()
 
-		_Punkt.Write_to_UDs(STL.Bereich.MA, P3_UD_Width, P3_UD_Length, P3_UD_Height)
+		_Punkt.Write_to_UDs(STL.Bereich.MaxCorner, P3_UD_Width, P3_UD_Length, P3_UD_Height)
 		STL.Create_Preview(False, True)
 
 		Anzeigen(mw, False, False)
@@ -32,7 +32,7 @@ Public Class dlg_3DP
 			Select Case cmd
 				Case "X", "Y", "Z"
 					' Factor is new size over current size, e.g. width 70 set to 140 gives 2.
-					Dim s As Double = e.Value / .Bereich.MA(AxisToIndex(cmd))
+					Dim s As Double = e.Value / .Bereich.MaxCorner(AxisToIndex(cmd))
 					If P3_CHK_Proportional.Checked Then
 						.Scale(s)
 					Else
@@ -46,11 +46,13 @@ Public Class dlg_3DP
 					.Scale(SplitPartAsDouble(e.ContourType, 1, ";"c, 0), SplitPartAsDouble(e.ContourType, 2, ";"c, 0), 1)
 				Case "Frei"
 					Me.Visible = False
+					.Blockbearbeitung = False
 					mw.PM_Start(PathMode.STL_FREI)
 					Exit Sub
 				Case "Block"
 					Me.Visible = False
-					.Block = New _Punkt.Point4D(.Bereich.MA.X + 4 * .Border, .Bereich.MA.Y + 4 * .Border, .Bereich.MA.Z, 0)
+					.Blockbearbeitung = True
+					.Block = New _Punkt.Point4D(.Bereich.MaxCorner.X + 4 * .Border, .Bereich.MaxCorner.Y + 4 * .Border, .Bereich.MaxCorner.Z, 0)
 					mw.PM_Start(PathMode.STL_BLOCK)
 					Exit Sub
 				Case "Umriss"

@@ -21,7 +21,7 @@ Public Class dlg_Carve
 
 		' Length keeps the picture's aspect ratio: 400x300 px gives 100 by 75.
 		ControlFactory.Set_UD_Values({CA_UD_W, CA_UD_L, CA_UD_Max_W}, {100, 100 * (H / W), Tool_Wrapper.T_D("")}) 'Höhe und Größe anpassen
-		Anzeigen(MainWindow, False, False)
+		Anzeigen(mw, False, False)
 		Farben = New c_Colormatrix(BMP)
 		If Farben.Colorcount > 16 Then MessageDialog.MSG("MSG_Carve_Colorcount", {CStr(Farben.Colorcount)}, True)
 
@@ -45,14 +45,14 @@ Public Class dlg_Carve
 		Dim F As Double = CA_UD_W.Value / W
 		Dim Max_W As Double = CA_UD_Max_W.Value / F
 
-		MainWindow.PM_Start(PathMode.DXF)
+		mw.PM_Start(PathMode.DXF)
 		DXF = New DxfDocument(Nothing)
 		DXF.Layer = DXF.Add_Layer("Bitmapcarve", Nothing, 0)
 		DXF.Create_Rectangle(0, 0, 0, CA_UD_W.Value, CA_UD_L.Value)
 		DXF.Import_Abschließen(False)
-		MainWindow.Anzeige_Scale(New BoundingBox(New _Punkt.Point4D() {New _Punkt.Point4D, New _Punkt.Point4D(CA_UD_W.Value, CA_UD_L.Value, 0, 0)}), 0.75)
+		mw.Anzeige_Scale(New BoundingBox(New _Punkt.Point4D() {New _Punkt.Point4D, New _Punkt.Point4D(CA_UD_W.Value, CA_UD_L.Value, 0, 0)}), 0.75)
 		Me.Close()
-		MainWindow.Refresh()
+		mw.Refresh()
 
 		Cursor.Current = Cursors.WaitCursor
 
@@ -86,7 +86,7 @@ Public Class dlg_Carve
 				Carve(K.Umdrehen, Ks, BMP_DB, F, H, Max_W)
 			Next
 			For C = S To OBJ.Items.Count - 1
-				OBJ.Items(C).SEL = True
+				OBJ.Items(C).Selected = True
 			Next
 			GRP_Selected()
 			If CA_CHK_Maincolor.Checked Then Exit Sub

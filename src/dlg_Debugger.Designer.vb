@@ -36,7 +36,7 @@ Partial Class dlg_Debugger
         Me.Button5 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
-        Me.ud_debug = New Calleza._UD()
+        Me.ud_debug = New Calleza.NumericUpDownControl()
         Me.Btn_Test = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -164,7 +164,7 @@ Partial Class dlg_Debugger
         Me.ud_debug.CT = ""
         Me.ud_debug.Def = 0.0R
         Me.ud_debug.Inc = -1.0R
-        Me.ud_debug.LO = ""
+        Me.ud_debug.LayoutName = ""
         Me.ud_debug.Location = New System.Drawing.Point(5, 271)
         Me.ud_debug.Margin = New System.Windows.Forms.Padding(5)
         Me.ud_debug.Max = 1.7976931348623157E+308R
@@ -178,7 +178,7 @@ Partial Class dlg_Debugger
         Me.ud_debug.SZ = New System.Drawing.Size(1, 1)
         Me.ud_debug.TabIndex = 0
         Me.ud_debug.Tag = ""
-        Me.ud_debug.Unit = Calleza._U.None
+        Me.ud_debug.Unit = Calleza.Unit2.None
         '
         'Btn_Test
         '
@@ -234,7 +234,7 @@ Partial Class dlg_Debugger
     Friend WithEvents Button5 As Button
     Friend WithEvents Button6 As Button
     Friend WithEvents Button7 As Button
-    Friend WithEvents ud_debug As _UD
+    Friend WithEvents ud_debug As NumericUpDownControl
     Friend WithEvents Btn_Test As Button
 End Class
 End Namespace

@@ -16,8 +16,8 @@ Public Class dlg_Dowel
             ' The list shows field 0 of each line and keeps the whole line as its tag.
             DW_LST_Preset.Add(SplitPart(S, 0, ";"c, ""), Nothing, S, -1, "Segoe UI", Nothing, 0, True)
         Next
-        DW_LST_Preset.Add(Ü("DW_Add", Nothing), Nothing, "Add", -1, "Segoe UI", Color_Blau, 0, True)
-        DW_LST_Preset.Add(Ü("DW_Delete", Nothing), Nothing, "Del", -1, "Segoe UI", Color_Rot, 0, True)
+        DW_LST_Preset.Add(Ü("DW_Add"), Nothing, "Add", -1, "Segoe UI", Color_Blau, 0, True)
+        DW_LST_Preset.Add(Ü("DW_Delete"), Nothing, "Del", -1, "Segoe UI", Color_Rot, 0, True)
     End Sub
 
     Private Sub _C(e As eInfo)
@@ -79,7 +79,7 @@ Public Class dlg_Dowel
     End Sub
     Private Has_Issues As Boolean
     Private Sub Add_Issue(S As String)
-        DW_CT_Info.Add_Line(Ü(S, Nothing), Nothing)
+        DW_CT_Info.Add_Line(Ü(S), Nothing)
         Has_Issues = True
     End Sub
     Private Sub Preview()
@@ -92,7 +92,7 @@ Public Class dlg_Dowel
         Has_Issues = False
 
         DW_CT_Info.Clear()
-        DW_CT_Info.Add_Line(Ü("DW_MSG_Caption", Nothing), Nothing)
+        DW_CT_Info.Add_Line(Ü("DW_MSG_Caption"), Nothing)
 
         If DW_CHK_Tool_Top.Checked Then
             ' No selection (-1) or the last list entry both count as a missing tool.
@@ -128,7 +128,7 @@ Public Class dlg_Dowel
                     If XY_Identisch(Lx, L, 0.001, False) Then Continue For
                     If A2D(Lx, L) < 1 Then A1 += 1
                     ' Only neighbours at 88 to 92 degrees to the edge qualify for a side dowel.
-                    If Abs(Winkeldifferenz(Lx, L)).I_Range(88, 92) Then
+                    If Math.Abs(Winkeldifferenz(Lx, L)).I_Range(88, 92) Then
                         If DXF.Matrix.Get_Berührend(L.StartPoint).Count < 2 OrElse DXF.Matrix.Get_Berührend(L.EndPoint).Count < 2 Then
                             'DWD Botttom
                             Dim G1 As New _Linie.Segment2 With {.StartPoint = Geradenschnitt(L, Lx)}
@@ -136,8 +136,8 @@ Public Class dlg_Dowel
                             ' whichever side lies nearer the edge.
                             Dim Ps As _Punkt.Point4D = Winkel_Abstand(G1.StartPoint, Winkel(Lx) + 90, 5)
                             Dim Pn As _Punkt.Point4D = Winkel_Abstand(G1.StartPoint, Winkel(Lx) - 90, 5)
-                            If Distance2D(L, Ps) < Distance2D(L, Pn) Then G1.EndPoint = Ps Else G1.EndPoint = Pn
-                            SIL(Min_L, A2D(Lx, L), Min_S, G1) 'Dowels zentrieren
+                            If _Linie.Distance2D(L, Ps) < _Linie.Distance2D(L, Pn) Then G1.EndPoint = Ps Else G1.EndPoint = Pn
+                            _Linie.SIL(Min_L, A2D(Lx, L), Min_S, G1) 'Dowels zentrieren
                         End If
                     End If
                 Next

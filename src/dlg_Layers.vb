@@ -6,7 +6,7 @@ Public Class dlg_Layers
 		RemoveHandler Global_Events.Forward, AddressOf OnRowPreview
 		AddHandler Global_Events.Forward, AddressOf OnRowPreview
 	End Sub
-	Public Sub Anzeigen()
+	Public Overloads Sub Anzeigen()
 		Anzeigen(mw, False, False)
 		Update_Liste()
 	End Sub
@@ -27,7 +27,7 @@ Public Class dlg_Layers
 			' whenever Datei changes, so layers of one file must be consecutive.
 			Dim ALTDATEI = "NONE"
 			For Each Layer In DXF.Layers
-				If Was_Diff(ALTDATEI, Layer.Datei) Then
+				If Strings.Was_Diff(ALTDATEI, Layer.Datei) Then
 					.Add_Zeile(S1, {Layer.Datei}, 0, Layer.Datei, Layer, 0, Nothing, "", True)
 				End If
 				.Add_Zeile(S2, {Layer.Visible.PickString("no", "yes"), Layer.Enabled.PickString("no", "yes"), "", Layer.Name}, 20, "", Layer, 0, Nothing, "", True)
@@ -71,7 +71,7 @@ Public Class dlg_Layers
 	End Sub
 	Public Sub OnRowPreview(e As eInfo)
 		' Forward is a global event, so only row previews from this list are handled.
-		If Ungleich(e.Name, "LL_LST_Layers") OrElse e.EVNT <> UiEvent.Zeilenvorschau OrElse e.Tag_O Is Nothing OrElse EV_Filter(e, "") Then Exit Sub
+		If Strings.Ungleich(e.Name, "LL_LST_Layers") OrElse e.EVNT <> UiEvent.Zeilenvorschau OrElse e.Tag_O Is Nothing OrElse EV_Filter(e, "") Then Exit Sub
 		Tip_Wrapper.Show("LL_LST_Layers_" & e.Spalte_Tag_S, "")
 		DXF.Unhighlight_All()
 		If e.Spalte_Tag_S = "NAME" Then DXF.Highlight_Layer(e.Tag_O, False)

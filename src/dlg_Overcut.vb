@@ -72,12 +72,12 @@ Partial Public Class dlg_Overcut : Inherits DialogBase
 				Item.Freifräsungen.Clear()
 			End If
 
-			For i = 0 To Item.Outline.C - 1
+			For i = 0 To Item.Outline.Count - 1
 				' Multiplication binds first, so only the line angle is negated for holes: an
 				' angle of 90 gives 90 on an outline and 270 on a hole.
-				If I_Range(180 - _Punkt.P_Linienwinkel(Item.Outline.GP(i - 1), Item.Outline.GP(i), Item.Outline.GP(i + 1)) * PickInt(Item.Kind = ContourKind.Hole, -1, 1), Min, Max) Then
+				If Double_Extensions.I_Range(180 - _Punkt.P_Linienwinkel(Item.Outline.PointAt(i - 1), Item.Outline.PointAt(i), Item.Outline.PointAt(i + 1)) * PickInt(Item.Kind = ContourKind.Hole, -1, 1), Min, Max) Then
 					If Preview = True Then
-						modul_paint.Markierpunkte.Add(Item.Outline.GP(i))
+						modul_paint.Markierpunkte.Add(Item.Outline.PointAt(i))
 					Else
 						Item.Freifräsungen.Add(i)
 					End If

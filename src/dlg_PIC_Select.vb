@@ -10,6 +10,12 @@ Public Class dlg_Pic_Select
         Close()
     End Sub
 
+    Private Sub _VC() Handles Me.VisibleChanged
+        ' The closed dialog is only hidden and shown again for the next picture, so the last
+        ' choice is cleared each time it comes up.
+        If Visible Then Modus = ""
+    End Sub
+
     Private Sub _SN() Handles Me.Shown
         ControlFactory.Grid_Layout(Me, "RS", Nothing)
     End Sub

@@ -14,32 +14,32 @@ Public Class dlg_SVG_Unit
 
     End Function
     Public Sub Calc_Width()
-        SU_UD_Width.Value = DXF_Parent.Bereich.D.X * Get_Faktor
+        SU_UD_Width.Value = DXF_Parent.Bereich.Size().X * Get_Faktor
     End Sub
     Public Function Get_Faktor() As Double
         If SU_CHK_mm.Checked Then
-            Return EH.L(2).Faktor
+            Return EH.Entries(2).Faktor
         ElseIf SU_CHK_cm.Checked Then
-            Return EH.L(3).Faktor
+            Return EH.Entries(3).Faktor
         ElseIf SU_CHK_m.Checked Then
-            Return EH.L(4).Faktor
+            Return EH.Entries(4).Faktor
         ElseIf SU_CHK_Inch.Checked Then
-            Return EH.L(6).Faktor
+            Return EH.Entries(6).Faktor
         ElseIf SU_CHK_ft.Checked Then
-            Return EH.L(7).Faktor
+            Return EH.Entries(7).Faktor
         ElseIf SU_CHK_pc.Checked Then
             ' A pica is 1/6 inch, so its factor is the inch factor divided by 6.
-            Return EH.L(6).Faktor / 6
+            Return EH.Entries(6).Faktor / 6
         ElseIf SU_CHK_pt.Checked Then
             ' A point is 1/72 inch.
-            Return EH.L(6).Faktor / 72
+            Return EH.Entries(6).Faktor / 72
         ElseIf SU_CHK_px.Checked Then
             ' A pixel is 1/DPI inch, so at the default 90 DPI it is the inch factor / 90. The DPI
             ' minimum of 1 keeps the divisor above zero.
-            Return EH.L(6).Faktor / SU_UD_DPI.Value
+            Return EH.Entries(6).Faktor / SU_UD_DPI.Value
         ElseIf SU_CHK_Scale.Checked Then
             ' Gives the factor that makes the drawing width equal the entered width.
-            Return SU_UD_Width.Value / DXF_Parent.Bereich.D.X
+            Return SU_UD_Width.Value / DXF_Parent.Bereich.Size().X
         End If
     End Function
 

@@ -68,6 +68,7 @@ Public Enum ControlMessage As Byte
     Bootloader
     Beenden
     Force
+    Manual
 End Enum
 ''' <summary>
 ''' Values are fixed explicitly, and 19, 23 and 27 have no member. A new command must take a free
@@ -651,6 +652,7 @@ Public Enum ContourKind
     ''' Ende equals the number of preceding members, 13.
     ''' </summary>
     Ende
+    All = -1
 End Enum
 Public Enum KeyCode
     Start
@@ -732,6 +734,8 @@ Public Enum LeftRight
     Left = 1
     Both = 2
     None = 3
+    Inside = 4
+    Outside = 5
 End Enum
 Public Enum LoadStatus
     OK

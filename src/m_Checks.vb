@@ -27,9 +27,9 @@ Public Module m_Checks
 				Globale_Variablen.CNC.OS_Settings(AppPaths.Datei.Settings_CNC, False, "", "")
 
 			Case "PP SETTINGS"
-				Globale_Variablen.PP.OS(D, True, "")
+				Globale_Variablen.PP.SyncSettings(D, True, "")
 				CAM_Setup_Changed = True
-				Globale_Variablen.PP.OS(AppPaths.Datei.Settings_PP, False, "")
+				Globale_Variablen.PP.SyncSettings(AppPaths.Datei.Settings_PP, False, "")
 		End Select
 	End Sub
 
@@ -50,10 +50,10 @@ Public Module m_Checks
 	Public Function Check_Objekte() As Boolean
 
 		'Objekte ohne Koordinaten löschen
-		If PM = PathMode.Objekte Then
+		If PM = PathMode.DXF Then
 			' Walks backwards so RemoveAt does not shift unvisited items.
 			For I = OBJ.Items.Count - 1 To 0 Step -1
-				If OBJ.Items(I).Kind.Contains(ContourKind.Carve, ContourKind.Part, ContourKind.Hole, ContourKind.Engraving) AndAlso OBJ.Items(I).OffsetOutline.C = 0 Then
+				If OBJ.Items(I).Kind.Contains(ContourKind.Carve, ContourKind.Part, ContourKind.Hole, ContourKind.Engraving) AndAlso OBJ.Items(I).OffsetOutline.Count = 0 Then
 					OBJ.Items.RemoveAt(I)
 				End If
 			Next
@@ -90,7 +90,7 @@ Public Module m_Checks
 		For Each O In OBJ.Items
 			'O specifies an element
 			If O.Kind.Contains(ContourKind.Hole, ContourKind.Part) AndAlso O.FinishTool <> "" AndAlso T_D(O.RoughTool) < T_D(O.FinishTool) Then
-				MessageDialog.MSG("MSG_Finishing_Tool", {O.Name, TLS.GS(ToolProperty.Diameter, O.RoughTool, True, -1), TLS.GS(ToolProperty.Diameter, O.FinishTool, True, -1), O.RoughTool, O.FinishTool}, True)
+				MessageDialog.MSG("MSG_Finishing_Tool", {O.Name, TLS.GetString(ToolProperty.Diameter, O.RoughTool, True, -1), TLS.GetString(ToolProperty.Diameter, O.FinishTool, True, -1), O.RoughTool, O.FinishTool}, True)
 				' Only the first mismatch is reported.
 				Exit Sub
 			End If

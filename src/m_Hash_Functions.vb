@@ -11,7 +11,7 @@ Public Module m_Hash_Functions
     ''' </summary>
     Function H_Screens() As String
         Dim H As New _Hash
-        For Each S As Screen In Screen.AllScreens
+        For Each S As Screen In System.Windows.Forms.Screen.AllScreens
             H.H(S.DeviceName)
             H.H({S.Bounds.Width, S.Bounds.Height, S.Bounds.Location.X, S.Bounds.Location.Y})
         Next

@@ -5,7 +5,7 @@ Public Module m_Maus
 	Public Function Maus_Bewegt(Optional D As Double = 5) As Boolean
 
 		' Strictly greater, scaled: with D = 5 and a factor of 2, exactly 10 counts as still.
-		Return SCR_Dist(Maus.P, Maus.Q) > D * ScaleFactor
+		Return SCR_Dist(Maus.StartPoint, Maus.EndPoint) > D * ScaleFactor
 
 	End Function
 

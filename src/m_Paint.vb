@@ -68,12 +68,12 @@ Public Module m_Paint
         With I
             If .TMP Then Return Color_Temporary
             If WorkMode = MachiningMode.Order AndAlso .Order_Soll <> Double.MinValue Then Return Color_Inactive
-            If .Selected Then Return If(PS.Modus = _PSModus.None, Color_Active, Color_Active.Color_Lighten(0.25))
+            If .Selected Then Return If(PS.Modus = PointSnap.None, Color_Active, Color_Active.Color_Lighten(0.25))
             ' This index is not clamped. Konturfarben needs at least 101 entries, and Tiefe_Soll +
             ' Tiefe_Start must stay within 0..Z_Max. For example, 3 + 1 with Z_Max 8 selects entry
             ' 50.
             Dim OSC As Color = If(.Tiefe_Soll = Double.MinValue, Color_Auto, If(.Tiefe_Start < 0, Color_Aircut, If(modul_paint.Screen.Z_Max = 0, Konturfarben(100), Konturfarben((.Tiefe_Soll + .Tiefe_Start) / modul_paint.Screen.Z_Max * 100))))
-            Return If(PS.Modus = _PSModus.None, OSC, OSC.Color_Lighten(0.25))
+            Return If(PS.Modus = PointSnap.None, OSC, OSC.Color_Lighten(0.25))
         End With
     End Function
 
@@ -138,7 +138,7 @@ Public Module m_Paint
     Public Function Create_Simpen(ByVal Tiefe As Double, ByVal Maxtiefe As Double) As Pen
         ' The cached pen is returned unchanged unless Was_Diff reports a change in either depth.
         ' Callers share it and must not dispose it.
-        If Was_Diff(Last_Tiefe, Tiefe) OrElse Was_Diff(Last_Maxtiefe, Maxtiefe) Then
+        If Double_Extensions.Was_Diff(Last_Tiefe, Tiefe) OrElse Double_Extensions.Was_Diff(Last_Maxtiefe, Maxtiefe) Then
             If Tiefe > Maxtiefe Then Last_Simpen = Pens.Black Else Last_Simpen = New Pen(Create_Simcolor(Tiefe, Maxtiefe))
         End If
         Return Last_Simpen
@@ -171,7 +171,7 @@ Public Module m_Paint
     Public Function Str_W(ByVal S As List(Of String), ByVal F As Font, Optional ByVal Translate As Boolean = False) As Integer
         Str_W = 0
         For Each Row As String In S
-            If Translate Then Row = Ü(Row, Nothing)
+            If Translate Then Row = Ü(Row)
             IntHelpers.SetHigher(Str_W, Str_W(Row, F))
         Next
     End Function
@@ -234,12 +234,12 @@ Public Module m_Paint
             Try
                 ' When the test on the on-screen arc length against 250 and 2000000 holds, or the
                 ' item is no arc, the chord from LastPoint to Point is drawn.
-                If .IsArc = False OrElse O_Range(SCR_Dist(.Radius) * .Anglespan, 250, 2000000) Then
+                If .IsArc = False OrElse Double_Extensions.O_Range(SCR_Dist(.Radius) * .Anglespan, 250, 2000000) Then
                     Draw_L(G, .LastPoint, .Point, S)
                 Else
                     ' Screen Y runs downward, so the bounding box starts at Center.Y + Radius and
                     ' the angles are negated.
-                    G.DrawArc(S, X2SS(.Center.X - .Radius), Y2SS(.Center.Y + .Radius), SCR_Dist(.Radius * 2), SCR_Dist(.Radius * 2), PickDouble(.Clockwise, -.StartAngle, -.EndAngle), .Anglespan)
+                    G.DrawArc(S, X2SS(.Center.X - .Radius), Y2SS(.Center.Y + .Radius), SCR_Dist(.Radius * 2), SCR_Dist(.Radius * 2), CSng(PickDouble(.Clockwise, -.StartAngle, -.EndAngle)), CSng(.Anglespan))
                 End If
             Catch ex As Exception
             End Try
@@ -249,7 +249,7 @@ Public Module m_Paint
     Public Sub Draw_B(ByVal G As Graphics, ByVal E As _Kreis, ByVal S As Pen)
         With E
             Try
-                If .Dont_Paint_Below < modul_paint.Screen.Z Then G.DrawArc(S, X2SS(.Point.X - .Point.Radius), Y2SS(.Point.Y + .Point.Radius), SCR_Dist(.Point.Radius * 2), SCR_Dist(.Point.Radius * 2), -.EndAngle, .P_Sweep)
+                If .Dont_Paint_Below < modul_paint.Screen.Z Then G.DrawArc(S, X2SS(.Point.X - .Point.Radius), Y2SS(.Point.Y + .Point.Radius), SCR_Dist(.Point.Radius * 2), SCR_Dist(.Point.Radius * 2), CSng(-.EndAngle), CSng(.P_Sweep))
             Catch ex As Exception
                 ' Once Dont_Paint_Below holds this zoom, the arc is skipped until the zoom rises
                 ' above it.
@@ -356,6 +356,32 @@ Public Module m_Paint
     Public Sub Draw_Rounded_Box(ByVal G As Graphics, ByVal X As Single, ByVal Y As Single, ByVal W As Single, ByVal H As Single, ByVal R As Single, ByVal B As Brush, ByVal S As Pen)
         Draw_Path(G, Create_Rounded_Box(X, Y, W, H, R), B, S)
     End Sub
+
+    ''' <summary>
+    ''' Closed path through the points of K, taken as they are (no screen conversion). A last point
+    ''' that repeats the first is dropped. With R > 0 each corner is cut back by R (at most half of
+    ''' each side) and bridged by a curve through the corner. M, if set, transforms the path.
+    ''' </summary>
+    Public Function K_2_Box(ByVal K As Contour, ByVal M As Drawing2D.Matrix, ByVal R As Single) As Drawing2D.GraphicsPath
+        Dim Path As New Drawing2D.GraphicsPath
+        Dim N As Integer = K.Count
+        If N > 1 AndAlso K.First.Distance2D(K.Last) = 0 Then N -= 1
+        Dim PF(N - 1) As PointF
+        For I As Integer = 0 To N - 1 : PF(I) = New PointF(CSng(K.Points(I).X), CSng(K.Points(I).Y)) : Next
+        If R <= 0 Then
+            Path.AddPolygon(PF)
+        Else
+            For I As Integer = 0 To N - 1
+                Dim P As PointF = PF(I), A As PointF = PF((I + N - 1) Mod N), B As PointF = PF((I + 1) Mod N)
+                Dim LA As Single = CSng(Math.Sqrt((A.X - P.X) ^ 2 + (A.Y - P.Y) ^ 2)), LB As Single = CSng(Math.Sqrt((B.X - P.X) ^ 2 + (B.Y - P.Y) ^ 2))
+                Dim FA As Single = If(LA = 0, 0, Math.Min(R, LA / 2) / LA), FB As Single = If(LB = 0, 0, Math.Min(R, LB / 2) / LB)
+                Path.AddBezier(New PointF(P.X + (A.X - P.X) * FA, P.Y + (A.Y - P.Y) * FA), P, P, New PointF(P.X + (B.X - P.X) * FB, P.Y + (B.Y - P.Y) * FB))
+            Next
+            Path.CloseFigure()
+        End If
+        If M IsNot Nothing Then Path.Transform(M)
+        Return Path
+    End Function
 
     Public Sub Fill_Polygon(ByVal G As Graphics, ByVal B As Brush, ByVal P() As _Punkt.Point4D)
         G.FillPolygon(B, P2PF(P))

@@ -14,6 +14,13 @@ Friend Module mathematik
         End If
     End Function
 
+    ''' <summary>
+    ''' Only a strictly lower value replaces Merker, so on ties the first contour is kept.
+    ''' </summary>
+    Sub SetIfLower(ByRef K As Contour, Test As Double, ByRef Merker As Double, Setze As Contour)
+        If Test < Merker Then Merker = Test : K = Setze
+    End Sub
+
     Function SetIfHigher(ByVal V As Double, ByRef M As Double) As Boolean
         If V > M Then
             M = V
@@ -84,6 +91,7 @@ Friend Module mathematik
         Max = If(A > B, A, B)
     End Function
 
+    <Runtime.CompilerServices.Extension()>
     Function Max(A As Double, B As Double) As Double
 
         Max = If(A > B, A, B)

@@ -140,6 +140,7 @@ Friend Module modul_paint
     End Sub
     Friend WithEvents t_Caret As New Timer
     Public Markierpunkte As New List(Of Point4D)
+    Public DRW_Errors As New List(Of Point4D) 'Knotenstellen aus Contour.Check_Knots
 
     Private Sub t_Caret_Tick(ByVal o As Object, ByVal e As EventArgs) Handles t_Caret.Tick
         ' The caret timer stops itself as soon as text mode is left, so it only runs while text is
@@ -313,6 +314,39 @@ Friend Module modul_paint
         End If
     End Sub
 
+    'Vorschau der Konturautomatik zeichnen
+    Public Sub Paint_Vorschau(ByVal G As Graphics)
+        ' Only the automatic contour search fills Vorschau. A preview the current kind may not
+        ' take (open where it must close) is drawn in orange.
+        If Vorschau.Count = 0 OrElse OM <> OperationMode.Auto Then Exit Sub
+        Vorschau.Paint(G, PickPen(Vorschau_Valid, Pen_Thick_Green, Pen_Thick_Orange), False)
+    End Sub
+
+    ''' <summary>Background bitmap in drawing mode: work area, grid, items and the drawing.</summary>
+    Public Sub Paint_Buffer_DXF(ByVal G As Graphics)
+        Paint_Arbeitsbereich(G)
+        Paint_Raster(G)
+        ' Locked items lie under the drawing, the others on top of it.
+        Paint_Konturen(G, True)
+        DXF.Paint(G)
+        Paint_Konturen(G, False)
+        Paint_Nullpunkt(G, Nullpunkt)
+    End Sub
+
+    ''' <summary>Drawn over the background bitmap on every paint in drawing mode.</summary>
+    Public Sub Paint_Details_DXF(ByVal G As Graphics)
+        Paint_Reihenfolge(G)
+        If Highlight_Kontur.Count > 0 Then Highlight_Kontur.Paint(G, Pen_Thick_Orange, False)
+        Paint_Vorschau(G)
+        Paint_Tempkontur(G)
+        If WorkMode = MachiningMode.Text AndAlso TXT IsNot Nothing Then TXT.Paint(G)
+        Transform.Paint(G)
+        PS.Paint(G)
+        Paint_Markierpunkte(G)
+        Paint_Selected_Area(G)
+        If Screen.Measure Then Paint_Wegmessung(G)
+    End Sub
+
     Public Sub Paint_Selected_Area(ByVal g As Graphics)   'Auswahlbereich anzeigen
         If Not Screen.Area_Select OrElse WorkMode = MachiningMode.Text Then Exit Sub
 
@@ -410,7 +444,7 @@ Friend Module modul_paint
     Public Function Drill_Paint_Radius(ByVal Tiefe As Double, ByVal T As String) As Double
         ' Double.MinValue means no target depth. For pointed tools (angle below 180°) the radius
         ' at that depth is used, capped at the full tool radius.
-        If Tiefe <> Double.MinValue AndAlso TLS.GV(ToolProperty.Angle, T) < 180R Then
+        If Tiefe <> Double.MinValue AndAlso TLS.GetValue(ToolProperty.Angle, T) < 180R Then
             Return Min(T_Z2R(T, Tiefe), T_R(T))
         Else
             Return T_R(T)
@@ -516,7 +550,7 @@ Friend Module modul_paint
     Public Sub Paint_Carve(ByVal G As Graphics, ByVal I As MachiningItem, ByVal Dick As Boolean)
         ' Carvings that are off screen, smaller than 6 px, or over the paint time limit are
         ' skipped.
-        If On_SCR(I.OffsetOutline.Bereich) AndAlso (VEC_LXY(I.OffsetOutline.Bereich.D) + I.OffsetOutline.First.Radius) * Screen.Z >= 6 AndAlso Not P_Timeout() Then
+        If On_SCR(I.OffsetOutline.Bereich) AndAlso (VEC_LXY(I.OffsetOutline.Bereich.Size()) + I.OffsetOutline.First.Radius) * Screen.Z >= 6 AndAlso Not P_Timeout() Then
             If Carve_Precision_Draw AndAlso I.Selected Then
                 For Each P As Point4D In I.OffsetOutline.Cached_Carve_Anzeigeninterpolation(5 / Screen.Z).Points
                     Fill_K(G, P, CSng(P.Radius * Screen.Z), Brush_Callezablau)
@@ -546,7 +580,7 @@ Friend Module modul_paint
     End Sub
 
     Public Sub Paint_Carve_Centerline(ByVal G As Graphics, ByVal I As MachiningItem)
-        If On_SCR(I.OffsetOutline.Bereich) AndAlso (VEC_LXY(I.OffsetOutline.Bereich.D) + I.OffsetOutline.First.Radius) * Screen.Z >= 6 AndAlso Not P_Timeout() Then
+        If On_SCR(I.OffsetOutline.Bereich) AndAlso (VEC_LXY(I.OffsetOutline.Bereich.Size()) + I.OffsetOutline.First.Radius) * Screen.Z >= 6 AndAlso Not P_Timeout() Then
             Dim Pen As System.Drawing.Pen = New System.Drawing.Pen(Color.DimGray, 4)
             ' Tag_I = 1 gets a lighter centre line.
             If I.OffsetOutline.Tag_I = 1 Then
@@ -645,12 +679,12 @@ Friend Module modul_paint
                 End If
                 I.Outline.Paint(G, Pens.Black, Enum_Extensions.Contains(I.Kind, ContourKind.Part, ContourKind.Hole))
                 If I.Too_Tight Then
-                    Draw_S(G, I.Startpunkt, Ü("MSG_Item_Too_Tight", Nothing), ControlFactory.Font_L, Brushes.Black, 0, False)
+                    Draw_S(G, I.Startpunkt, Ü("MSG_Item_Too_Tight"), ControlFactory.Font_L, Brushes.Black, 0, False)
                 End If
             Next
 
             For Each P As Point4D In DRW_Errors
-                Draw_S(G, P, "<" & Ü("MSG_DRW_Error", Nothing), ControlFactory.Font_L, Brushes.Black, 0, False)
+                Draw_S(G, P, "<" & Ü("MSG_DRW_Error"), ControlFactory.Font_L, Brushes.Black, 0, False)
             Next
         End If
     End Sub

@@ -153,7 +153,7 @@ Public Class c_Sprache
         ' If the ID is unknown, the lookup retries with the generic ID up to the last underscore,
         ' keeping the _Tip suffix for tips.
         If SE Is Nothing AndAlso ID.Contains("_") Then
-            Dim Is_Tip As Boolean = Enthält(ID, "_Tip")
+            Dim Is_Tip As Boolean = Strings.Enthält(ID, "_Tip")
             ID = Remove(ID, New String() {"_Tip", "_tip"})
             ID = Bis_Last(ID, "_"c, False) & "_" & Boolean_Extensions.PickString(Is_Tip, "_Tip", "")
             SE = Get_Item(ID)
@@ -170,7 +170,7 @@ Public Class c_Sprache
             For I As Integer = 0 To P.Count - 1
                 ' Bare "<>" placeholders are numbered in order. With P {"a","b"}, "Copy <> to <>"
                 ' becomes "Copy a to b".
-                If Enthält(Return_Value, "<>") Then Replace_Me_Invariant_First(Return_Value, "<>", "<" & CStr(I + 1) & ">")
+                If Strings.Enthält(Return_Value, "<>") Then Replace_Me_Invariant_First(Return_Value, "<>", "<" & CStr(I + 1) & ">")
                 Replace_Me(Return_Value, "<" & CStr(I + 1) & ">", P(I))
             Next
             ' "<empty>" lets an entry translate to nothing while still counting as translated.
@@ -214,7 +214,7 @@ Public Class c_Sprache
     Public Shared Function LNG_All() As List(Of String) 'Liste der möglichen
         Dim Sprache_Hinzu As List(Of String) = New List(Of String)
         For Each c_Info As System.Globalization.CultureInfo In Globalization.CultureInfo.GetCultures(Globalization.CultureTypes.AllCultures)
-            AddIfUnique(Sprache_Hinzu, c_Info.TwoLetterISOLanguageName, True)
+            String_Lists.AddIfUnique(Sprache_Hinzu, c_Info.TwoLetterISOLanguageName, True)
         Next
         Sprache_Hinzu.Sort()
         Return Sprache_Hinzu
@@ -250,7 +250,7 @@ Public Module M_Sprache
         Return Sprache.T(ID, P)
     End Function
 
-    Public Function Ü(ByVal ID As String, ByVal P() As String) As String
+    Public Function Ü(ByVal ID As String, ByVal ParamArray P() As String) As String
         Return Sprache.T(ID, If(P Is Nothing, Nothing, P.ToList))
     End Function
 

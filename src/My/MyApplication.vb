@@ -10,6 +10,9 @@ Namespace My
 
             Randomize()
 
+            ' Queued messages (MessageDialog.MSG) are shown by this timer's Tick.
+            MessageDialog.T_MSG.Start()
+
             ' Height over 1200 px, never below 1, rounded to 0.1: a 1440 px screen gives 1.2, and
             ' a 1080 px screen stays at 1.
             ScaleFactor = Runden(Max(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height / 1200, 1), 0.1)
@@ -27,7 +30,7 @@ Namespace My
 
             Lizenz = New c_Lizenz
 
-            Standards.OS(AppPaths.Datei.Settings_Controls, True)
+            Standards.SyncFile(AppPaths.Datei.Settings_Controls, True)
             Setup_CAM(True, "")
             State_CAM(True)
 
