@@ -221,8 +221,8 @@ Partial Public Class CncCommands
 
             Select Case CMD.CMD
                 ' The sign of the value is ignored: H/U always go up and R/D always go down.
-                Case "H", "U" : Need_Move_P.Z = Abs(CMD.Steps.Z)
-                Case "R", "D" : Need_Move_P.Z = -Abs(CMD.Steps.Z)
+                Case "H", "U" : Need_Move_P.Z = mathematik.Abs(CMD.Steps.Z)
+                Case "R", "D" : Need_Move_P.Z = -mathematik.Abs(CMD.Steps.Z)
                 ' The result is clamped at 0, so AZMIN and MZMIN can raise Z but never lower it.
                 Case "AZMIN" : Need_Move_P.Z = mathematik.Max(CMD.Steps.Z - Z_POS.Z, 0.0#)
                 Case "MZMIN" : Need_Move_P.Z = mathematik.Max(CMD.Steps.Z - Abs_Pos.Z, 0.0#)
@@ -230,7 +230,7 @@ Partial Public Class CncCommands
                 Case "XY" : Need_Move_P = New _Punkt.Point4D(-Z_POS.X, -Z_POS.Y, 0.0#, 0.0#)
                 ' X and Y go back to displayed zero, and Z ends the absolute value of the argument
                 ' above displayed zero.
-                Case "XYZ" : Need_Move_P = New _Punkt.Point4D(-Z_POS.X, -Z_POS.Y, (-Z_POS.Z) + Abs(CMD.Steps.Z), 0.0#)
+                Case "XYZ" : Need_Move_P = New _Punkt.Point4D(-Z_POS.X, -Z_POS.Y, (-Z_POS.Z) + mathematik.Abs(CMD.Steps.Z), 0.0#)
 
                 Case "P", "PARKEN", "PARK" : Parken(False)
                 Case "NZ" : MA_M(Scan_Nullpunkt, Double.MinValue, -1, False, False, -1)
@@ -243,7 +243,7 @@ Partial Public Class CncCommands
                 Case "RVO", "RFU" : MM_M(REF.LIM.X, 0, REF.LIM.Z, Feed, False, False, -1, False, False, True)
                 Case "LHO", "LBU" : MM_M(0, REF.LIM.Y, REF.LIM.Z, Feed, False, False, -1, False, False, True)
                 Case "RHO", "RBU" : MM_M(REF.LIM.X, REF.LIM.Y, REF.LIM.Z, Feed, False, False, -1, False, False, True)
-                Case "ZMAX" : MM_M(REF.LIM.Z - Abs(CMD.Length), Axis.Z, -1, False, False, -1, False, False, True)
+                Case "ZMAX" : MM_M(REF.LIM.Z - mathematik.Abs(CMD.Length), Axis.Z, -1, False, False, -1, False, False, True)
 
                 Case "F" : Feed = CMD.Feed
                 Case "FM", "FMAX" : Feed = CNC.Ramp_Maxfeed

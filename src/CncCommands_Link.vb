@@ -85,6 +85,8 @@ Partial Public Class CncCommands
     ''' </summary>
     Public Function Init() As Boolean
         If Not Lock(ControlMessage.Identify) Then Return False
+        ' A controller met anew has its own rest count: the position is taken up again from it.
+        Rest_Synced = False
 
         Dim ID As String = ""
         If USB.Init(Port, FW.Baud) Then ID = USB.ReadIdentity.Trim

@@ -254,8 +254,7 @@ Partial Public Class CncDialog
     Private Sub _C(ByVal e As eInfo)
         If EV_Filter(e, "CNC_") Then Exit Sub
         ' These cases match the ControlText of this window's controls. Renaming a control stops
-        ' its case from running. The probing, scan, tool changer, levelling, hot-wire, drag knife
-        ' and webcam cycles are not started here.
+        ' its case from running. The hot-wire, drag knife and webcam cycles are not started here.
         Select Case e.ContourType
             Case "Play"
                 If CNC.Prog_Running Then
@@ -271,11 +270,11 @@ Partial Public Class CncDialog
             Case "AT_XYZ", "AT_EA", "AT_IS", "AT_CR", "AT_CRA", "AT_CC", "AT_DC", "AT_Auto"
                 Modus = To_E(e.ContourType, Modus)
                 Layout_CNC()
-            Case "Surfacescan" : Set_Modus(CalibrationAction.Surfacescan)
+            Case "Surfacescan" : Set_Modus(CalibrationAction.Surfacescan) : Scan_Info()
             Case "TLM" : Set_Modus(CalibrationAction.TLM)
             Case "LVL" : Set_Modus(CalibrationAction.LVL)
             Case "CNC" : Set_Modus(CalibrationAction.CNC)
-            Case "Tool Measure" : CNC.TLS.Tool_Measure(False, True, False, False)
+            Case "Tool Measure" : If Frei_Start() Then CNC.TLS.Tool_Measure(False, True, False, False)
             Case "Home"
                 If Not CNC.Lock(ControlMessage.Referenzfahrt) Then Exit Sub
                 CNC.Home()
@@ -298,7 +297,71 @@ Partial Public Class CncDialog
             Case "MMS OVR" : MMS_OVR = e.Value
             Case "GCode" : If Not CNC.Prog_Running Then Goto_Codeline(e.Index)
             Case "Tool List" : If e.Tag_I > 0 Then CNC.ATC.Set_Preview_Tool(e.Tag_I)
+            Case "Socket List"
+                ' The tool of a socket is taken out of the magazine; the operator removes it from the spindle.
+                If CNC.ATC.S_Valid(e.Tag_I) AndAlso CNC.ATC.T_Valid(CNC.ATC.Sockets(e.Tag_I).Tool) AndAlso MessageDialog.Yes_No("CNC_MSG_ATC_Unload_Socket", {Tool_Text(CNC.ATC.Sockets(e.Tag_I).Tool)}) AndAlso Frei_Start() Then CNC.ATC.Unload_Socket(CNC.ATC.Sockets(e.Tag_I).Tool)
+            Case "Missing List"
+                ' A tool of the program without a socket goes into a free one; the operator puts it into the spindle.
+                If CNC.ATC.T_Valid(e.Tag_I) AndAlso MessageDialog.Yes_No("CNC_MSG_ATC_Load_Socket", {Tool_Text(e.Tag_I)}) AndAlso Frei_Start() Then CNC.ATC.Load_Socket(e.Tag_I)
+            Case "ATC LOAD TOOL" : If Frei_Start() Then CNC.ATC.Load_Tool(True, CNC.ATC.Tool_Selected, CNC.ATC.Measurement_Required(CNC.ATC.Tool_Selected))
+            Case "ATC UNLOAD TOOL" : If Frei_Start() Then CNC.ATC.Unload_Tool(True, False)
+            Case "Tool Measure ATC" : If Frei_Start() Then CNC.TLS.Tool_Measure(True, True, False, False)
+            Case "AT_Z" : CNC.Antasten(Axis.Z, False, True, True)
+            Case "AT_XY;0;-1", "AT_XY;0;1", "AT_XY;1;-1", "AT_XY;1;1"
+                ' Axis (0 X, 1 Y) and direction.
+                Dim T() As String = e.ContourType.Split(";"c)
+                CNC.Antasten(CType(CInt(T(1)), Axis), CInt(T(2)) > 0, True, True)
+            Case "AT_P"
+                ' The same ControlText adds a point for surfacing in the LVL panel.
+                If Modus = CalibrationAction.LVL Then
+                    CNC.LVL_Add_Point()
+                Else
+                    AT_Info(CNC.AT_Point(Modus, Wheel_Dir, True))
+                End If
+            Case "Autotouch XYZ", "Autotouch XYZA" : AT_Info(CNC.Autotouch(e.ContourType = "Autotouch XYZA", True))
+            Case "Scan" : AT_Info(CNC.Scan(CNC_UD_Grid.Value, CNC_UD_Retract.Value, CNC_UD_Tasttiefe.Value, True))
+            Case "Scan_Gridchange" : Scan_Info()
+            Case "LVL R" : CNC.LVL_Rect(0, 0, CNC_UD_LVL_X.Value, CNC_UD_LVL_Y.Value, CNC_UD_LVL_Z.Value, CNC_UD_LVL_DPP.Value, CNC_UD_LVL_XY.Value, True)
+            Case "LVL C" : CNC.LVL_Circle(CNC_UD_LVL_D.Value, CNC_UD_LVL_Z.Value, CNC_UD_LVL_DPP.Value, CNC_UD_LVL_XY.Value, True)
+            Case "LVL LP" : CNC.LVL_Last_Points(CNC_UD_LVL_Z.Value, CNC_UD_LVL_DPP.Value, CNC_UD_LVL_XY.Value, True)
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' True when the machine is free for an action of this window; an earlier ESC is then cleared, as the command line
+    ''' does.
+    ''' </summary>
+    Private Function Frei_Start() As Boolean
+        If Not CNC.Modus(ControlMessage.Frei) OrElse CNC.Prog_Running Then Return False
+        ESC = False
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The probing panel's plate thickness, tool diameter and probe depth go to CNC, where the probing cycles and the
+    ''' gamepad take them from.
+    ''' </summary>
+    Private Sub AT_UD_C(e As eInfo) Handles CNC_UD_AT_H.Changed, CNC_UD_AT_D.Changed, CNC_UD_Tasttiefe.Changed
+        CNC.AT_Plate = CNC_UD_AT_H.Value
+        CNC.AT_Diameter = CNC_UD_AT_D.Value
+        CNC.AT_Depth = CNC_UD_Tasttiefe.Value
+    End Sub
+
+    ''' <summary>
+    ''' Shows the lines S (the result of a probing cycle) in the probing panel; an empty S leaves it.
+    ''' </summary>
+    Private Sub AT_Info(S As String)
+        If S = "" Then Exit Sub
+        CNC_CT_AT_Info.Clear()
+        CNC_CT_AT_Info.Add_Line(S)
+    End Sub
+
+    ''' <summary>
+    ''' Plans the surface scan of the loaded program on the grid of CNC_UD_Grid and shows how many points it has.
+    ''' </summary>
+    Private Sub Scan_Info()
+        If Modus <> CalibrationAction.Surfacescan Then Exit Sub
+        AT_Info(Ü("AT_Info_Scan", CStr(CNC.Scan_Prepare(CNC_UD_Grid.Value))))
     End Sub
 
     ''' <summary>
@@ -466,6 +529,7 @@ Partial Public Class CncDialog
     Private Sub T_Status_T(o As Object, e As EventArgs) Handles T_Status.Tick
         ' A lock holder reads the status itself.
         If CNC.Modus(ControlMessage.Frei) Then CNC.Get_State()
+        CNC.SNS_MSG_Update()
         Dim P As _Punkt.Point4D = Anzeige_Pos()
         Show_Value(CNC_EDT_Pos_X, P.X)
         Show_Value(CNC_EDT_Pos_Y, P.Y)
@@ -481,6 +545,10 @@ Partial Public Class CncDialog
         If P <> Last_P Then Last_P = P : CNC_Anzeige.Invalidate()
 
         Tastatur_Abfragen()
+        Hotkeys_Macros_Outputs()
+        ' Lines typed into CNC_EDT_CMD wait in CMD_Queue until the link is free.
+        CNC.CMD_Queue_Run()
+        CNC.Prog_Check()
 
         If Status_Ticks.Pre_Inc(1) Mod 10 = 0 Then Check_Autoload()
     End Sub
@@ -513,6 +581,7 @@ Partial Public Class CncDialog
             CNC_LST_Code.Items.Add(New c_Code_Line(S, False, Zeile, Double.MinValue))
             Zeile += 1
         Next
+        CNC.Load_Program(CNC_LST_Code.Items)
         Text = "CNC - " & File_Name_Ext(D)
         CNC_LST_Code.Adjust_Scrollbar(0)
         Goto_Codeline(0)

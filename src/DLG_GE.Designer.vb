@@ -666,7 +666,7 @@ Partial Class DLG_GE
         Me.GE_EDT_DXF_App.ControlText = ""
         Me.GE_EDT_DXF_App.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel)
         Me.GE_EDT_DXF_App.Linecount = 1
-        Me.GE_EDT_DXF_App.LayoutName = "X=2;Y=4"
+        Me.GE_EDT_DXF_App.LayoutName = "X=2;Y=4;FWD"
         Me.GE_EDT_DXF_App.Location = New System.Drawing.Point(50, 62)
         Me.GE_EDT_DXF_App.Name = "GE_EDT_DXF_App"
         Me.GE_EDT_DXF_App.OPS = ""

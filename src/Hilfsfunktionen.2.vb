@@ -91,6 +91,8 @@ Module Hilfsfunktionen
     ''' no matching port or any exception.
     ''' </summary>
     Public Function SET_FTDI_Latency() As Boolean
+        ' Linux has no registry; there the latency of the port is in sysfs.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Return SET_FTDI_Latency_Sysfs()
         Try
             Dim RK = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SYSTEM\CurrentControlSet\Enum")
             If Not RK.GetSubKeyNames.Contains("FTDIBUS") Then Return False
@@ -114,6 +116,25 @@ Module Hilfsfunktionen
                 End If
             Next
         Catch ex As Exception
+        End Try
+    End Function
+    ''' <summary>
+    ''' SET_FTDI_Latency on Linux: the latency_timer of the USB serial device of CNC.Port (e.g.
+    ''' /dev/ttyUSB0) is set to 2 ms. Writing it needs root rights; refused, it stays as it is. Returns
+    ''' True only if it reads 2 at the end, False when the port has no such file or on any exception.
+    ''' </summary>
+    Private Function SET_FTDI_Latency_Sysfs() As Boolean
+        Try
+            Dim D As String = "/sys/bus/usb-serial/devices/" & IO.Path.GetFileName(CNC.Port) & "/latency_timer"
+            If CNC.Port = "" OrElse Not IO.File.Exists(D) Then Return False
+            DebugPrint("FTDI PORT Latency is " & IO.File.ReadAllText(D).Trim & "ms")
+            If IO.File.ReadAllText(D).Trim <> "2" Then
+                IO.File.WriteAllText(D, "2")
+                DebugPrint("FTDI PORT Latency changed to " & IO.File.ReadAllText(D).Trim & "ms")
+            End If
+            Return IO.File.ReadAllText(D).Trim = "2"
+        Catch ex As Exception
+            Return False
         End Try
     End Function
 End Module

@@ -46,5 +46,12 @@ Public Module ICM
             End
         End If
     End Sub
+
+    ''' <summary>
+    ''' The message is given as plain text and is returned as it is.
+    ''' </summary>
+    Private Function DS(ByVal S As String) As String
+        Return S
+    End Function
 End Module
 End Namespace

@@ -6,7 +6,14 @@ Public Class Internet
 
     Private Shared Pass As Integer = 1234567
 
+    ''' <summary>
+    ''' The environment variable CALLEZA_SERVER, when it names a server on this machine in plain form
+    ''' (e.g. http://127.0.0.1:8765/, the stand-in stubs/ServerStub), is the host; otherwise the
+    ''' code's own host.
+    ''' </summary>
     Public Shared Function Horst() As String
+        Dim Local_Server As String = Environment.GetEnvironmentVariable("CALLEZA_SERVER")
+        If Local_Server <> "" AndAlso Has_Scheme(Local_Server, Uri.UriSchemeHttp) AndAlso New Uri(Local_Server.Trim()).IsLoopback Then Return Set_Last_Char(Local_Server.Trim(), "/"c)
         Return DecodeSerial(Host_HTTPS)
     End Function
 

@@ -1441,6 +1441,12 @@ Next_lc:
     Public Function Schlichtbar() As Boolean
         Return Enum_Extensions.DoesNotContain(Kind, {ContourKind.Drill, ContourKind.Thread, ContourKind.Dowel, ContourKind.Gehrung})
     End Function
+    ''' <summary>
+    ''' Type of the roughing tool (T1).
+    ''' </summary>
+    Public Function T1_Typ() As ToolType
+        Return T_Typ(RoughTool, False)
+    End Function
     Public Function Anfasbar() As Boolean
         Return (Enum_Extensions.DoesNotContain(Kind, {ContourKind.Carve, ContourKind.Thread, ContourKind.Engraving, ContourKind.Dowel, ContourKind.Gehrung}) OrElse (Kind = ContourKind.Engraving AndAlso Gravuroffsetrichtung <> LeftRight.Direct)) AndAlso Halfpipe_Räumen() = False
     End Function

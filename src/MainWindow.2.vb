@@ -106,11 +106,13 @@ Partial Public Class mw
 
         Case "Allowance"
           For Each T In .SEL_Items.Where(Function(Q) Tool_Wrapper.T_IsRouteObj(Q.RoughTool, True))
+            T.Schlichtzugabe_Soll = e.Value
             T.Neuberechnen(True, True, True, False)
           Next T
 
         Case "Tab Length"
           For Each T In .SEL_Items.Where(Function(Q) Not Tool_Wrapper.T_TypBit(Q.RoughTool, ToolType.Fase))
+            T.BridgeLength = e.Value
             T.Neuberechnen(False, True, False, False)
           Next T
           ' The new tab length is also kept as the default.
@@ -124,16 +126,19 @@ Partial Public Class mw
 
         Case "Schlichtwerkzeug"
           For Each T In .SEL_Items.Where(Function(Q) Not Tool_Wrapper.T_TypBit(Q.RoughTool, ToolType.Fase))
+            T.FinishTool = e.Tag_S
             T.Neuberechnen(True, True, True, False)
           Next T
 
         Case "Fasenwerkzeug"
           For Each T In .SEL_Items.Where(Function(Q) Tool_Wrapper.T_TypBit(Q.RoughTool, ToolType.Fase))
+            T.ChamferTool = e.Tag_S
             T.Neuberechnen(True, True, True, False)
           Next T
 
         Case "Räumwerkzeug"
           For Each T In .SEL_Items.Where(Function(Q) Not Tool_Wrapper.T_IsReadyToMill(Q.RoughTool))
+            T.ReserveTool = e.Tag_S
             T.Neuberechnen(True, True, True, False)
           Next T
 

@@ -47,6 +47,7 @@ Public Class RotaDialog
         With Rota
             ' Control values are diameters but Rota takes radii, so Ø Min and Ø Max are halved; a
             ' 20 mm Ø Max passes 10.
+            .RoughTool = RightToolList.Selected_Tag_S() : .FinishTool = FrontToolList.Selected_Tag_S()
             .Aktualisieren(RO_UD_Zugabe_R.Value, RO_UD_Zugabe_F.Value, RO_UD_Z_Step_R.Value, RO_UD_Z_Step_F.Value, RO_UD_D_Min.Value / 2, RO_UD_D_Max.Value / 2, DepthLimitUpDown.Value, RO_UD_Z_Add.Value)
         End With
 

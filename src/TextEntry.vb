@@ -16,6 +16,15 @@ Public Class TextEntry
         TIME = CInt(Now.ToOADate)
     End Sub
 
+    ''' <summary>
+    ''' An entry that ships with the program (c_Sprache.Read_Res): no user and no time.
+    ''' </summary>
+    Sub New(ID As String, TXT As String, Owned As Boolean)
+        Me.ID = ID
+        Me.TXT = TXT
+        Me.Owned = Owned
+    End Sub
+
     Sub New(F As BinaryFile)
         ReadFields(F)
     End Sub

@@ -86,13 +86,13 @@ Public Class ToolChanger
         Return -1
     End Function
     Public Sub Reset_Tool_List()
-        Init_OA(Of c_ATC_Tool)(Tools)
+        Array_Extensions.Init(Of c_ATC_Tool)(Tools)
         For I = 0 To UBound(Tools)
             Tools(I).Tool = I
         Next
     End Sub
     Public Sub Reset_Socket_List()
-        Init_OA(Of c_ATC_Socket)(Sockets)
+        Array_Extensions.Init(Of c_ATC_Socket)(Sockets)
         For I = 0 To UBound(Sockets)
             Sockets(I).IDX = I
         Next

@@ -175,6 +175,22 @@ Module Tool_Wrapper
     Public Function T_Laser(ByVal T As String) As Boolean
         Return TLS.Get_TI(T).GetKind() = ToolType.Laser
     End Function
+    Public Function T_TypBit(ByVal T As String, ByVal Typ As ToolType) As Boolean
+        Return T_Typ(T, False) = Typ
+    End Function
+    ''' <summary>
+    ''' True for tools that follow a contour, so not for drills and thread cutters. Ignore_Empty as
+    ''' in T_Typ.
+    ''' </summary>
+    Public Function T_IsRouteObj(ByVal T As String, ByVal Ignore_Empty As Boolean) As Boolean
+        Return Enum_Extensions.DoesNotContain(T_Typ(T, Ignore_Empty), ToolType.Bohrer, ToolType.Gewinde)
+    End Function
+    ''' <summary>
+    ''' True for tools that mill without pre-clearing, i.e. that cannot carve (see Invalid_Carvetool).
+    ''' </summary>
+    Public Function T_IsReadyToMill(ByVal T As String) As Boolean
+        Return Invalid_Carvetool(T) <> ""
+    End Function
     Public Function T_Lead_In(ByVal T As String) As Double
         Return TLS.GetValue(ToolProperty.Lead_In, T)
     End Function

@@ -240,7 +240,7 @@ Public Class _Code_List
 
         ' Invalid lines lose this indent and start flush after the number.
         If Not C.Invalid Then X += W_Font
-        If C.Graphic <> GCodeCommand.None Then G.DrawImage(Imgs(C.Graphic), X, Y) : X += H_BMP
+        If C.Graphic < GCodeCommand.None Then G.DrawImage(Imgs(C.Graphic), X, Y) : X += H_BMP
         ' X is advanced by reference, so the comment follows the command.
         Draw_CMD(G, C.CMD, X, Y, C.Invalid, C.Graphic >= GCodeCommand.Message_To_Operator)
         If C.CMD <> "" Then X += W_Font

@@ -440,6 +440,8 @@ Public Module Zipper
                     "Einstellungen Calleza V12",
                     "zip",
                     Nothing) = False Then Exit Sub
+        ' ZipArchiveMode.Create refuses an existing file, which the save dialog lets the user choose.
+        File_Delete(D_Save.FileName)
         Dim Z = System.IO.Compression.ZipFile.Open(D_Save.FileName, System.IO.Compression.ZipArchiveMode.Create)
         For Each Z2 In Config_Files
             If File_Exists(Z2) Then

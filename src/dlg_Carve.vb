@@ -64,8 +64,9 @@ Public Class dlg_Carve
 		BMP = New Bitmap(W + 2 * BMP_Border, H + 2 * BMP_Border, PixelFormat.Format24bppRgb)
 		Dim GRA As Graphics = BMP_Graphics(BMP, InterpolationMode.NearestNeighbor, SmoothingMode.None, CompositingQuality.Invalid, TextRenderingHint.ClearTypeGridFit)
 		GRA.FillRectangle(Brushes.White, 0, 0, BMP.Width, BMP.Height)
-		GRA.DrawImage(BMP, BMP_Border, BMP_Border, W, H)
+		GRA.DrawImage(Me.BMP, BMP_Border, BMP_Border, W, H)
 		GRA.Dispose()
+		Farben = New c_Colormatrix(BMP)
 
 		BMP_DB = Farben.Return_BMP
 		Do Until BMP_DB Is Nothing

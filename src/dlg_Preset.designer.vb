@@ -43,6 +43,7 @@ Partial Class dlg_Preset
         Me.PST_EDT_CAM.ControlText = ""
         Me.PST_EDT_CAM.ForeColor = System.Drawing.Color.Black
         Me.PST_EDT_CAM.Linecount = 10
+        Me.PST_EDT_CAM.Multiline = True
         Me.PST_EDT_CAM.Location = New System.Drawing.Point(0, 0)
         Me.PST_EDT_CAM.LayoutName = "X=1;Y=1"
         Me.PST_EDT_CAM.Name = "PST_EDT_CAM"
@@ -121,6 +122,7 @@ Partial Class dlg_Preset
         Me.PST_EDT_CNC.ControlText = ""
         Me.PST_EDT_CNC.ForeColor = System.Drawing.Color.Black
         Me.PST_EDT_CNC.Linecount = 10
+        Me.PST_EDT_CNC.Multiline = True
         Me.PST_EDT_CNC.Location = New System.Drawing.Point(0, 300)
         Me.PST_EDT_CNC.LayoutName = "X=1;Y=3"
         Me.PST_EDT_CNC.Name = "PST_EDT_CNC"
@@ -138,6 +140,7 @@ Partial Class dlg_Preset
         Me.PST_EDT_PP.ControlText = ""
         Me.PST_EDT_PP.ForeColor = System.Drawing.Color.Black
         Me.PST_EDT_PP.Linecount = 10
+        Me.PST_EDT_PP.Multiline = True
         Me.PST_EDT_PP.Location = New System.Drawing.Point(0, 150)
         Me.PST_EDT_PP.LayoutName = "X=1;Y=2"
         Me.PST_EDT_PP.Name = "PST_EDT_PP"

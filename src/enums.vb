@@ -626,6 +626,10 @@ Public Enum GCodeCommand As Byte
     Tool_Change
     Empty
     None
+    ''' <summary>
+    ''' Lines from here on are drawn as command lines in _Code_List.
+    ''' </summary>
+    Message_To_Operator
 End Enum
 Public Enum HatchType
     Points

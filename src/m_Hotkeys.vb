@@ -9,6 +9,8 @@ Public Module m_Hotkeys
         For K As KeyCode = KeyCode.Start To KeyCode.Ende - 1
             Hotkeys(K) = New c_Hotkey(K)
         Next
+        ' Hotkeys and ESC read the key table, which the program's own key messages fill.
+        NativeMethods.Start_Key_Table()
     End Sub
 
     ''' <summary>

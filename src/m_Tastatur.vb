@@ -120,6 +120,33 @@ FALSE2:     H.Timeout = -1
         End SyncLock
     End Function
 
+    ''' <summary>
+    ''' The output keys O1 to O16 switch their output over at each press. A macro key M1 to M10
+    ''' runs its macro's lines when pressed, its repeat lines while it is held and the link is free,
+    ''' and its release lines when let go (MacroSettings; Pressed and Action_Owner mark a macro held by
+    ''' its key). For the keyboard poll of the CNC window.
+    ''' </summary>
+    Public Sub Hotkeys_Macros_Outputs()
+        For I As Integer = 0 To 15
+            If Hotkey_P(CType(KeyCode.O1 + I, KeyCode), -1) Then CNC.OUT_SET(I, True, True)
+        Next
+        With CNC.MA
+            For I As Integer = 0 To 9
+                Dim Gedrückt As Boolean = Hotkey_P(CType(KeyCode.M1 + I, KeyCode))
+                If Gedrückt AndAlso Not .Pressed(I) Then
+                    .Pressed(I) = True
+                    .Action_Owner(I) = InputSource.Key
+                    If .Makro(I) <> "" Then CNC.CMD_Execute(.Makro(I))
+                ElseIf Gedrückt AndAlso .Action_Owner(I) = InputSource.Key Then
+                    If .Repeat(I) <> "" AndAlso CNC.Modus(ControlMessage.Frei) Then CNC.CMD_Execute(.Repeat(I))
+                ElseIf Not Gedrückt AndAlso .Pressed(I) AndAlso .Action_Owner(I) = InputSource.Key Then
+                    .Pressed(I) = False
+                    .Action_Owner(I) = InputSource.Free
+                    If .Release(I) <> "" Then CNC.CMD_Execute(.Release(I))
+                End If
+            Next
+        End With
+    End Sub
 
     Function KEY_SHIFT() As Boolean
         Return My.Computer.Keyboard.ShiftKeyDown

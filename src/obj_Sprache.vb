@@ -18,7 +18,10 @@ Public Class c_Sprache
             If Value = "" Then Exit Property
             If IS_Same(_LNG, Value) Then Exit Property
 
+            _LNG = Value
             Entries = New Dictionary(Of String, TextEntry)
+            ' Without LNG\lng_xx.dat the texts that ship with the program stand in for it.
+            If Not File_Exists(File_LNG) Then Read_Res()
             ' File_EXP is read after File_LNG, so its entries replace those with the same ID.
             For Each F In {File_LNG, File_EXP}
                 Read(New BinaryFile(F, True))
@@ -88,6 +91,18 @@ Public Class c_Sprache
     Private Function Res_LNG() As String
         Return "lng_" & _LNG
     End Function
+
+    ' Reads the resource lng_xx, a plain text with one entry a line: "ID", a tab, then the text.
+    ' "<NL>" in a text stands for a line break; lines without a tab are comments. The entries are
+    ' not owned, so they are never written to the user's own file.
+    Private Sub Read_Res()
+        Dim S As String = Get_Res_Str(Res_LNG)
+        If S Is Nothing Then Exit Sub
+        For Each Z In S.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            If Not Z.Contains(ControlChars.Tab) Then Continue For
+            Add(New TextEntry(Bis_First(Z, ControlChars.Tab, False), Ab_First(Z, ControlChars.Tab, True).Replace("<NL>", vbCrLf), False))
+        Next
+    End Sub
 
 
     Public Function ID_Exists(ByVal ID As String) As Boolean

@@ -28,7 +28,10 @@
 '   TRIGGER <n> <axis> <BELOW|ABOVE> <steps>
 '                            input n reads active while the position of the axis (X, Y, Z or A) is at or below / at
 '                            or above the value: a touch plate, tool setter or limit switch in its place
-'   TRIGGER <n> OFF          removes the triggers of input n
+'   BOX <n> <x0> <y0> <z0> <x1> <y1> <z1>
+'                            input n reads active while X, Y and Z are all within the box (steps): a plate or a
+'                            workpiece that the probe touches from any side
+'   TRIGGER <n> OFF          removes the triggers and boxes of input n
 '   SETPOS <x> <y> <z> <a>   puts the machine there by hand (no motion; R is not changed)
 '   POS                      -> POS <x> <y> <z> <a>
 '   STATE                    -> STATE busy= paused= contact= err= inp_err= queue= ovr= pwm= inp= jog=x,y,z,a rest=x,y,z,a
@@ -272,13 +275,16 @@ Friend Class Block
 End Class
 
 ''' <summary>
-''' An input that reads active while an axis is at or beyond a position.
+''' An input that reads active while an axis is at or beyond a position, or (Box) while X, Y and Z are within Min to Max.
 ''' </summary>
 Friend Class Trigger
     Public Bit As Integer
     Public Axis As Integer
     Public Below As Boolean
     Public Value As Long
+    Public Box As Boolean
+    Public Min(2) As Long
+    Public Max(2) As Long
 End Class
 
 ''' <summary>
@@ -549,7 +555,14 @@ Friend Class Machine
         Dim L As Integer = Inp
         For Each Tr As Trigger In Triggers
             Dim P As Long = Pos(Tr.Axis)
-            If If(Tr.Below, P <= Tr.Value, P >= Tr.Value) Then
+            Dim Hit As Boolean = If(Tr.Below, P <= Tr.Value, P >= Tr.Value)
+            If Tr.Box Then
+                Hit = True
+                For A As Integer = 0 To 2
+                    If Pos(A) < Tr.Min(A) OrElse Pos(A) > Tr.Max(A) Then Hit = False
+                Next
+            End If
+            If Hit Then
                 Dim Bit As Integer = 1 << Tr.Bit
                 If (InvMask And Bit) <> 0 Then L = L Or Bit Else L = L And Not Bit
             End If
@@ -629,6 +642,13 @@ Friend Class Machine
                     If Dir <> "BELOW" AndAlso Dir <> "ABOVE" Then Return "ERR BELOW or ABOVE expected"
                     Triggers.Add(New Trigger With {.Bit = Bit, .Axis = A, .Below = Dir = "BELOW", .Value = Num(W(4))})
                 End If
+            Case "BOX"
+                Dim T As New Trigger With {.Bit = Index(W(1), 16) - 1, .Box = True}
+                For A As Integer = 0 To 2
+                    T.Min(A) = Math.Min(Num(W(2 + A)), Num(W(5 + A)))
+                    T.Max(A) = Math.Max(Num(W(2 + A)), Num(W(5 + A)))
+                Next
+                Triggers.Add(T)
             Case "SETPOS"
                 For A As Integer = 0 To 3
                     Pos(A) = Num(W(1 + A))
