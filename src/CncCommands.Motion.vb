@@ -746,11 +746,11 @@ Partial Public Class CncCommands
     End Sub
 
     ''' <summary>
-    ''' Value of analog input I (from 1) through sensor I's conversion: raw value corrected by In_Pro percent and
-    ''' In_Add, through the CONV_INP/CONV_OUT pairs, corrected by Out_Pro percent and Out_Add.
+    ''' Value of analog input I (from 1; 0 is the frequency input) through sensor I's conversion: raw value corrected
+    ''' by In_Pro percent and In_Add, through the CONV_INP/CONV_OUT pairs, corrected by Out_Pro percent and Out_Add.
     ''' </summary>
-    Private Function Analog_Value(I As Integer) As Double
-        Dim V As Double = State.ADC(I - 1).Value
+    Public Function Analog_Value(I As Integer) As Double
+        Dim V As Double = Analog_Raw(I).Value
         V = V * (1 + SNS.In_Pro(I) / 100) + SNS.In_Add(I)
         Dim CI As List(Of Double) = SNS.CONV_INP(I), CO As List(Of Double) = SNS.CONV_OUT(I)
         If CI.Count >= 2 AndAlso CO.Count = CI.Count Then
@@ -761,6 +761,13 @@ Partial Public Class CncCommands
             V = Interpolieren(V, CI(K - 1), CI(K), CO(K - 1), CO(K))
         End If
         Return V * (1 + SNS.Out_Pro(I) / 100) + SNS.Out_Add(I)
+    End Function
+
+    ''' <summary>
+    ''' The averaged raw reading of sensor I: the frequency input for 0, ADC01 to ADC07 for 1 to 7.
+    ''' </summary>
+    Public Function Analog_Raw(I As Integer) As c_Averager
+        Return If(I = 0, State.FREQ, State.ADC(I - 1))
     End Function
 #End Region
 

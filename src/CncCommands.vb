@@ -26,6 +26,10 @@ Partial Public Class CncCommands
     Public SNS As New SensorSettings
     Public MECH As New MechanicsSettings
     ''' <summary>
+    ''' Hot-wire plate cutting (the EPP panel of the CNC window).
+    ''' </summary>
+    Public EDM As New EdmSettings
+    ''' <summary>
     ''' Rebuilt from MECH.Firmware whenever OS_Settings reads.
     ''' </summary>
     Public FW As New FirmwareConfig(FirmwareVariant.None)
@@ -85,6 +89,7 @@ Partial Public Class CncCommands
         TP.IO(S)
         WC.IO(S)
         SNS.IO(S)
+        EDM.SaveLoad(S)
         If R Then SNS.Init()
         S.Save()
     End Sub

@@ -162,6 +162,7 @@ Partial Public Class CncDialog
         ControlFactory.U(CNC_BTN_Spindle, R, Y, -1, -1, TriState.True)
         If CNC.MISC.Show_Stop_BTN Then ControlFactory.U(CNC_PIC_Stop, CNC_BTN_Spindle.Right + R, Y, Math.Max(W_Links - CNC_BTN_Spindle.Width - R, 1), CNC_BTN_Spindle.Height, TriState.True)
         Y = CNC_BTN_Spindle.Bottom + R
+        Y = Layout_Gauges(R, Y, W_Links)
         If CNC.MKB.MouseEnabled AndAlso H - Y - R > 0 Then
             ' A square pad, as wide as the column or as high as the room left below.
             Dim S_MM As Integer = Math.Min(W_Links, H - Y - R)
@@ -254,7 +255,8 @@ Partial Public Class CncDialog
     Private Sub _C(ByVal e As eInfo)
         If EV_Filter(e, "CNC_") Then Exit Sub
         ' These cases match the ControlText of this window's controls. Renaming a control stops
-        ' its case from running. The hot-wire, drag knife and webcam cycles are not started here.
+        ' its case from running. The drag knife cycle is not started here; the hot-wire cuts and the webcam are in
+        ' CncDialog.Extras.vb.
         Select Case e.ContourType
             Case "Play"
                 If CNC.Prog_Running Then
@@ -282,6 +284,9 @@ Partial Public Class CncDialog
             Case "Keyboard" : Tastatur(Not Keyboard_Active, True)
             Case "Spindle" : CNC.Spindle_SET(Not CNC.SPINDLE_ON, -1, False, True)
             Case "Setup" : CncSettingsDialog.Anzeigen(Me, False, False)
+            Case "Webcam" : Webcam_Toggle()
+            Case "RG20", "RG30", "RG45", "RG60" : EPP_Schneiden(e.ContourType)
+            Case "EPP Blöcke" : CNC.EDM.Plattendicke(CNC_EDT_EPP_Blöcke.Text)
             Case "Touch"
                 CNC.MKB.T_Active = Not CNC.MKB.T_Active
                 CNC_BTN_Touch.Aktiv = CNC.MKB.T_Active
@@ -395,7 +400,7 @@ Partial Public Class CncDialog
 
     ''' <summary>
     ''' A command typed into CNC_EDT_CMD goes to the command queue of the controller; "EPP" switches
-    ''' the plate cutting panel.
+    ''' the plate cutting panel, and while it is open the line goes to the hot-wire commands (EPP_CMD).
     ''' </summary>
     Private Sub Exec_CMD(S As String)
         S = S.Trim
@@ -403,6 +408,10 @@ Partial Public Class CncDialog
         If Strings.Gleich(S, "EPP") Then
             EPP_Modus = Not EPP_Modus
             Layout_CNC()
+            Exit Sub
+        End If
+        If EPP_Modus Then
+            EPP_CMD(S)
             Exit Sub
         End If
         CNC.CMD_Queue.Add(S)

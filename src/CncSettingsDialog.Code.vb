@@ -263,8 +263,8 @@ Partial Public Class CncSettingsDialog
     ''' <summary>
     ''' Lays out the panel of the selected tab beside the tab strip and fits the dialog to it;
     ''' the other panels are hidden. Sections with tabs of their own (outputs, macros, sensors, spray
-    ''' programs) lay out their inner panel beside their tab strip. The firmware buttons are not
-    ''' shown: this program has no firmware programmer.
+    ''' programs) lay out their inner panel beside their tab strip. The button of the hardware
+    ''' programmer (HW_Prog) is not shown: DLG_HW_Prog is only a stand-in here.
     ''' </summary>
     Private Sub Update_Layout()
         If Not Layout_Ready OrElse Not Visible Then Exit Sub
@@ -274,7 +274,7 @@ Partial Public Class CncSettingsDialog
         ControlFactory.Tag(Me)
         Select Case P.Name
             Case GePanel.Name
-                Grid_Layout(GePanel, "RS", GePanel.Controls.Cast(Of Control).Where(Function(x) x IsNot CS_BTN_Prog AndAlso x IsNot CS_BTN_HW_Prog).ToArray)
+                Grid_Layout(GePanel, "RS", GePanel.Controls.Cast(Of Control).Where(Function(x) x IsNot CS_BTN_HW_Prog).ToArray)
             Case CS_PNL_Inputs.Name
                 ' Rows of inputs the controller does not have are hidden.
                 Dim Hide As New List(Of String)
@@ -436,6 +436,8 @@ Partial Public Class CncSettingsDialog
                     Reinit = True
                     Read_All()
                 End If
+            Case "Prog"
+                Firmware_Update()
             Case "Restore"
                 ' Back to the settings as saved, dropping the changes since.
                 If MessageDialog.Yes_No("MSG_CS_Restore") Then

@@ -146,8 +146,9 @@ Public Class EdmSettings
                 ' Lines whose thickness plus Abbrand falls outside 3 to 150 are skipped without
                 ' cutting.
                 If NPL2.I_Range(3, 150) Then
-                    ' Stops before the step would leave less than 2.5 mm of Z.
-                    If .Pos.InMillimeters.Z - NPL2 < 2.5 Then Return
+                    ' Stops before the step would leave less than 2.5 mm of Z; the wire goes off and the lock is
+                    ' given back below, as after the last line.
+                    If .Pos.InMillimeters.Z - NPL2 < 2.5 Then Exit For
                     .MR_M(-NPL2, Axis.Z, .Fmax.Z / 2, False, False, -1, False, False, True)
                     ' Feed drops to 85% when Z is outside 5 to 146.
                     .MR_M(Länge * RICHTUNG, Länge * RICHTUNG, 0, PickDouble(.Pos.InMillimeters.Z.I_Range(5, 146), F, F * 0.85), False, False, -1, False, False, True)

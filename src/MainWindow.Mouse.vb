@@ -9,6 +9,11 @@ Partial Public Class mw
 #Region "Maus-Verteilung"
 
     ''' <summary>
+    ''' The item whose lead-in point the second click in the Lead_In mode sets.
+    ''' </summary>
+    Private Lead_In_Item As MachiningItem
+
+    ''' <summary>
     ''' Clicks and drags act on the drawing only in the drawing mode and in the STL mask mode, whose
     ''' work modes select items and trace mask contours.
     ''' </summary>
@@ -159,6 +164,24 @@ Partial Public Class mw
                 Dim N As c_Anfahrinfo = OBJ.Nearest_Item(PS.P, False, True, False, False)
                 If N.Item IsNot Nothing AndAlso Click_OK(N.Abstand) Then
                     If WorkMode = MachiningMode.Tab Then N.Item.Add_Anbindung(PS.P) Else N.Item.Modify_Anbindung(True, False, True, True, PS.P)
+                End If
+
+            Case MachiningMode.Lead_In
+                ' First click: the start on a selected item's toolpath (Add_Anbindung then offers
+                ' lead-in snap points); second click: the lead-in point.
+                If Arbeitsschritt = 0 Then
+                    Dim N As c_Anfahrinfo = OBJ.Nearest_Item(PS.P, False, True, False, False)
+                    If N.Item IsNot Nothing AndAlso Click_OK(N.Abstand) AndAlso N.Item.Anbindbar() Then
+                        Lead_In_Item = N.Item
+                        N.Item.Modify_Anbindung(True, False, True, True, PS.P)
+                        Arbeitsschritt = 1
+                    End If
+                Else
+                    Lead_In_Item.Anfahrpunkt = New Contour(PS.P)
+                    Lead_In_Item.Has_Anfahrpunkt = True
+                    Lead_In_Item.Neuberechnen(False, True, False, False)
+                    PS.Präferenzpunkte.Clear()
+                    Arbeitsschritt = 0
                 End If
 
             Case MachiningMode.Overcut

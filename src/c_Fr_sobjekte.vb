@@ -560,6 +560,10 @@ Public Class c_Fräsobjekte
         For Each I As MachiningItem In Items
             If I.Kind = ContourKind.Carve Then
                 I.Tiefe_Ist = I.Carve_Tiefe()
+                ' The carve tool reaches Carve_T_Breite from the centre line at that depth; wider
+                ' parts of the carve are cleared as a pocket (Prog_Carve).
+                I.Carve_T_Breite = T_Z2R(I.RoughTool, I.Tiefe_Ist)
+                I.Carve_Req_Räumen = I.OffsetOutline.P_Max().Radius > I.Carve_T_Breite
             ElseIf I.Tiefe_Soll = Double.MinValue Then
                 I.Tiefe_Ist = mathematik.Max(Auto - I.Tiefe_Start, 0)
             Else

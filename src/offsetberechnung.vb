@@ -11,8 +11,8 @@ Module offsetberechnung
     End Function
 
     Public Function Offset_3P(ByVal A As _Punkt.Point4D, ByVal B As _Punkt.Point4D, ByVal C As _Punkt.Point4D, ByVal R As Double, ByVal D As Double) As _Punkt.Point4D
-        Dim K1 As Double = R / _Punkt.Distance2D(A, B) * D : If K1 = 0 Then Return Nothing
-        Dim K2 As Double = R / _Punkt.Distance2D(B, C) * D : If K2 = 0 Then Return Nothing
+        Dim K1 As Double = R / _Punkt.Distance2D(A, B) * D : If K1 = 0 OrElse Double.IsInfinity(K1) Then Return Nothing
+        Dim K2 As Double = R / _Punkt.Distance2D(B, C) * D : If K2 = 0 OrElse Double.IsInfinity(K2) Then Return Nothing
         Dim L1 As New _Linie.Segment2(B.X + K1 * (A.X - B.X), B.Y + K1 * (A.Y - B.Y), A.X + K1 * (B.X - A.X), A.Y + K1 * (B.Y - A.Y))
         Dim L2 As New _Linie.Segment2(B.X + K2 * (C.X - B.X), B.Y + K2 * (C.Y - B.Y), C.X + K2 * (B.X - C.X), C.Y + K2 * (B.Y - C.Y))
         Dim DX As Double = L1.EndPoint.X - A.X

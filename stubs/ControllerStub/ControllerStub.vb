@@ -8,11 +8,13 @@
 ' Start (Linux, mono, as root when the link is under /dev):
 '   dotnet build stubs/ControllerStub/ControllerStub.vbproj
 '   mono stubs/ControllerStub/bin/Debug/net48/ControllerStub.exe [--link /dev/ttyUSB9] [--variant E_328B] [--queue 255] [--verbose]
+'        [--bootloader M328|M2560|Calleza|None]
 ' It makes a pseudo-terminal, links its terminal side to --link (default /dev/ttyUSB9, a name that Mono's
 ' SerialPort.GetPortNames lists; a stale link of that name is replaced, anything else there is left alone), prints
 ' "READY <link>" and serves. --variant is the FirmwareVariant it reports on Identify (the DB64 family, AVR64DB and
-' LPT64DB, has the 41-byte status frame with TIME, FREQ and ADC; the others the 22-byte one). --verbose logs each
-' request on standard error. The program then opens that port (CNC.Port = the link); under mono it needs the preload
+' LPT64DB, has the 41-byte status frame with TIME, FREQ and ADC; the others the 22-byte one). --bootloader is the
+' bootloader it starts on Start_Bootloader (PROTOCOL.md §8; by default the one of its variant's controllers, see
+' BootLoader.vb). --verbose logs each request on standard error. The program then opens that port (CNC.Port = the link); under mono it needs the preload
 ' library stubs/pty_ioctl_shim.c:
 '   gcc -shared -fPIC -O2 -o stubs/bin/pty_ioctl_shim.so stubs/pty_ioctl_shim.c -ldl
 '   LD_PRELOAD=$PWD/stubs/bin/pty_ioctl_shim.so MONO_IOMAP=all mono src/bin/Debug/net48/Calleza12.exe
@@ -36,6 +38,9 @@
 '   POS                      -> POS <x> <y> <z> <a>
 '   STATE                    -> STATE busy= paused= contact= err= inp_err= queue= ovr= pwm= inp= jog=x,y,z,a rest=x,y,z,a
 '   REG <address>            -> REG <address> <value>: the register file that Write_IO writes
+'   BOOT                     -> BOOT <kind> <ON|OFF> writes=<n>: the bootloader kind, whether it runs now, and the
+'                            blocks written into the flash since the start
+'   FLASH <address> <count>  -> FLASH <address> <hex bytes>: the simulated flash (count at most 1024; 0xFF unwritten)
 '   QUIT                     answers OK, removes the link and ends
 ' The end of standard input does not end it (it can run with stdin from /dev/null): QUIT, Ctrl+C or a signal does.
 
@@ -104,6 +109,7 @@ Module ControllerStub
     Function Main(args As String()) As Integer
         Dim VariantName As String = "E_328B"
         Dim Capacity As Integer = 255
+        Dim BootKind As String = ""
         Dim I As Integer = 0
         While I < args.Length
             Select Case args(I)
@@ -111,8 +117,9 @@ Module ControllerStub
                 Case "--variant" : I += 1 : VariantName = args(I)
                 Case "--queue" : I += 1 : Capacity = Integer.Parse(args(I), CultureInfo.InvariantCulture)
                 Case "--verbose" : Verbose = True
+                Case "--bootloader" : I += 1 : BootKind = args(I)
                 Case Else
-                    Console.Error.WriteLine("usage: ControllerStub.exe [--link /dev/ttyUSB9] [--variant E_328B] [--queue 255] [--verbose]")
+                    Console.Error.WriteLine("usage: ControllerStub.exe [--link /dev/ttyUSB9] [--variant E_328B] [--queue 255] [--verbose] [--bootloader M328|M2560|Calleza|None]")
                     Return 2
             End Select
             I += 1
@@ -145,6 +152,7 @@ Module ControllerStub
         AddHandler Console.CancelKeyPress, Sub(s, e) RemoveLink()
 
         M = New Machine(VariantName, Capacity)
+        M.Boot = New BootLoader(VariantName, BootKind)
         Dim Serial As New Thread(AddressOf SerialLoop) With {.IsBackground = True}
         Serial.Start()
 
@@ -176,6 +184,10 @@ Module ControllerStub
     Private Sub SerialLoop()
         Dim C(0) As Byte
         Do
+            If M.Boot.Active Then
+                BootRequest()
+                Continue Do
+            End If
             ReadExact(C)
             Dim P(Machine.PayloadLength(C(0)) - 1) As Byte
             ReadExact(P)
@@ -189,6 +201,22 @@ Module ControllerStub
             End If
             If Reply IsNot Nothing Then WriteAll(Reply)
         Loop
+    End Sub
+
+    ''' <summary>
+    ''' One request in bootloader mode (PROTOCOL.md §8). Leaving the bootloader starts the firmware anew, as after Reset.
+    ''' </summary>
+    Private Sub BootRequest()
+        Dim Q As Byte() = M.Boot.ReadRequest(AddressOf ReadExact)
+        Dim Reply As Byte()
+        SyncLock M
+            Reply = M.Boot.Answer(Q)
+            If Not M.Boot.Active Then M.Handle(0, New Byte() {}, ClockSeconds())
+        End SyncLock
+        If Verbose Then
+            Console.Error.WriteLine("ControllerStub: bootloader " & If(Q Is Nothing, "-", Q.Length & " bytes") & If(Reply Is Nothing, "", " -> " & Reply.Length & " bytes"))
+        End If
+        If Reply IsNot Nothing Then WriteAll(Reply)
     End Sub
 
     ''' <summary>
@@ -299,6 +327,10 @@ Friend Class Machine
     Public ReadOnly VariantName As String
     Public ReadOnly Db64 As Boolean
     Public ReadOnly Capacity As Integer
+    ''' <summary>
+    ''' The flash and the bootloader (BootLoader.vb).
+    ''' </summary>
+    Public Boot As BootLoader
 
     Public Pos(3) As Long
     ''' <summary>
@@ -412,6 +444,11 @@ Friend Class Machine
                 Regs(GetU16(P, 0)) = P(2)
             Case 17 ' Spindleconfig
                 PWM = P(0)
+            Case 31 ' Start_Bootloader
+                If Boot.Kind <> "None" Then
+                    StopAll()
+                    Boot.Active = True
+                End If
         End Select
         Return Nothing
     End Function
@@ -665,6 +702,13 @@ Friend Class Machine
             Case "REG"
                 Dim Address As Integer = CInt(Num(W(1)))
                 Return "REG " & Address & " " & Regs(Address)
+            Case "BOOT"
+                Return "BOOT " & Boot.Kind & " " & If(Boot.Active, "ON", "OFF") & " writes=" & Boot.Writes
+            Case "FLASH"
+                Dim Address As Integer = CInt(Num(W(1)))
+                Dim Count As Integer = CInt(Num(W(2)))
+                If Count < 1 OrElse Count > 1024 Then Return "ERR count 1 to 1024 expected"
+                Return "FLASH " & Address & " " & BitConverter.ToString(Boot.Read(Address, Count)).Replace("-", "")
             Case "QUIT"
                 Return "QUIT"
             Case Else

@@ -1,0 +1,37 @@
+Imports Calleza
+
+Public Class NcProgramTests
+    Private Shared Function Rectangle(W As Double, H As Double) As Contour
+        Dim K As New Contour
+        K.Add(New Point4D(0, 0, 0, 0)) : K.Add(New Point4D(W, 0, 0, 0)) : K.Add(New Point4D(W, H, 0, 0)) : K.Add(New Point4D(0, H, 0, 0))
+        K.Close()
+        Return K
+    End Function
+
+    <Fact> Public Sub DefaultPostProcessorWritesRapidAndFeedMoves()
+        ProgramStart.Ensure()
+        Gcode = New c_Gcode(True)
+        Gcode.RapidMove(10, 20, 5)
+        Gcode.G01(30, 20, -1)
+        Dim Code As String = String.Join(vbLf, Gcode.Code)
+        ' Depths are positive into the material; the default writes Z upward, four decimals.
+        Assert.Contains("G0 X10.0000 Y20.0000 Z-5.0000", Code)
+        Assert.Contains("G1 X30.0000 Z1.0000", Code)
+    End Sub
+
+    <Fact> Public Sub OutsideContourOfARectangleIsSimulated()
+        ' The preview (MW_BTN_Preview) runs Programmieren as the menu does, with Sim set.
+        ProgramStart.Ensure()
+        OBJ = New c_Fräsobjekte
+        PM = PathMode.DXF
+        Dim Item As MachiningItem = OBJ.Neu(Rectangle(20, 10), ContourKind.Part)
+        Dim R As Double = T_D(Item.RoughTool) / 2
+        Programmieren(True, False)
+        Dim Cut = Gcode.Sim.Where(Function(P) Not P.IsRapid).Select(Function(P) P.Point).ToList
+        ' The tool runs outside the rectangle, one tool radius off its edges, down to the depth.
+        Assert.Equal(-R, Cut.Min(Function(P) P.X), 2)
+        Assert.Equal(20 + R, Cut.Max(Function(P) P.X), 2)
+        Assert.Equal(10 + R, Cut.Max(Function(P) P.Y), 2)
+        Assert.True(Cut.Min(Function(P) P.Z) < 0)
+    End Sub
+End Class
