@@ -180,7 +180,8 @@ Partial Public Class CncCommands
     End Function
 
     ''' <summary>
-    ''' Sends the sync request of the bootloader every 50 ms until it answers, for at most Wait_ms (BL_Wait_Time).
+    ''' Sends the sync request of the bootloader, waiting up to 50 ms for the answer and 50 ms before the next try,
+    ''' until it answers, for at most Wait_ms (BL_Wait_Time).
     ''' </summary>
     Private Function BL_Sync(Typ As Bootloader, Wait_ms As Integer) As Boolean
         Dim T As Date = Now
@@ -189,9 +190,9 @@ Partial Public Class CncCommands
             Dim OK As Boolean
             Select Case Typ
                 Case Bootloader.M328
-                    OK = STK1({&H30}, 0)
+                    OK = STK1({&H30}, 0, 0.05)
                 Case Bootloader.M2560
-                    OK = STK2({&H1}, 11) AndAlso USB.Str(8, 15) = "AVRISP_2"
+                    OK = STK2({&H1}, 11, 0.05) AndAlso USB.Str(8, 15) = "AVRISP_2"
                 Case Else
                     USB.Send(CByte(AscW("I"c)))
                     OK = USB.Read(CMD.Reset, 32, Nothing, 0.05, True)
@@ -303,11 +304,11 @@ Partial Public Class CncCommands
 
     ''' <summary>
     ''' One STK500 (version 1) request: the bytes of Daten and Sync_CRC_EOP (0x20). The answer is Resp_STK_INSYNC
-    ''' (0x14), Antwort bytes (from USB.Buffer(1) on) and Resp_STK_OK (0x10).
+    ''' (0x14), Antwort bytes (from USB.Buffer(1) on) and Resp_STK_OK (0x10), within Timeout seconds.
     ''' </summary>
-    Private Function STK1(Daten() As Byte, Antwort As Integer) As Boolean
+    Private Function STK1(Daten() As Byte, Antwort As Integer, Optional Timeout As Double = 1) As Boolean
         USB.Send(Concat_B_A(Daten, {&H20}))
-        If Not USB.Read(CMD.Reset, Antwort + 2, Nothing, 1, True) Then Return False
+        If Not USB.Read(CMD.Reset, Antwort + 2, Nothing, Timeout, True) Then Return False
         Return USB.Buffer(0) = &H14 AndAlso USB.Buffer(Antwort + 1) = &H10
     End Function
 
@@ -321,9 +322,9 @@ Partial Public Class CncCommands
     ''' <summary>
     ''' One STK500v2 message: Message_Start (0x1B), sequence number, body length (two bytes, high first), Token (0x0E),
     ''' the body, and a check sum that makes the XOR of all bytes 0. The answer has the same frame with a body of
-    ''' Antwort bytes, the command and Status_Cmd_OK (0) first (from USB.Buffer(5) on).
+    ''' Antwort bytes, the command and Status_Cmd_OK (0) first (from USB.Buffer(5) on), within Timeout seconds.
     ''' </summary>
-    Private Function STK2(Body() As Byte, Antwort As Integer) As Boolean
+    Private Function STK2(Body() As Byte, Antwort As Integer, Optional Timeout As Double = 1) As Boolean
         BL_Seq = CByte((BL_Seq + 1) And 255)
         Dim M As Byte() = Concat_B_A({&H1B, BL_Seq, CByte(Body.Length >> 8), CByte(Body.Length And 255), &HE}, Body)
         Dim S As Byte = 0
@@ -331,7 +332,7 @@ Partial Public Class CncCommands
             S = S Xor X
         Next
         USB.Send(Concat_B_A(M, {S}))
-        If Not USB.Read(CMD.Reset, Antwort + 6, Nothing, 1, True) Then Return False
+        If Not USB.Read(CMD.Reset, Antwort + 6, Nothing, Timeout, True) Then Return False
         S = 0
         For I As Integer = 0 To Antwort + 5
             S = S Xor USB.Buffer(I)

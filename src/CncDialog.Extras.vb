@@ -143,6 +143,8 @@ Partial Public Class CncDialog
             ReDim Gauges(7)
             For I As Integer = 0 To 7
                 Gauges(I) = New SensorGauge("CNC_SNS_" & I, Me, I) With {.ToolTipText = "CNC_SNS_Gauge"}
+                ' Added last, they would lie behind the machine view.
+                Gauges(I).BringToFront()
             Next
         End If
         For I As Integer = 0 To 7

@@ -479,12 +479,12 @@ Public Class PocketRasterizer
         ' There is no bounds check, and a negative coordinate gives a negative index. Reads just
         ' past WidthPx or HeightPx land in the two spare blocks. Use G_Safe where neither is
         ' guaranteed.
-        Return (PixelBits(X >> 3)(Y >> 2) >> (((X And &H7) + ((Y And &H3) << 3)) << 1)) And &H3
+        Return (PixelBits(X >> 3)(Y >> 2) >> (((X And &H7) + ((Y And &H3) << 3)) << 1)) And &H3UL
     End Function
 
     Public Function G_Safe(X As Integer, Y As Integer) As Integer
         If X < 0 OrElse Y < 0 OrElse X >= WidthPx OrElse Y >= HeightPx Then Return EdgePolicy.Empty
-        Return (PixelBits(X >> 3)(Y >> 2) >> (((X And &H7) + ((Y And &H3) << 3)) << 1)) And &H3
+        Return (PixelBits(X >> 3)(Y >> 2) >> (((X And &H7) + ((Y And &H3) << 3)) << 1)) And &H3UL
     End Function
 
     Public Sub Block_All()

@@ -28,6 +28,9 @@ Public Class c_Fräsobjekte
     ''' Creates an item the way MachiningItem.New does (computed and selected) and appends it.
     ''' </summary>
     Public Function Neu(K As Contour, Kind As ContourKind, Optional Dia As Double = 0, Optional Bitmapcarve As Boolean = False, Optional Räumen As Boolean = False, Optional Tiefe As Double = Double.MinValue, Optional Tool As String = "") As MachiningItem
+        ' Parts and holes keep their outline without the closing point, as Text_Convert hands them
+        ' over; the offset treats the points as a ring and closes the toolpath itself.
+        If Enum_Extensions.Contains(Kind, ContourKind.Part, ContourKind.Hole) AndAlso K.Is_Closed(0.01) Then K = K.Copy(True, False)
         Neu = New MachiningItem(Kind, K, True, Dia, Bitmapcarve, Räumen, "", Tiefe, Tool)
         Items.Add(Neu)
     End Function

@@ -163,7 +163,8 @@ Public Class c_USB
 
             Dim A As Integer = USB.BytesToRead
 
-            USB.Read(Buffer, 0, Min(A, 1024))
+            ' Nothing is read when nothing came: Mono's SerialPort.Read waits for a byte even when none is asked for.
+            If A > 0 Then USB.Read(Buffer, 0, Min(A, 1024))
 
             ' Only the exact count succeeds; surplus bytes fail too. In Bootloader or Identify
             ' mode a mismatch does not shut the machine down.

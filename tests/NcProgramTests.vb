@@ -10,6 +10,7 @@ Public Class NcProgramTests
 
     <Fact> Public Sub DefaultPostProcessorWritesRapidAndFeedMoves()
         ProgramStart.Ensure()
+        Simulating = False
         Gcode = New c_Gcode(True)
         Gcode.RapidMove(10, 20, 5)
         Gcode.G01(30, 20, -1)
