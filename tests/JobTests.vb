@@ -70,7 +70,10 @@ Friend Module Jobs
         W.Anzeige_Skalieren()
     End Sub
 
-    ''' <summary>A value typed into a field of the main window, as its control reports it.</summary>
+    ''' <summary>
+    ''' A control of the main window reports to the window's command handler: a button or menu entry
+    ''' pressed, or a value or text entered in a field.
+    ''' </summary>
     Public Sub Command(C As Object, Optional Value As Double = 0, Optional Text As String = "")
         Dim Old As Double = 0
         If TypeOf C Is NumericUpDownControl Then Old = C.Value : C.Value = Value
@@ -439,7 +442,7 @@ Public Class JobTests
             Dim Cut As List(Of Point4D) = Simulated_Cuts()
             Assert.Contains(Cut, Function(P) P.Z < 0 AndAlso _Punkt.Distance2D(P, New Point4D(45, 20, 0, 0)) < 0.01)
             Assert.True(Cut.Min(Function(P) P.X) < 0)
-            Assert.Contains(Cut, Function(P) P.Z < 0 AndAlso Math.Abs(P.X - 23.5) < 0.01)
+            Assert.Contains(Cut, Function(P) P.Z < 0 AndAlso Math.Abs(P.X - (25 - T_R(Hole.RoughTool))) < 0.01)
         End Using
     End Sub
 

@@ -48,14 +48,14 @@ Public Class ModelTests
         W.PM_Start(PathMode.STL_FREI)
         STL.Schlichten.Exec = False
         Dim Cut As List(Of Point4D) = Simulated_Cuts()
-        ' The flat tool on a level Z below the top keeps the roughing allowance off the flanks, so
-        ' its centre stays -Z + radius + allowance (Chebyshev) off the apex, and comes that close.
+        ' A level Z below the top cuts the pyramid in a square of half width -Z. The flat tool keeps
+        ' its radius and the roughing allowance off it, and on each level comes round it closely.
         Dim Aussen As Double = T_R(STL.Schruppen.Tool) + STL.Schruppen.Aufmass
-        Dim Abstand = Function(Q As Point4D) Math.Max(Math.Abs(Q.X - 20), Math.Abs(Q.Y - 20))
-        Assert.All(Cut, Sub(Q) Assert.True(Abstand(Q) >= -Q.Z + Aussen - 0.05))
+        Dim Abstand = Function(Q As Point4D) Outside_Of(Q, 20 + Q.Z, 20 + Q.Z, 20 - Q.Z, 20 - Q.Z)
+        Assert.All(Cut, Sub(Q) Assert.True(Abstand(Q) >= Aussen - 0.05))
         For Each Z As Double In {-5, -10, -15}
             Dim Nächster As Double = Cut.Where(Function(Q) Math.Abs(Q.Z - Z) < 0.001).Min(Function(Q) Abstand(Q))
-            Assert.InRange(Nächster, -Z + Aussen - 0.05, -Z + Aussen + 1)
+            Assert.InRange(Nächster, Aussen - 0.05, Aussen + 1)
         Next
         Assert.True(Cut.Min(Function(Q) Q.Z) < -18)
     End Sub
