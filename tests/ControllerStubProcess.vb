@@ -10,17 +10,22 @@ Public Class ControllerStubProcess
 
     ''' <summary>A link name that no other test uses.</summary>
     Public Const Link As String = "/dev/ttyUSB7"
+    ''' <summary>The link this one serves: Link, or the one a test gives it.</summary>
+    Public ReadOnly Port As String
     Private ReadOnly P As Process
 
-    Public Sub New(Firmware As String, Optional Queue As Integer = 255)
+    ''' <param name="Port_Link">A link of its own (e.g. /dev/ttyUSB8).</param>
+    ''' <param name="Args">More arguments for the stand-in, e.g. "--bootloader M328".</param>
+    Public Sub New(Firmware As String, Optional Queue As Integer = 255, Optional Port_Link As String = Link, Optional Args As String = "")
+        Port = Port_Link
         Dim Here As String = Path.GetDirectoryName(New Uri(GetType(ControllerStubProcess).Assembly.CodeBase).LocalPath)
         Dim Exe As String = Path.GetFullPath(Path.Combine(Here, "..", "..", "..", "..", "stubs", "ControllerStub", "bin", "Debug", "net48", "ControllerStub.exe"))
         Assert.True(File.Exists(Exe), "The stand-in is not built (see .ci/run): " & Exe)
         Assert.True(File.ReadAllText("/proc/self/maps").Contains("pty_ioctl_shim.so"), "The test host runs without LD_PRELOAD=stubs/bin/pty_ioctl_shim.so (see .ci/run).")
-        P = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ --link " & Link & " --variant " & Firmware & " --queue " & Queue) With {
+        P = Process.Start(New ProcessStartInfo("mono", """" & Exe & """ --link " & Port & " --variant " & Firmware & " --queue " & Queue & " " & Args) With {
             .UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True, .RedirectStandardError = True})
         Dim Ready As String = Answer(10000)
-        If Ready <> "READY " & Link Then
+        If Ready <> "READY " & Port Then
             Dispose()
             Assert.Fail("The stand-in did not start (its link under /dev needs root): " & P.StandardError.ReadToEnd())
         End If

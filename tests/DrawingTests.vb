@@ -71,4 +71,45 @@ Public Class DrawingTests
         DXF.Import(D)
         Assert.Equal(0, DXF.C_Lines)
     End Sub
+
+    ''' <summary>A tick in the layers dialog's HIDDEN or LOCKED column, reported to its Changed handler.</summary>
+    Private Shared Sub Tick(Layer As _Layer, Column As String)
+        Dim T As Type = GetType(DxfDocument).Assembly.GetType("My.MyProject")
+        Dim Forms As Object = T.GetProperty("Forms", System.Reflection.BindingFlags.NonPublic Or System.Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim D As dlg_Layers = CType(Forms.GetType().GetProperty("dlg_Layers").GetValue(Forms), dlg_Layers)
+        D.OnLayerChanged(New eInfo(D.LL_LST_Layers) With {.Tag_O = Layer, .Spalte_Tag_S = Column, .Aktiv = True, .Button = MouseButtons.Left})
+    End Sub
+
+    <Fact> Public Sub HidingOrLockingALayerReachesItsLines()
+        Fresh()
+        Dim A As Integer = DXF.Add_Layer("A", Nothing, 0) : DXF.Layer = A : DXF.Create_Rectangle(0, 0, 0, 10, 10)
+        Dim B As Integer = DXF.Add_Layer("B", Nothing, 0) : DXF.Layer = B : DXF.Create_Rectangle(20, 0, 0, 10, 10)
+        Dim C As Integer = DXF.Add_Layer("C", Nothing, 0) : DXF.Layer = C : DXF.Create_Rectangle(40, 0, 0, 10, 10)
+        Drawing_Done()
+        Tick(DXF.Layers(A), "HIDDEN")
+        Tick(DXF.Layers(B), "LOCKED")
+        Dim Lines = DXF.Lines.Take(DXF.C_Lines).ToList
+        ' A hidden layer is also locked; a locked one stays visible.
+        Assert.All(Lines.Where(Function(L) L.Layer = A), Sub(L) Assert.False(L.Visible OrElse L.Aktiv))
+        Assert.All(Lines.Where(Function(L) L.Layer = B), Sub(L) Assert.True(L.Visible AndAlso Not L.Aktiv))
+        Assert.All(Lines.Where(Function(L) L.Layer = C), Sub(L) Assert.True(L.Visible AndAlso L.Aktiv))
+        Assert.Equal(12, Lines.Count)
+    End Sub
+
+    <Fact> Public Sub SvgPathIsImportedWithItsTransforms()
+        ' As the vector renderer imports: Render = True keeps the SVG's Y down and asks no unit.
+        ProgramStart.Ensure()
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "shape.svg")
+        File.WriteAllText(D, "<svg xmlns=""http://www.w3.org/2000/svg""><g transform=""translate(100,50)"">" &
+                             "<path transform=""scale(2)"" d=""M 0 0 L 10 0 L 10 5 Z""/></g></svg>")
+        Dim SVG As New DxfDocument(Nothing)
+        SVG.SVG_Import(D, True)
+        ' The inner scale applies first, then the group's shift.
+        Assert.Equal(100, SVG.Bereich.MinCorner.X, 6)
+        Assert.Equal(50, SVG.Bereich.MinCorner.Y, 6)
+        Assert.Equal(120, SVG.Bereich.MaxCorner.X, 6)
+        Assert.Equal(60, SVG.Bereich.MaxCorner.Y, 6)
+        ' Filled black by default, so it renders as one part.
+        Assert.Single(SVG.Render_Items)
+    End Sub
 End Class

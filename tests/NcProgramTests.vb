@@ -35,4 +35,31 @@ Public Class NcProgramTests
         Assert.Equal(10 + R, Cut.Max(Function(P) P.Y), 2)
         Assert.True(Cut.Min(Function(P) P.Z) < 0)
     End Sub
+
+    <Fact> Public Sub AnotherPostProcessorPresetChangesTheWords()
+        ' A settings text read into the post-processor as Import_Settings reads a "PP Settings" file.
+        ProgramStart.Ensure()
+        Dim Folder As String = ProgramStart.Temp_Dir()
+        Dim Backup As String = System.IO.Path.Combine(Folder, "backup.txt"), D As String = System.IO.Path.Combine(Folder, "other.txt")
+        Einstellungen.CAM_Setup_Changed = True
+        PP.Save(Backup)
+        Try
+            System.IO.File.WriteAllLines(D, {"Name X=A", "Name Y=B", "Format X=0.00", "Format Y=0.00", "Command rapid move=G00"})
+            PP.SyncSettings(D, True)
+            Simulating = False
+            Gcode = New c_Gcode(True)
+            Gcode.RapidMove(10, 20, 5)
+            Assert.Contains("G00 A10.00 B20.00 Z-5.0000", String.Join(vbLf, Gcode.Code))
+        Finally
+            PP.SyncSettings(Backup, True)
+        End Try
+    End Sub
+
+    <Fact> Public Sub AProgramWithoutItemsIsRefused()
+        Fresh()
+        Dim Before As c_Gcode = Gcode
+        Programmieren(True, False)
+        Assert.Equal("MSG_No_Toolpaths", Pending_Message())
+        Assert.Same(Before, Gcode)
+    End Sub
 End Class

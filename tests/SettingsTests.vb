@@ -30,4 +30,31 @@ Public Class SettingsTests
         Setup_CAM(False, D)
         Assert.False(File.Exists(D))
     End Sub
+
+    <Fact> Public Sub CamSettingsFileOpenedAsAFileIsImported()
+        ' Open_File takes a text file with a "Setting type=" line to Import_Settings, which loads
+        ' CAM settings and keeps them in the program's own settings file.
+        Fresh()
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Exported CAM.txt")
+        Dim Old As Double = Einstellungen.Sicherheitshöhe
+        Try
+            Einstellungen.Sicherheitshöhe = 17.5
+            Einstellungen.CAM_Setup_Changed = True
+            Setup_CAM(False, D)
+            Assert.Contains("Setting type=CAM Settings", File.ReadAllText(D))
+            Einstellungen.Sicherheitshöhe = 3
+            W.Open_File(D)
+            Assert.Equal(17.5, Einstellungen.Sicherheitshöhe)
+            Einstellungen.Sicherheitshöhe = 3
+            Setup_CAM(True, "")
+            Assert.Equal(17.5, Einstellungen.Sicherheitshöhe)
+            Assert.Equal("", Pending_Message())
+        Finally
+            Einstellungen.Sicherheitshöhe = Old
+            Einstellungen.CAM_Setup_Changed = True
+            Setup_CAM(False, "")
+            ' Open_File blocks the mouse for half a second; the next job's clicks come later.
+            Mausblock = Date.MinValue
+        End Try
+    End Sub
 End Class
