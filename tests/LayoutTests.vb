@@ -1,0 +1,41 @@
+Imports Calleza
+
+''' <summary>Dialogs laid out by ControlFactory.Grid_Layout, as they are shown.</summary>
+Public Class LayoutTests
+    <Fact> Public Sub BasicSettingsPlaceEachControlInItsCell()
+        ProgramStart.Ensure()
+        Dim F As DLG_GE = DefaultForms.Form(Of DLG_GE)()
+        ' Moved away from their designer places, so only the layout can put them in their cells.
+        For Each C As Control In F.Controls
+            C.Location = Point.Empty
+        Next
+        F.Anzeigen(Nothing, False, False)
+        Try
+            ' Its layout (Grid_Layout, then Adjust_ClientSize), which runs when it is first shown and on
+            ' every change of language.
+            GetType(DLG_GE).GetMethod("Trans_Resize", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+            Dim Placed As New List(Of Tuple(Of Control, _Props))
+            For Each C As Control In F.Controls
+                Dim P As _Props = ControlFactory.Get_Props(CObj(C).LayoutName)
+                If C.Visible AndAlso P.X > 0 AndAlso P.Y > 0 Then Placed.Add(Tuple.Create(C, P))
+            Next
+            Assert.True(Placed.Count >= 30, Placed.Count.ToString)
+            For Each A As Tuple(Of Control, _Props) In Placed
+                Assert.True(F.ClientRectangle.Contains(A.Item1.Bounds), A.Item1.Name)
+                For Each B As Tuple(Of Control, _Props) In Placed
+                    If A Is B Then Continue For
+                    Dim Pair As String = A.Item1.Name & " / " & B.Item1.Name
+                    Assert.False(A.Item1.Bounds.IntersectsWith(B.Item1.Bounds), Pair)
+                    ' A cell further right or further down starts after the cells before it end.
+                    If A.Item2.X + A.Item2.L - 1 < B.Item2.X Then Assert.True(A.Item1.Right <= B.Item1.Left, Pair)
+                    If A.Item2.Y + A.Item2.H - 1 < B.Item2.Y Then Assert.True(A.Item1.Bottom <= B.Item1.Top, Pair)
+                    ' Left aligned controls of one column share its left edge, controls of one row its top.
+                    If A.Item2.X = B.Item2.X AndAlso A.Item2.Align = Alignment2.L AndAlso B.Item2.Align = Alignment2.L Then Assert.Equal(A.Item1.Left, B.Item1.Left)
+                    If A.Item2.Y = B.Item2.Y Then Assert.Equal(A.Item1.Top, B.Item1.Top)
+                Next
+            Next
+        Finally
+            F.Visible = False
+        End Try
+    End Sub
+End Class
