@@ -89,4 +89,23 @@ Public Class CncWindowTests
             End Try
         End Using
     End Sub
+
+    <Fact> Public Sub FirmwareImageIsFlashedAndHeldByTheController()
+        ' Issue 34: an Uno (M328 bootloader) takes a 16-byte image through the flasher and holds it.
+        ProgramStart.Ensure()
+        Using Stub As New ControllerStubProcess("E_328", 255, Port_Link, "--bootloader M328")
+            Dim Old_Port As String = CNC.Port
+            Try
+                CNC.Port = Port_Link
+                ESC = False
+                Assert.True(CNC.Init())
+                Assert.True(CNC.Firmware_Program(Hardware.Uno, FirmwareVariant.E_328, ":100000000102030405060708090A0B0C0D0E0F1068" & vbLf & ":00000001FF"))
+                Assert.Equal("FLASH 0 0102030405060708090A0B0C0D0E0F10", Stub.Cmd("FLASH 0 16"))
+            Finally
+                CNC.Stoppen(True)
+                CNC.Port = Old_Port
+                ESC = False
+            End Try
+        End Using
+    End Sub
 End Class
