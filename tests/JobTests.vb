@@ -85,6 +85,16 @@ Friend Module Jobs
         GetType(PictureButton).GetMethod("Send_Change", Flags).Invoke(B, {MouseButtons.Left})
     End Sub
 
+    ''' <summary>A fresh 40 x 20 rectangle drawn, a click on its bottom edge in Mode, and the one item it makes.</summary>
+    Public Function Clicked_Rectangle(Mode As MachiningMode) As MachiningItem
+        Fresh()
+        DXF.Create_Rectangle(0, 0, 0, 40, 20)
+        Drawing_Done()
+        AM_Start(Mode)
+        Click(20, 0)
+        Return Assert.Single(OBJ.Items)
+    End Function
+
     ''' <summary>Mouse to the world point X, Y over the drawing area, then a click there.</summary>
     Public Sub Click(X As Double, Y As Double, Optional Button As MouseButtons = MouseButtons.Left)
         ' The window is idle once its start has run.
@@ -204,12 +214,7 @@ Public Class JobTests
 #Region "Mouse and transforms (issue 23)"
 
     <Fact> Public Sub ClickOnADrawnRectangleInPartModeMakesAnOutsideContour()
-        Fresh()
-        DXF.Create_Rectangle(0, 0, 0, 40, 20)
-        Drawing_Done()
-        AM_Start(MachiningMode.Part)
-        Click(20, 0)
-        Dim Item As MachiningItem = Assert.Single(OBJ.Items)
+        Dim Item As MachiningItem = Clicked_Rectangle(MachiningMode.Part)
         Assert.Equal(ContourKind.Part, Item.Kind)
         Dim R As Double = T_D(Item.RoughTool) / 2
         Dim B As BoundingBox = Box(Item.OffsetOutline)
@@ -301,12 +306,7 @@ Public Class JobTests
 #Region "Machining jobs (issue 26)"
 
     <Fact> Public Sub InsideContourRunsInsideTheHole()
-        Fresh()
-        DXF.Create_Rectangle(0, 0, 0, 40, 20)
-        Drawing_Done()
-        AM_Start(MachiningMode.Hole)
-        Click(20, 0)
-        Dim Item As MachiningItem = Assert.Single(OBJ.Items)
+        Dim Item As MachiningItem = Clicked_Rectangle(MachiningMode.Hole)
         Assert.Equal(ContourKind.Hole, Item.Kind)
         Dim R As Double = T_D(Item.RoughTool) / 2
         Dim Cut As List(Of Point4D) = Simulated_Cuts()
@@ -403,12 +403,7 @@ Public Class JobTests
     End Sub
 
     <Fact> Public Sub TabLiftsTheToolOverItsPlace()
-        Fresh()
-        DXF.Create_Rectangle(0, 0, 0, 40, 20)
-        Drawing_Done()
-        AM_Start(MachiningMode.Part)
-        Click(20, 0)
-        Dim Item As MachiningItem = Assert.Single(OBJ.Items)
+        Dim Item As MachiningItem = Clicked_Rectangle(MachiningMode.Part)
         Dim R As Double = T_D(Item.RoughTool) / 2
         AM_Start(MachiningMode.Tab)
         Click(20, -R)
