@@ -533,9 +533,16 @@ Partial Public Class CncDialog
 #Region "Status"
     ''' <summary>
     ''' Reads the status while the link is free, refreshes the display from it, polls the keyboard
-    ''' jog and, once a second, the program that the CAM program sends.
+    ''' jog and, once a second, the program that the CAM program sends. The work is posted: Mono fires a timer again
+    ''' only after its Tick has returned, and a run or a jog started here goes on in its DoEvents, where the ticks
+    ''' that come keep the display and the gauges up to date.
     ''' </summary>
     Private Sub T_Status_T(o As Object, e As EventArgs) Handles T_Status.Tick
+        If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf Status_Tick))
+    End Sub
+
+    Private Sub Status_Tick()
+        If IsDisposed Then Exit Sub
         ' A lock holder reads the status itself.
         If CNC.Modus(ControlMessage.Frei) Then CNC.Get_State()
         CNC.SNS_MSG_Update()

@@ -78,8 +78,8 @@ Module Hilfsfunktionen
             If CNC_Process_Count() = 0 Then
                 Dim Exe As String = PickString(False, "C:\Program Files (x86)\Calleza12\Calleza12_CNC.exe", AppPaths.Dir.Exec + "Calleza12_CNC.exe")
                 ' Under Mono the companion runs in the runtime that runs this program, with the path
-                ' of its assembly before the arguments.
-                If Runs_Under_Mono() Then D = """" + IO.Path.Combine(Application.StartupPath, "Calleza12_CNC.exe") + """ " + D : Exe = Process.GetCurrentProcess.MainModule.FileName
+                ' of its assembly (built beside this one) before the arguments.
+                If Runs_Under_Mono() Then D = """" + IO.Path.Combine(IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly.Location), "Calleza12_CNC.exe") + """ " + D : Exe = Process.GetCurrentProcess.MainModule.FileName
                 Process.Start(New ProcessStartInfo(Exe, D) With {.WindowStyle = ProcessWindowStyle.Normal})
             End If
         Catch ex As Exception

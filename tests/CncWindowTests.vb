@@ -24,6 +24,10 @@ Public Class CncWindowTests
         F.Activate()
         Pump(300)
         Assert.True(CNC.Ready)
+        ' The work zero where the new stand-in's axes start.
+        For Each E As CellEditor In {F.CNC_EDT_Pos_X, F.CNC_EDT_Pos_Y, F.CNC_EDT_Pos_Z}
+            Global_Events.Send_Change(New eInfo(E, 0, 0, "0"))
+        Next
         Return F
     End Function
 
@@ -34,6 +38,18 @@ Public Class CncWindowTests
         CNC.Stoppen(True)
     End Sub
 
+    ''' <summary>Body with the window open on a new stand-in of that firmware; the window is closed after it.</summary>
+    Private Shared Sub With_Window(Firmware As String, Body As Action(Of CncDialog, ControllerStubProcess))
+        Using Stub As New ControllerStubProcess(Firmware, , Port_Link)
+            Dim F As CncDialog = Open_Window()
+            Try
+                Body(F, Stub)
+            Finally
+                Close_Window(F)
+            End Try
+        End Using
+    End Sub
+
     Private Shared Sub Pump(MS As Integer)
         Dim T As Stopwatch = Stopwatch.StartNew()
         While T.ElapsedMilliseconds < MS
@@ -42,35 +58,44 @@ Public Class CncWindowTests
         End While
     End Sub
 
-    <Fact> Public Sub SettingsWrittenAndReadBackKeepEachSubSetting()
+    ''' <summary>
+    ''' Body with a settings file of its own (D) to write and read; the settings are as before afterwards.
+    ''' </summary>
+    Private Shared Sub With_Settings_File(Body As Action(Of String))
         ProgramStart.Ensure()
-        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "CNC.txt")
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Settings CNC.txt")
         Dim Alt As String = Path.Combine(ProgramStart.Temp_Dir(), "Alt.txt")
         Dim Old_Save As Boolean = CNC.Save_Settings
+        CNC.Save_Settings = True
+        CNC.OS_Settings(Alt, False, "", "")
         Try
-            CNC.Save_Settings = True
-            CNC.OS_Settings(Alt, False, "", "")
-            CNC.MECH.Steps_Rev.Y = 2000
-            CNC.FM.RPM_Max = 18000
-            CNC.IP.InputTypes(2) = InputType.Probe
-            CNC.ATC.Socket_Count = 8
-            CNC.OS_Settings(D, False, "", "")
-            CNC.MECH.Steps_Rev.Y = 1 : CNC.FM.RPM_Max = 1 : CNC.IP.InputTypes(2) = InputType.ATC_Unlocked : CNC.ATC.Socket_Count = 1
-            CNC.OS_Settings(D, True, "", "")
-            Assert.Equal(2000, CNC.MECH.Steps_Rev.Y)
-            Assert.Equal(18000, CNC.FM.RPM_Max)
-            Assert.Equal(InputType.Probe, CNC.IP.InputTypes(2))
-            Assert.Equal(8, CNC.ATC.Socket_Count)
+            Body(D)
         Finally
             CNC.OS_Settings(Alt, True, "", "")
             CNC.Save_Settings = Old_Save
         End Try
     End Sub
 
+    <Fact> Public Sub SettingsWrittenAndReadBackKeepEachSubSetting()
+        With_Settings_File(
+            Sub(D)
+                CNC.MECH.Steps_Rev.Y = 2000
+                CNC.FM.RPM_Max = 18000
+                CNC.IP.InputTypes(2) = InputType.Probe
+                CNC.ATC.Socket_Count = 8
+                CNC.OS_Settings(D, False, "", "")
+                CNC.MECH.Steps_Rev.Y = 1 : CNC.FM.RPM_Max = 1 : CNC.IP.InputTypes(2) = InputType.ATC_Unlocked : CNC.ATC.Socket_Count = 1
+                CNC.OS_Settings(D, True, "", "")
+                Assert.Equal(2000, CNC.MECH.Steps_Rev.Y)
+                Assert.Equal(18000, CNC.FM.RPM_Max)
+                Assert.Equal(InputType.Probe, CNC.IP.InputTypes(2))
+                Assert.Equal(8, CNC.ATC.Socket_Count)
+            End Sub)
+    End Sub
+
     <Fact> Public Sub WindowSetsATypedPositionAndSwitchesTheSpindle()
-        Using Stub As New ControllerStubProcess("E_328B_PB", , Port_Link)
-            Dim F As CncDialog = Open_Window()
-            Try
+        With_Window("E_328B_PB",
+            Sub(F, Stub)
                 ' A position typed into the X field sets it without moving.
                 Global_Events.Send_Change(New eInfo(F.CNC_EDT_Pos_X, 0, 0, "12.5"))
                 Assert.Equal(12.5, CNC.Pos.InMillimeters.X, 3)
@@ -84,10 +109,169 @@ Public Class CncWindowTests
                 Assert.False(CNC.SPINDLE_ON)
                 Assert.True(CNC.Get_State())
                 Assert.Contains(" pwm=0 ", Stub.Cmd("STATE"))
-            Finally
-                Close_Window(F)
-            End Try
-        End Using
+            End Sub)
+    End Sub
+
+    ''' <summary>The position the window shows in C, in mm (two decimals).</summary>
+    Private Shared Function Shown(C As CellEditor) As Double
+        Return Val(C.Text.Replace(",", "."))
+    End Function
+
+    <Fact> Public Sub KeyboardJogMovesXWhileTheKeyIsHeld()
+        With_Window("E_328B_PB",
+            Sub(F, Stub)
+                ' The standard keys, as the settings dialog's KEY_STD_NEW sets them: Right jogs +X.
+                OS_Hotkeys(New c_Setting("", True, Get_Res_Str("CNC_Keyboard_STD_NEW"), "", False))
+                Global_Events.Send_Change(New eInfo(F.CNC_BTN_Keyboard))
+                Assert.True(F.Keyboard_Active)
+                ' Right held for 0.6 s, as the X server gives it to the focused window (xdotool).
+                Process.Start("xdotool", "windowfocus " & F.Handle.ToInt64).WaitForExit()
+                Pump(300)
+                Assert.NotNull(Windows.Forms.Form.ActiveForm)
+                Process.Start("xdotool", "keydown Right sleep 0.6 keyup Right")
+                Pump(1500)
+                Dim X As Long = Stub.Pos()(0)
+                Assert.True(X > 0)
+                Pump(300)
+                Assert.Equal(X, Stub.Pos()(0))
+                Assert.Equal(X / Steps_MM, Shown(F.CNC_EDT_Pos_X), 0.006)
+            End Sub)
+    End Sub
+
+    <Fact> Public Sub MousePadJogsTowardsThePointerWhileTheButtonIsHeld()
+        With_Window("E_328B_PB",
+            Sub(F, Stub)
+                Assert.True(F.CNC_PIC_MM.Visible)
+                ' A press right of the pad's middle, held for half a second, through the X server (xdotool).
+                Dim P As Point = F.CNC_PIC_MM.PointToScreen(New Point(F.CNC_PIC_MM.Width * 9 \ 10, F.CNC_PIC_MM.Height \ 2))
+                Process.Start("xdotool", "mousemove " & P.X & " " & P.Y & " mousedown 1 sleep 0.5 mouseup 1")
+                Pump(2000)
+                Dim X As Long = Stub.Pos()(0)
+                Assert.True(X > 0)
+                Assert.Equal(0L, Stub.Pos()(1))
+                Pump(300)
+                Assert.Equal(X / Steps_MM, Shown(F.CNC_EDT_Pos_X), 0.006)
+            End Sub)
+    End Sub
+
+    ''' <summary>Act after MS, from the message loop: a program runs inside the status timer's tick.</summary>
+    Private Shared Sub After(MS As Integer, Act As Action)
+        Dim T As New Windows.Forms.Timer With {.Interval = MS}
+        AddHandler T.Tick, Sub()
+                               T.Stop()
+                               Act()
+                           End Sub
+        T.Start()
+    End Sub
+
+    ''' <summary>
+    ''' A program of one slow move of 100 mm along X from X 0, opened and started as the window's Open and Play do;
+    ''' Stop_Run comes a second into the run and must end it within the first 60 mm.
+    ''' </summary>
+    Private Shared Sub Run_Stopped_By(F As CncDialog, Stub As ControllerStubProcess, Stop_Run As Action)
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Lang.nc")
+        File.WriteAllLines(D, {"G21 G90", "G1 X100 F0.5", "M30"})
+        F.Open_File(D)
+        Global_Events.Send_Change(New eInfo(F.CNC_BTN_Play))
+        Dim Running As Boolean = False
+        After(1000, Sub()
+                        Running = CNC.Prog_Running
+                        Stop_Run()
+                    End Sub)
+        Pump(4000)
+        Assert.True(Running)
+        Assert.False(CNC.Prog_Running)
+        Assert.InRange(Stub.Pos()(0), 1L, CLng(60 * Steps_MM))
+    End Sub
+
+    <Fact> Public Sub EscapeKeyStopsARunningProgram()
+        With_Window("E_328B_PB",
+            Sub(F, Stub)
+                Process.Start("xdotool", "windowfocus " & F.Handle.ToInt64).WaitForExit()
+                Run_Stopped_By(F, Stub, Sub() Process.Start("xdotool", "key Escape"))
+            End Sub)
+    End Sub
+
+    <Fact> Public Sub SensorOutOfRangeStopsARunningProgram()
+        ' A controller of the DB64 family reports analogue input 1; its gauge stops a run when it leaves 0 to 100.
+        Dim Old_SNS As SensorSettings = CNC.SNS
+        CNC.SNS = New SensorSettings
+        CNC.SNS.Show(1) = True
+        CNC.SNS.Ignore(1) = ConfirmMode.Yes
+        Try
+            With_Window("AVR64DB",
+                Sub(F, Stub)
+                    Pump(1500)
+                    Assert.True(F.Controls.Find("CNC_SNS_1", True).Single().Visible)
+                    Run_Stopped_By(F, Stub, Sub() Stub.Cmd("ADC 1 65535"))
+                    Assert.Contains(CNC_MSG_List, Function(M) M.MSG = "ESC_by_SNS_High")
+                End Sub)
+        Finally
+            CNC.SNS = Old_SNS
+        End Try
+    End Sub
+
+    <Fact> Public Sub PlateCuttingWithTwoBlocksSendsItsPasses()
+        Dim Old_Feed As Double = CNC.EDM.FeedRg30
+        Try
+            With_Window("E_328B_PB",
+                Sub(F, Stub)
+                    ' RG30 foam at 35 mm/s, the shortest block (150 mm) and two plates of 10 and 20 mm, the wire at
+                    ' Z 100.
+                    CNC.EDM.FeedRg30 = 35
+                    Global_Events.Send_Change(New eInfo(F.CNC_EDT_Pos_Z, 0, 0, "100"))
+                    F.CNC_UD_EPP_Länge.Value = 150
+                    F.CNC_EDT_EPP_Blöcke.Text = "10" & vbNewLine & "20"
+                    F.CNC_CHK_EPP_Halten.Checked = False
+                    F.CNC_CHK_Shutdown.Checked = False
+                    Global_Events.Send_Change(New eInfo(F.CNC_BTN_RG))
+                    Pump(300)
+                    ' 200 mm (the block and 50) diagonally forth; the first plate (10 mm and the wire's burn-off) down and
+                    ' back; the second down and forth again. The wire is cold at the end.
+                    Dim P As Long() = Stub.Pos()
+                    Assert.Equal(CLng(200 * Steps_MM), P(0))
+                    Assert.Equal(CLng(200 * Steps_MM), P(1))
+                    Assert.Equal(-Math.Round((10 + CNC.EDM.Abbrand) * Steps_MM) - Math.Round((20 + CNC.EDM.Abbrand) * Steps_MM), CDbl(P(2)))
+                    Assert.Contains(" pwm=0 ", Stub.Cmd("STATE"))
+                End Sub)
+        Finally
+            CNC.EDM.FeedRg30 = Old_Feed
+        End Try
+    End Sub
+
+    ''' <summary>A row chosen in a drop-down list as the user chooses it: the list opened, the row clicked.</summary>
+    Private Shared Sub Choose(L As DropDown2, Tag As String)
+        L.Drop_Down()
+        L.ItemList.Set_Tag_S(Tag, True)
+    End Sub
+
+    <Fact> Public Sub SettingsDialogChangesAreSavedAndAPresetLoads()
+        With_Settings_File(
+            Sub(D)
+                Dim S As New CncSettingsDialog
+                Try
+                    S.Show()
+                    Pump(300)
+                    Jobs.Type_Value(S.CS_UD_Steps_Rev_X, 2400)
+                    Choose(CType(S.Controls.Find("CS_LST_I_3", True).Single(), DropDown2), InputType.Probe.ToString)
+                    S.Hide()
+                    Pump(100)
+                    ' What the CNC window writes when it closes, and the CNC program reads when it starts.
+                    CNC.OS_Settings(D, False, "", "")
+                    CNC.MECH.Steps_Rev.X = 1 : CNC.IP.InputTypes(2) = InputType.ATC_Unlocked
+                    CNC.OS_Settings(D, True, "", "")
+                    Assert.Equal(2400, CNC.MECH.Steps_Rev.X)
+                    Assert.Equal(InputType.Probe, CNC.IP.InputTypes(2))
+
+                    S.Show()
+                    Pump(300)
+                    Choose(S.CS_LST_Preset, "CNC_Preset_Standard")
+                    Assert.Equal(3200, CNC.MECH.Steps_Rev.X)
+                    Assert.Equal(3200, S.CS_UD_Steps_Rev_X.Value)
+                Finally
+                    S.Close()
+                End Try
+            End Sub)
     End Sub
 
     <Fact> Public Sub FirmwareImageIsFlashedAndHeldByTheController()
