@@ -750,7 +750,12 @@ Partial Public Class CncCommands
     ''' by In_Pro percent and In_Add, through the CONV_INP/CONV_OUT pairs, corrected by Out_Pro percent and Out_Add.
     ''' </summary>
     Public Function Analog_Value(I As Integer) As Double
-        Dim V As Double = Analog_Raw(I).Value
+        Return Analog_Value(I, Analog_Raw(I).Value)
+    End Function
+    ''' <summary>
+    ''' The value of sensor I for the raw reading V: Analog_Value's conversion, which the settings dialog shows live.
+    ''' </summary>
+    Public Function Analog_Value(I As Integer, V As Double) As Double
         V = V * (1 + SNS.In_Pro(I) / 100) + SNS.In_Add(I)
         Dim CI As List(Of Double) = SNS.CONV_INP(I), CO As List(Of Double) = SNS.CONV_OUT(I)
         If CI.Count >= 2 AndAlso CO.Count = CI.Count Then

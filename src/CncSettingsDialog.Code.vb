@@ -623,14 +623,9 @@ Partial Public Class CncSettingsDialog
             CS_SLD_Joy_Z.Value = .JOY_Z / 655.35
 
             If IntHelpers.I_Range(Selected_Sensor, 0, 7) Then
-                Dim Roh As Double = 0
-                If Selected_Sensor = 0 Then
-                    Roh = .FREQ.Value
-                ElseIf IntHelpers.I_Range(Selected_Sensor - 1, .ADC) Then
-                    Roh = .ADC(Selected_Sensor - 1).Value
-                End If
+                Dim Roh As Double = CNC.Analog_Raw(Selected_Sensor).Value
                 CS_UD_S_Raw.Value = Roh
-                CS_UD_S_Value.Value = SNS_Value(Selected_Sensor, Roh)
+                CS_UD_S_Value.Value = CNC.Analog_Value(Selected_Sensor, Roh)
             End If
         End With
 
@@ -644,24 +639,6 @@ Partial Public Class CncSettingsDialog
         End If
     End Sub
 
-    ''' <summary>
-    ''' The value of sensor I for the raw reading V: corrected by In_Pro percent and In_Add, through
-    ''' the CONV_INP/CONV_OUT pairs, corrected by Out_Pro percent and Out_Add (as the machine reads it).
-    ''' </summary>
-    Private Function SNS_Value(ByVal I As Integer, ByVal V As Double) As Double
-        With CNC.SNS
-            V = V * (1 + .In_Pro(I) / 100) + .In_Add(I)
-            Dim CI As List(Of Double) = .CONV_INP(I), CO As List(Of Double) = .CONV_OUT(I)
-            If CI.Count >= 2 AndAlso CO.Count = CI.Count Then
-                Dim K As Integer = 1
-                While K < CI.Count - 1 AndAlso V > CI(K)
-                    K += 1
-                End While
-                V = Interpolieren(V, CI(K - 1), CI(K), CO(K - 1), CO(K))
-            End If
-            Return V * (1 + .Out_Pro(I) / 100) + .Out_Add(I)
-        End With
-    End Function
 #End Region
 
 End Class

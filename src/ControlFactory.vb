@@ -104,12 +104,18 @@ Public NotInheritable Class ControlFactory
         Return FontStyle.Regular
     End Function
     ''' <summary>
-    ''' Sets the UI font on C. A Scale of 0 or less counts as 1 (a default _Props has Scale 0), and
-    ''' BOLD in the layout of C makes the font bold too.
+    ''' A layout's scale: 0 or less counts as 1 (a default _Props has Scale 0).
+    ''' </summary>
+    Public Shared Function Layout_Scale(ByVal Scale As Double) As Double
+        If Scale <= 0 Then Return 1
+        Return Scale
+    End Function
+    ''' <summary>
+    ''' Sets the UI font on C at the layout's scale (Layout_Scale); BOLD in the layout of C makes the
+    ''' font bold too.
     ''' </summary>
     Public Shared Sub Update_Font(ByVal C As Control, ByVal Scale As Double, ByVal Bold As Boolean)
-        If Scale <= 0 Then Scale = 1
-        Dim F As Font = Get_Font(Scale, Bold OrElse Props_Of(C).Bold)
+        Dim F As Font = Get_Font(Layout_Scale(Scale), Bold OrElse Props_Of(C).Bold)
         ' Only a different font is set, since every set relayouts the control.
         If Not F.Equals(C.Font) Then C.Font = F
     End Sub

@@ -232,19 +232,12 @@ Public Class NumericUpDownControl : Inherits cB_USER
     Private Function Box_W() As Integer
         Return ControlFactory.W_Box()
     End Function
-    ''' <summary>
-    ''' Scale of the layout; the default instance has 0, which counts as 1.
-    ''' </summary>
-    Private Function Scale_LO() As Double
-        If Get_Props.Scale <= 0 Then Return 1
-        Return Get_Props.Scale
-    End Function
     Public Function Suggest_Width() As Integer
         Update_Font(Me, Get_Props.Scale, Get_Props.Bold)
         Return Math.Max(CInt(DefaultSize.Width * ScaleFactor), Str_W(TB.Text, Font) + Box_W() + 4)
     End Function
     Public Function Suggest_Height() As Integer
-        Return CInt(ControlFactory.H_Def() * Scale_LO())
+        Return CInt(ControlFactory.H_Def() * ControlFactory.Layout_Scale(Get_Props.Scale))
     End Function
     Public Sub Adjust_Width(W As Integer)
         If Not Get_Props.Fixed_W AndAlso IntHelpers.AssignIfDifferent(My_SZ.Width, W) Then Resize_Me()
