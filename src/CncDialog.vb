@@ -158,7 +158,7 @@ Partial Public Class CncDialog
         CNC_EDT_CMD.Resize_Me()
         ControlFactory.U(CNC_EDT_CMD, R, Y, W_Links, -1, TriState.True)
         Y = CNC_EDT_CMD.Bottom + R
-        ControlFactory.U(CNC_BTN_Spindle, -1, -1, -1, -1, TriState.True)
+        CNC_BTN_Spindle.Adjust_Width(CNC_BTN_Spindle.Suggest_Width)
         ControlFactory.U(CNC_BTN_Spindle, R, Y, -1, -1, TriState.True)
         If CNC.MISC.Show_Stop_BTN Then ControlFactory.U(CNC_PIC_Stop, CNC_BTN_Spindle.Right + R, Y, Math.Max(W_Links - CNC_BTN_Spindle.Width - R, 1), CNC_BTN_Spindle.Height, TriState.True)
         Y = CNC_BTN_Spindle.Bottom + R
@@ -195,9 +195,7 @@ Partial Public Class CncDialog
         If CNC.MKB.TouchEnabled Then BTNs.Add(CNC_BTN_Touch)
         If CNC.MKB.KeyboardEnabled Then BTNs.Add(CNC_BTN_Keyboard)
         BTNs.Add(CNC_BTN_CNC)
-        ' Shown first: a button takes its size when it becomes visible.
-        ControlFactory.U(CNC_BTN_CNC, -1, -1, -1, -1, TriState.True)
-        Dim X_Rechts As Integer = W - CNC_BTN_CNC.Width - R
+        Dim X_Rechts As Integer = W - ControlFactory.Stack_Width(BTNs.ToArray) - R
         ControlFactory.Stack_BTNs(BTNs.ToArray, X_Rechts, R, Modus, H)
         ' These three are switches or a group, not a Modus of their own.
         CNC_BTN_AT.Aktiv = Is_AT(Modus)
@@ -206,7 +204,8 @@ Partial Public Class CncDialog
 
         '###  The open part, left of the button column
         If Is_AT(Modus) Then
-            ControlFactory.Stack_BTNs({CNC_BTN_AT_XYZ, CNC_BTN_AT_EA, CNC_BTN_AT_IS, CNC_BTN_AT_CR, CNC_BTN_AT_CRA, CNC_BTN_AT_CC, CNC_BTN_AT_DC, CNC_BTN_AT_Auto}, X_Rechts - CNC_BTN_CNC.Width - R, CNC_BTN_AT.Top, Modus, H)
+            Dim AT_BTNs As PictureButton() = {CNC_BTN_AT_XYZ, CNC_BTN_AT_EA, CNC_BTN_AT_IS, CNC_BTN_AT_CR, CNC_BTN_AT_CRA, CNC_BTN_AT_CC, CNC_BTN_AT_DC, CNC_BTN_AT_Auto}
+            ControlFactory.Stack_BTNs(AT_BTNs, X_Rechts - ControlFactory.Stack_Width(AT_BTNs) - R, CNC_BTN_AT.Top, Modus, H)
             X_Rechts = CNC_BTN_AT_XYZ.Left
             ' Rows 5, 6 and 10 (grid, retract, scan) belong to the surface scan.
             Layout_AT_Panel("RS;Hide=5,6,10", X_Rechts, CNC_BTN_AT.Top)

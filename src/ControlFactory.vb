@@ -252,9 +252,9 @@ Public NotInheritable Class ControlFactory
     End Function
 
     ''' <summary>
-    ''' Shows the buttons one below the other from X, Y with a gap of Rand and marks the one that
-    ''' matches State (which makes it Dock_CTRL). A stack whose bottom would pass YMax is moved up
-    ''' until it ends at YMax.
+    ''' Shows the buttons one below the other from X, Y with a gap of Rand, each as wide as
+    ''' Stack_Width, and marks the one that matches State (which makes it Dock_CTRL). A stack whose
+    ''' bottom would pass YMax is moved up until it ends at YMax.
     ''' </summary>
     Public Shared Sub Stack_BTNs(ByVal B() As PictureButton, ByVal X As Integer, ByVal Y As Integer, ByVal State As [Enum], ByVal YMax As Integer)
         Dim H As Integer = -Rand()
@@ -263,6 +263,7 @@ Public NotInheritable Class ControlFactory
             U(BTN, -1, -1, -1, -1, TriState.True, TriState.UseDefault, Nothing, Nothing, "NONE")
             H += BTN.Height + Rand()
         Next
+        Adjust_Width(B, Stack_Width(B))
         If Y + H > YMax Then Y = YMax - H
         For Each BTN As PictureButton In B
             U(BTN, X, Y, -1, -1, TriState.True, TriState.UseDefault, Nothing, Nothing, "NONE")
@@ -270,6 +271,12 @@ Public NotInheritable Class ControlFactory
             Y += BTN.Height + Rand()
         Next
     End Sub
+    ''' <summary>The width of a stack, like a grid column: the widest Suggest_Width of its buttons.</summary>
+    Public Shared Function Stack_Width(ByVal B() As PictureButton) As Integer
+        For Each BTN As PictureButton In B
+            Stack_Width = Math.Max(Stack_Width, CInt(BTN.Suggest_Width))
+        Next
+    End Function
     ''' <summary>Marks the button that matches State as active.</summary>
     Public Shared Sub UPD(ByVal B() As PictureButton, ByVal State As [Enum])
         For Each BTN As PictureButton In B

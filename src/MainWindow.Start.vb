@@ -46,6 +46,9 @@ Partial Public Class mw
                 Set_Caption("")
                 Set_Lizenzinfo()
                 Init_Ctrls()
+                ' The menus, the tool list's headers and the controls take their texts in the
+                ' program's language from this event only.
+                Global_Events.Send_Translate()
             Case 1
                 ' A file given on the command line comes before the start project. Open_File
                 ' returns at once when the file does not exist.

@@ -70,7 +70,8 @@ Public Class PictureButton
 
     Function Suggest_Width()
         ' Without text only the scaled default width is needed; otherwise the caption width plus
-        ' its shift, but never less than that default.
+        ' its shift, but never less than that default. The font is the one the button shows.
+        Update_Font(Me, Get_Props.Scale, False)
         If Get_Props.No_Text Then Return DefaultSize.Width * ScaleFactor
         Return Max(DefaultSize.Width * ScaleFactor, Str_W(Alt(Text, Ü(ToolTipText)), Font) + Text_X_Shift())
     End Function
