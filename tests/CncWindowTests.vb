@@ -112,6 +112,16 @@ Public Class CncWindowTests
             End Sub)
     End Sub
 
+    <Fact> Public Sub ButtonColumnShowsWholeTextsInsideTheWindow()
+        With_Window("E_328B_PB",
+            Sub(F, Stub)
+                For Each B As PictureButton In {F.CNC_BTN_Open, F.CNC_BTN_AT, F.CNC_BTN_LVL, F.CNC_BTN_Setup, F.CNC_BTN_CNC, F.CNC_BTN_Spindle}
+                    Assert.True(B.Visible AndAlso B.Width >= CInt(B.Suggest_Width), B.Name & " " & B.Width)
+                    Assert.True(F.ClientRectangle.Contains(B.Bounds), B.Name)
+                Next
+            End Sub)
+    End Sub
+
     ''' <summary>The position the window shows in C, in mm (two decimals).</summary>
     Private Shared Function Shown(C As CellEditor) As Double
         Return Val(C.Text.Replace(",", "."))

@@ -38,6 +38,22 @@ Public Class LanguageTests
         End Try
     End Sub
 
+    <Fact> Public Sub MenusAndToolListHeadersAreTranslatedWhenTheMainWindowStarts()
+        ProgramStart.Ensure()
+        Dim W As mw = DefaultForms.Form(Of mw)()
+        ' As the designer leaves them.
+        W.MW_MNU_Add.Text = "MW_MNU_Add"
+        For Each TP As TechParameter In Tool_Init.TP
+            TP.Header_Str = ""
+        Next
+        ' Load and the first start step (t_Init); the later steps are not run here.
+        GetType(mw).GetMethod("MW_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(W, {W, EventArgs.Empty})
+        GetType(mw).GetMethod("t_Init_T", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(W, {W, EventArgs.Empty})
+        W.t_Init.Stop() : W.t_Info.Stop() : modul_paint.RedrawTimer.Stop()
+        Assert.Equal(Ü("MW_MNU_Add").Trim, W.MW_MNU_Add.Text)
+        Assert.Equal("Name", Tool_Init.TP.First(Function(TP) TP.Kind = ToolProperty.Name).Header_Str)
+    End Sub
+
     <Fact> Public Sub ChangedTranslationIsSavedAndReadAgain()
         ProgramStart.Ensure()
         Dim Keep As String = AppPaths.Dir.Data

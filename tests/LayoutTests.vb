@@ -38,4 +38,21 @@ Public Class LayoutTests
             F.Visible = False
         End Try
     End Sub
+
+    <Fact> Public Sub StackedSideTabsShowTheirWholeText()
+        ProgramStart.Ensure()
+        Dim W As mw = DefaultForms.Form(Of mw)()
+        Dim B As PictureButton() = {W.MW_BTN_SM_OBJ, W.MW_BTN_SM_DRW, W.MW_BTN_SM_LAYER, W.MW_BTN_SM_FILE}
+        ' As Update_MW stacks them beside the selection buttons.
+        ControlFactory.Stack_BTNs(B, 100, 50, SelectionScope.OBJ, Integer.MaxValue)
+        Try
+            ' One column, as wide as its widest text.
+            For Each BTN As PictureButton In B
+                Assert.True(BTN.Width >= CInt(BTN.Suggest_Width), BTN.Name & " " & BTN.Width)
+                Assert.Equal(New Point(100, B(0).Width), New Point(BTN.Left, BTN.Width))
+            Next
+        Finally
+            ControlFactory.U(B, -1, -1, -1, -1, TriState.False)
+        End Try
+    End Sub
 End Class
