@@ -393,11 +393,17 @@ Partial Public Class MachiningItem
         Gcode.G00_Sicher(False)
     End Sub
     ''' <summary>
-    ''' A closed contour without lead-in point and without tabs can be ramped in one piece. Tabs are
-    ''' ignored when a start point is set.
+    ''' A closed contour without lead-in point and without tabs can be ramped in one piece.
     ''' </summary>
     Private Function Is_Simple() As Boolean
-        Return OffsetOutline.Is_Closed(0.01) AndAlso Has_Anfahrpunkt = False AndAlso (Bridges.Count = 0 OrElse Has_Startpunkt)
+        Return OffsetOutline.Is_Closed(0.01) AndAlso Has_Anfahrpunkt = False AndAlso Bridges.Count <= PickInt(Start_Bridge(), 1, 0)
+    End Function
+    ''' <summary>
+    ''' True when the first bridge is the start or lead-in point, not a tab; an engraving's bridges
+    ''' are all tabs.
+    ''' </summary>
+    Private Function Start_Bridge() As Boolean
+        Return Kind <> ContourKind.Engraving AndAlso (Has_Startpunkt OrElse Has_Anfahrpunkt) AndAlso Bridges.Count > 0
     End Function
     Private Function IS_Rounded_Tab(T As String) As Boolean
         ' Rounded tabs need a closed contour with tabs, no start or lead-in point, a tab top at Z
@@ -1607,7 +1613,9 @@ Next_lc:
         End If
 
         P = OffsetOutline.Nearest_Coordinate(P)
-        For I As Integer = Bridges.Count - 1 To 0 Step -1
+        ' A lead-in of a given length replaces the start point before; a tab click never removes it.
+        If Lead_In > 0 AndAlso Start_Bridge() Then Bridges.Delete(0, 1)
+        For I As Integer = Bridges.Count - 1 To PickInt(Start_Bridge(), 1, 0) Step -1
             ' Clicking within 2 × BridgeLength of an existing tab, measured along the contour,
             ' removes that tab instead of adding a new one.
             If Math.Abs(OffsetOutline.P_Pos(P, True, 0) - OffsetOutline.P_Pos(Bridges.Points(I), True, 0)) < (2 * BridgeLength) Then
@@ -1647,15 +1655,19 @@ clear_AB_Punkt:
     Public Function Anbindungsliste(K As Contour) As List(Of Double)
         Dim ERG As New List(Of Double)
         Dim AL As New List(Of Double)
-        For I As Integer = 0 To Bridges.Count - 1
-            AL.Add(K.P_Pos_Proz(Bridges.Points(I), True, 0))
+        ' Half the tab length as a fraction, including the tool diameter. Example: tab 4, tool 6
+        ' and length 200 give 0.025, so a tab at 0.5 spans 0.475 .. 0.525 and one at 0.01 starts
+        ' at 0.985.
+        Dim HI As Double = ((BridgeLength + PickDouble(AB_Inv, 0.2, 0) + T_D_Final(RoughTool)) / K.Länge()) / 2
+        ' With a start point S (Start_Bridge) the tabs follow it in order from S on; a tab S lies
+        ' on is left out.
+        Dim S As Double = If(Start_Bridge(), K.P_Pos_Proz(Bridges.First(), True, 0), 0)
+        For I As Integer = PickInt(Start_Bridge(), 1, 0) To Bridges.Count - 1
+            Dim AV As Double = K.P_Pos_Proz(Bridges.Points(I), True, 0)
+            If Not Start_Bridge() OrElse Min(Math.Abs(AV - S), 1 - Math.Abs(AV - S)) > HI Then AL.Add(AV)
         Next
-        If Bridges.Count > 0 AndAlso Has_Startpunkt = False AndAlso Has_Anfahrpunkt = False Then
-            AL.Sort()
-            ' Half the tab length as a fraction, including the tool diameter. Example: tab 4, tool
-            ' 6 and length 200 give 0.025, so a tab at 0.5 spans 0.475 .. 0.525 and one at 0.01
-            ' starts at 0.985.
-            Dim HI As Double = ((BridgeLength + PickDouble(AB_Inv, 0.2, 0) + T_D_Final(RoughTool)) / K.Länge()) / 2
+        If AL.Count > 0 Then
+            AL = AL.OrderBy(Function(AV) If(AV < S, AV + 1, AV)).ToList
             If Kind = ContourKind.Engraving Then ERG.Add(0)
             For Each AV As Double In AL
                 If AV - HI < 0 Then ERG.Add(1 + AV - HI) Else ERG.Add(AV - HI)
@@ -1665,11 +1677,13 @@ clear_AB_Punkt:
             ' Closed contours copy the last boundary to the front, so the first segment wraps
             ' across 1.
             If Kind = ContourKind.Engraving Then ERG.Add(1) Else ERG.Insert(0, ERG(ERG.Count - 1))
+            ' The cut runs from the start to the first tab and from the last tab back to the start.
+            If Start_Bridge() AndAlso Not AB_Inv Then ERG(0) = S : ERG.Add(S)
         Else
             If Kind = ContourKind.Engraving Then
                 ERG.AddRange({0.0, 1.0})
             ElseIf Bridges.Count > 0 Then
-                ERG.AddRange({AL(0), AL(0)})
+                ERG.AddRange({S, S})
             Else
                 ERG.AddRange({Start_Pos, Start_Pos})
             End If
@@ -1717,6 +1731,9 @@ clear_AB_Punkt:
     Public Sub Modify_Anbindung(Clear As Boolean, Anfahrpunkt As Boolean, Startpunkt As Boolean, Add As Boolean, P As _Punkt.Point4D)
         If Räumen Then Exit Sub
         If Clear Then Bridges.Clear()
+        ' P replaces the start point set before, the first bridge; the tabs after it stay.
+        Dim Tabs As Contour = Bridges
+        If Start_Bridge() Then Tabs.Delete(0, 1)
         Has_Anfahrpunkt = Anfahrpunkt
         If Kind = ContourKind.Engraving AndAlso Startpunkt Then
             Has_Startpunkt = Not Has_Startpunkt
@@ -1730,7 +1747,12 @@ clear_AB_Punkt:
             Neuberechnen(True, True, False, False)
         Else
             Has_Startpunkt = Startpunkt
-            If Add Then Add_Anbindung(P)
+            If Add Then
+                Bridges = New Contour
+                Add_Anbindung(P)
+                Bridges.Add(Tabs)
+                Neuberechnen(False, True, False, False)
+            End If
         End If
     End Sub
     Private Sub Add_Freifräsungen(K As Contour, R As Double)

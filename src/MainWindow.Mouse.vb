@@ -163,7 +163,7 @@ Partial Public Class mw
                 ' point is set.
                 Dim N As c_Anfahrinfo = OBJ.Nearest_Item(PS.P, False, True, False, False)
                 If N.Item IsNot Nothing AndAlso Click_OK(N.Abstand) Then
-                    If WorkMode = MachiningMode.Tab Then N.Item.Add_Anbindung(PS.P) Else N.Item.Modify_Anbindung(True, False, True, True, PS.P)
+                    If WorkMode = MachiningMode.Tab Then N.Item.Add_Anbindung(PS.P) Else N.Item.Modify_Anbindung(False, False, True, True, PS.P)
                 End If
 
             Case MachiningMode.Lead_In
@@ -173,7 +173,7 @@ Partial Public Class mw
                     Dim N As c_Anfahrinfo = OBJ.Nearest_Item(PS.P, False, True, False, False)
                     If N.Item IsNot Nothing AndAlso Click_OK(N.Abstand) AndAlso N.Item.Anbindbar() Then
                         Lead_In_Item = N.Item
-                        N.Item.Modify_Anbindung(True, False, True, True, PS.P)
+                        N.Item.Modify_Anbindung(False, False, True, True, PS.P)
                         Arbeitsschritt = 1
                     End If
                 Else
@@ -182,6 +182,18 @@ Partial Public Class mw
                     Lead_In_Item.Neuberechnen(False, True, False, False)
                     PS.Präferenzpunkte.Clear()
                     Arbeitsschritt = 0
+                End If
+
+            Case MachiningMode.Order
+                ' The clicked item, or the pocket of a clicked island, takes the next order as
+                ' dlg_Order.Modus says; its islands take the same.
+                Dim N As c_Anfahrinfo = OBJ.Nearest_Item(Maus.EndPoint, True, True, False, False)
+                If N.Item IsNot Nothing AndAlso Click_OK(N.Abstand) Then
+                    Dim B As Integer = If(N.Item.Is_Insel_Of = -1, OBJ.Items.IndexOf(N.Item), N.Item.Is_Insel_Of)
+                    Dim O As Double = dlg_Order.Next_Order()
+                    For Each I As MachiningItem In OBJ.Items.Where(Function(x) x.Is_Insel_Of = B OrElse x Is OBJ.Items(B))
+                        I.Order_Soll = O
+                    Next
                 End If
 
             Case MachiningMode.Overcut

@@ -11,8 +11,12 @@ Public Class c_Progzeile
     Public Point As New _Punkt.Point4D(Double.MinValue)
     Public OffsetI As Double = 0
     Public OffsetJ As Double = 0
-    Public Feed As Double = 0
-    Public Speed As Double = 0
+    ''' <summary>
+    ''' Undefined (Double.MinValue) until the first cutting move, so the rapids before it write no
+    ''' F or S.
+    ''' </summary>
+    Public Feed As Double = Double.MinValue
+    Public Speed As Double = Double.MinValue
     ''' <summary>
     ''' "" until the first object sets a tool; c_Gcode.Object_Start writes the program start then.
     ''' </summary>

@@ -7,6 +7,8 @@ Public Class dlg_Order
 
 
     Public Modus As ReferenceFrom = ReferenceFrom.Von_Start
+    ''' <summary>The number Von_Start and Von_Ende give the next clicked item.</summary>
+    Private Nr As Double
 
 
     Private Sub _KD(s As Object, e As KeyEventArgs) Handles Me.KeyDown
@@ -25,6 +27,7 @@ Public Class dlg_Order
     Private Sub _L(o As Object, e As EventArgs) Handles Me.Load
         ' Every load starts at Von_Start, whatever was chosen last time.
         Modus = ReferenceFrom.Von_Start
+        Nr = Erste_Nr()
         Update_Btns()
     End Sub
 	
@@ -32,6 +35,7 @@ Public Class dlg_Order
 
         ' The pressed button's ContourType text becomes the new mode.
         Modus = e.ContourType.To_E(ReferenceFrom.Von_Start)
+        Nr = Erste_Nr()
         Update_Btns()
     End Sub
 	
@@ -43,6 +47,7 @@ Public Class dlg_Order
                     ' Double.MinValue is written to every object's order.
                     O.Order_Soll = Double.MinValue
                 Next
+                Nr = Erste_Nr()
 
             Case "As Created"
 
@@ -69,6 +74,25 @@ Public Class dlg_Order
         modul_paint.Neuzeichnen(PreviewOptimization.Normal, "")
 		
     End Sub
+
+    Private Function Erste_Nr() As Double
+        Return PickDouble(Modus = ReferenceFrom.Von_Ende, OBJ.Items.Where(Function(x) x.Is_Insel_Of = -1).Count, 1)
+    End Function
+    ''' <summary>
+    ''' The order of an item clicked in order mode, as Modus says: from the start 1, 2, 3 …, from
+    ''' the end counting down from the number of items, to the start before and to the end after
+    ''' all set orders, Auto back to automatic.
+    ''' </summary>
+    Public Function Next_Order() As Double
+        Dim Gesetzt = OBJ.Items.Where(Function(x) x.Order_Soll <> Double.MinValue).Select(Function(x) x.Order_Soll)
+        Select Case Modus
+            Case ReferenceFrom.Von_Start : Return Nr.Post_Inc()
+            Case ReferenceFrom.Von_Ende : Return Nr.Post_Dec()
+            Case ReferenceFrom.An_Start : Return Gesetzt.DefaultIfEmpty(2).Min - 1
+            Case ReferenceFrom.An_Ende : Return Gesetzt.DefaultIfEmpty(0).Max + 1
+            Case Else : Return Double.MinValue
+        End Select
+    End Function
 
     Sub Update_Btns()
 

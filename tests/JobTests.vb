@@ -12,9 +12,14 @@ Friend Module Jobs
 
     ''' <summary>The program's main window (My.Forms.mw), the one the modules call.</summary>
     Public Function W() As mw
+        Return CType(Default_Form("mw"), mw)
+    End Function
+
+    ''' <summary>The program's default instance (My.Forms) of the form Name, the one its modules call.</summary>
+    Public Function Default_Form(Name As String) As Object
         Dim T As Type = GetType(DxfDocument).Assembly.GetType("My.MyProject")
         Dim Forms As Object = T.GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Return CType(Forms.GetType().GetProperty("mw").GetValue(Forms), mw)
+        Return Forms.GetType().GetProperty(Name).GetValue(Forms)
     End Function
 
     Public Sub Fresh()
@@ -207,6 +212,24 @@ Public Class JobTests
         Assert.Equal(1, Near.Order_Soll)
         Assert.Equal(2, Middle.Order_Soll)
         Assert.Equal(3, Far.Order_Soll)
+    End Sub
+
+    <Fact> Public Sub ItemsClickedInOrderModeAreNumberedAsTheDialogSays()
+        Fresh()
+        Dim Rect As MachiningItem = OBJ.Neu(Rectangle(0, 0, 40, 20), ContourKind.Part)
+        Dim Square As MachiningItem = OBJ.Neu(Rectangle(60, 0, 10, 10), ContourKind.Part)
+        W.Anzeige_Skalieren()
+        AM_Start(MachiningMode.Order)
+        Dim D As dlg_Order = CType(Default_Form("dlg_Order"), dlg_Order)
+        Press(D.OR_BTN_Reset)
+        Press(D.OR_BTN_From_Start)
+        Click(20, 0) : Click(65, 0)
+        Assert.Equal({1.0, 2.0}, {Rect.Order_Soll, Square.Order_Soll})
+        ' From the end the first click takes the last number.
+        Press(D.OR_BTN_Fom_End)
+        Click(20, 0) : Click(65, 0)
+        Assert.Equal({2.0, 1.0}, {Rect.Order_Soll, Square.Order_Soll})
+        D.Close()
     End Sub
 
 #End Region
@@ -402,16 +425,33 @@ Public Class JobTests
         End Using
     End Sub
 
-    <Fact> Public Sub TabLiftsTheToolOverItsPlace()
+    <Fact> Public Sub TabLiftsTheToolOverItsPlaceAlsoAfterALeadIn()
         Dim Item As MachiningItem = Clicked_Rectangle(MachiningMode.Part)
         Dim R As Double = T_D(Item.RoughTool) / 2
         AM_Start(MachiningMode.Tab)
         Click(20, -R)
         Assert.Equal(1, Item.Bridges.Count)
-        Dim Cut As List(Of Point4D) = Simulated_Cuts()
-        Dim Deep As Double = Cut.Min(Function(P) P.Z)
-        Assert.DoesNotContain(Cut, Function(P) P.Z = Deep AndAlso Math.Abs(P.Y + R) < 0.01 AndAlso Math.Abs(P.X - 20) < Item.BridgeLength / 2 - 0.01)
-        Assert.Contains(Cut, Function(P) P.Z = Deep AndAlso Math.Abs(P.Y + R) < 0.01 AndAlso Math.Abs(P.X - 20) > Item.BridgeLength / 2 + 1)
+        For Each Lead_In As Boolean In {False, True}
+            If Lead_In Then
+                ' Back in the drawing and the item selected, the start on its right edge, then the
+                ' lead-in point 10 off it: the tab stays.
+                W.PM_Start(PathMode.DXF)
+                AM_Start(MachiningMode.Selektieren)
+                Click(40 + R, 10)
+                AM_Start(MachiningMode.Lead_In)
+                Click(40 + R, 10)
+                Click(50 + R, 10)
+                Assert.True(Item.Has_Anfahrpunkt)
+            End If
+            Dim Cut As List(Of Point4D) = Simulated_Cuts()
+            Dim Deep As Double = Cut.Min(Function(P) P.Z)
+            Assert.DoesNotContain(Cut, Function(P) P.Z = Deep AndAlso Math.Abs(P.Y + R) < 0.01 AndAlso Math.Abs(P.X - 20) < Item.BridgeLength / 2 - 0.01)
+            Assert.Contains(Cut, Function(P) P.Z = Deep AndAlso Math.Abs(P.Y + R) < 0.01 AndAlso Math.Abs(P.X - 20) > Item.BridgeLength / 2 + 1)
+        Next
+        ' From the lead-in point the tool goes to the start first.
+        Dim Start As Point4D = Gcode.Sim.First(Function(P) Not P.IsRapid AndAlso P.Point.X < 50 + R - 0.01).Point
+        Assert.Equal(40 + R, Start.X, 2)
+        Assert.Equal(10, Start.Y, 2)
     End Sub
 
     <Fact> Public Sub LayerNamesMakePartHoleAndDrill()

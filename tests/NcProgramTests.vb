@@ -15,9 +15,22 @@ Public Class NcProgramTests
         Gcode.RapidMove(10, 20, 5)
         Gcode.G01(30, 20, -1)
         Dim Code As String = String.Join(vbLf, Gcode.Code)
-        ' Depths are positive into the material; the default writes Z upward, four decimals.
-        Assert.Contains("G0 X10.0000 Y20.0000 Z-5.0000", Code)
+        ' Depths are positive into the material; the default writes Z upward, four decimals. Before
+        ' the first cut no feed or speed is set: an S0 would stop the spindle.
+        Assert.Equal("G0 X10.0000 Y20.0000 Z-5.0000", Gcode.Code.First)
         Assert.Contains("G1 X30.0000 Z1.0000", Code)
+    End Sub
+
+    <Fact> Public Sub EveryArcLineCarriesItsCentre()
+        ' Controllers read I and J afresh on each arc line; two half circles both have J 0.
+        ProgramStart.Ensure()
+        Simulating = False
+        Gcode = New c_Gcode(True)
+        Gcode.RapidMove(10, 0, 1)
+        Gcode.G23(New Point4D(0, 0, 0, 0), New Point4D(-10, 0, 0, 0), False)
+        Gcode.G23(New Point4D(0, 0, 0, 0), New Point4D(10, 0, 0, 0), False)
+        Assert.All(Gcode.Code.Skip(1), Sub(L) Assert.Matches(" I-?\d.* J-?\d", L))
+        Assert.Equal(3, Gcode.Code.Count)
     End Sub
 
     <Fact> Public Sub OutsideContourOfARectangleIsSimulated()
