@@ -445,7 +445,8 @@ Public Class JobTests
             End If
             Dim Cut As List(Of Point4D) = Simulated_Cuts()
             Dim Deep As Double = Cut.Min(Function(P) P.Z)
-            Assert.DoesNotContain(Cut, Function(P) P.Z = Deep AndAlso Math.Abs(P.Y + R) < 0.01 AndAlso Math.Abs(P.X - 20) < Item.BridgeLength / 2 - 0.01)
+            ' No move at full depth passes over the tab.
+            Assert.DoesNotContain(Cut_Moves(), Function(L) L.EndPoint.Z = Deep AndAlso _Linie.Distance2D(L, New Point4D(20, -R, 0, 0)) < 0.01)
             Assert.Contains(Cut, Function(P) P.Z = Deep AndAlso Math.Abs(P.Y + R) < 0.01 AndAlso Math.Abs(P.X - 20) > Item.BridgeLength / 2 + 1)
         Next
         ' From the lead-in point the tool goes to the start first.
