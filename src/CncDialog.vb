@@ -57,6 +57,8 @@ Partial Public Class CncDialog
     Private Anzeige_NC As Object = Nothing
     Private Anzeige_Count As Integer = -1
     Private Anzeige_S, Anzeige_OX, Anzeige_OY As Double
+    ' The gamepad poller, while the window is open and the gamepad is enabled (GP).
+    Private Gamepad As c_Gamepad = Nothing
 #End Region
 
 #Region "Start und Ende"
@@ -88,6 +90,7 @@ Partial Public Class CncDialog
         Set_Display_Color(PickColor(CNC.Display_Abs, Color.Crimson, Color.Black))
         Update_Tool_List(False)
         CNC.Init()
+        If CNC.GP.Enabled Then Gamepad = New c_Gamepad(False)
         ' A program sent by the CAM program comes before the file of the command line.
         If Not Check_Autoload() Then Open_File(AppPaths.CMDL_Open_File)
         ' "SETUP" on the command line opens the settings once the window is ready.
@@ -105,6 +108,7 @@ Partial Public Class CncDialog
     ''' </summary>
     Private Sub _FC(o As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         T_Status.Stop()
+        If Gamepad IsNot Nothing Then Gamepad.Stopp()
         If Not CNC.Modus(ControlMessage.Frei) Then ESC = True
         Save_Screen(Me, 1)
         CNC.OS_State(AppPaths.Datei.State_CNC, False)
@@ -394,7 +398,8 @@ Partial Public Class CncDialog
                     e.SuppressKeyPress = True
                 End If
             Case Keys.Escape
-                If ActiveControl Is CNC_EDT_CMD OrElse Is_Value_Editor(ActiveControl) Then Focus_Anzeige() : e.SuppressKeyPress = True
+                ' The press is taken from the key table here, or a macro started next would read it as ESC.
+                If ActiveControl Is CNC_EDT_CMD OrElse Is_Value_Editor(ActiveControl) Then Focus_Anzeige() : e.SuppressKeyPress = True : KEY_P(Keys.Escape)
         End Select
     End Sub
 
@@ -523,10 +528,10 @@ Partial Public Class CncDialog
     End Sub
 
     ''' <summary>
-    ''' Takes the focus from the fields, so the hotkeys act again.
+    ''' Takes the focus from the fields to the machine view, so the hotkeys act again.
     ''' </summary>
     Public Sub Focus_Anzeige()
-        ActiveControl = Nothing
+        ActiveControl = CNC_Anzeige
     End Sub
 #End Region
 
@@ -559,6 +564,7 @@ Partial Public Class CncDialog
         If Not CNC.Prog_Running Then Prog_Pause = False
         If CNC.Prog_Running Then CNC_LST_Code.Check_Refresh()
         If P <> Last_P Then Last_P = P : CNC_Anzeige.Invalidate()
+        If CNC_MSG_Refresh.ReadAndClearFlag() Then CNC_Anzeige.Invalidate()
 
         Tastatur_Abfragen()
         Hotkeys_Macros_Outputs()
@@ -836,6 +842,10 @@ Partial Public Class CncDialog
             e.Graphics.DrawLine(P_Pos, PT.X - 2 * R, PT.Y, PT.X + 2 * R, PT.Y)
             e.Graphics.DrawLine(P_Pos, PT.X, PT.Y - 2 * R, PT.X, PT.Y + 2 * R)
         End Using
+        ' The status messages (CNC_MSG) at the bottom, as the CAM view draws its own.
+        SyncLock CNC_MSG_SL
+            Draw_Messages(e.Graphics, CNC_MSG_List.Select(Function(M) M.Translated).ToList, 0, W, H - 10)
+        End SyncLock
     End Sub
 
     Private Function Anzeige_PT(Q As _Punkt.Point4D) As PointF

@@ -274,23 +274,29 @@ Friend Module modul_paint
         ' Zeichnen already holds CAM_MSG_SL; Monitor locks are re-entrant, so taking it again here
         ' does not block.
         SyncLock CAM_MSG_SL
-            For I As Integer = CAM_MSG_List.Count - 1 To 0 Step -1
-                Dim CM As c_CAM_Status_MSG = CAM_MSG_List(I)
-
-                ' The largest zoom whose unwrapped text fits the free width wins. At zoom 1 the
-                ' text wraps to W and is always drawn.
-                For Each Zoom As Double In {2, 1.5, 1}
-                    Dim S As Point4D = Renderer.Render(G, Nothing, PickInt(Zoom = 1, W, Integer.MaxValue), Integer.MaxValue, CM.Translated, True, 0, 0, Nothing, Zoom).Size
-                    If S.X <= W OrElse Zoom = 1 Then
-                        X = CInt(X - S.Y)
-                        ' Centred between the boxes, e.g. LO 200, W 800 and a text 300 wide start
-                        ' at x 450.
-                        Renderer.Render(G, Nothing, PickInt(Zoom = 1, W, Integer.MaxValue), Integer.MaxValue, CM.Translated, False, CInt(LO + (W - S.X) / 2), X, Nothing, Zoom)
-                        Exit For
-                    End If
-                Next
-            Next
+            Draw_Messages(G, CAM_MSG_List.Select(Function(CM) CM.Translated).ToList, LO, W, X)
         End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Draws the texts T stacked upward from Y, the last one first, at the bottom, each centred in
+    ''' the width W from LO: the messages of the CAM view and of the CNC window (CncDialog.Anzeige_P).
+    ''' </summary>
+    Public Sub Draw_Messages(G As Graphics, T As List(Of String), LO As Integer, W As Integer, Y As Integer)
+        For I As Integer = T.Count - 1 To 0 Step -1
+            ' The largest zoom whose unwrapped text fits the free width wins. At zoom 1 the
+            ' text wraps to W and is always drawn.
+            For Each Zoom As Double In {2, 1.5, 1}
+                Dim S As Point4D = Renderer.Render(G, Nothing, PickInt(Zoom = 1, W, Integer.MaxValue), Integer.MaxValue, T(I), True, 0, 0, Nothing, Zoom).Size
+                If S.X <= W OrElse Zoom = 1 Then
+                    Y = CInt(Y - S.Y)
+                    ' Centred between the boxes, e.g. LO 200, W 800 and a text 300 wide start
+                    ' at x 450.
+                    Renderer.Render(G, Nothing, PickInt(Zoom = 1, W, Integer.MaxValue), Integer.MaxValue, T(I), False, CInt(LO + (W - S.X) / 2), Y, Nothing, Zoom)
+                    Exit For
+                End If
+            Next
+        Next
     End Sub
 
     Public Sub Paint_Markierpunkte(ByVal G As Graphics)

@@ -138,6 +138,60 @@ Public Class CncWindowTests
             End Sub)
     End Sub
 
+    <Fact> Public Sub WindowStartsTheGamepadPollerAndDrawsItsMessage()
+        ' Issue 40: no joystick can be read here, so the poller posts Gamepad_Inactive; the view draws it at its bottom.
+        ProgramStart.Ensure()
+        Dim Old_GP As Boolean = CNC.GP.Enabled
+        CNC.GP.Enabled = True
+        CNC_MSG_CLR(, RunState.All)
+        Try
+            With_Window("E_328B_PB",
+                Sub(F, Stub)
+                    Assert.Contains(CNC_MSG_List, Function(M) M.MSG = "Gamepad_Inactive")
+                    Dim V As Control = F.CNC_Anzeige
+                    Using B As New Bitmap(V.Width, V.Height)
+                        V.DrawToBitmap(B, New Rectangle(0, 0, V.Width, V.Height))
+                        Assert.True(Enumerable.Range(0, B.Width).Any(Function(X) Enumerable.Range(B.Height - 60, 50).Any(Function(Y) B.GetPixel(X, Y).GetBrightness() < 0.3)))
+                    End Using
+                End Sub)
+        Finally
+            CNC.GP.Enabled = Old_GP
+        End Try
+    End Sub
+
+    <Fact> Public Sub HotkeysSwitchAnOutputAndRunAMacroAfterATypedCommand()
+        ' Issue 40: Escape leaves the command line for the view (Mono ignores ActiveControl = Nothing), and its press
+        ' must not stop the macro that F6 starts next.
+        ProgramStart.Ensure()
+        OS_Hotkeys(New c_Setting("", True, "Key O1 1=F5" & vbCrLf & "Key M1 1=F6", "", False))
+        CNC.MA.Makro(0) = "AX0 AY0"
+        Try
+            With_Window("E_328B_PB",
+                Sub(F, Stub)
+                    Process.Start("xdotool", "windowfocus " & F.Handle.ToInt64).WaitForExit()
+                    F.CNC_EDT_CMD.Focus()
+                    Pump(300)
+                    Process.Start("xdotool", "type X3").WaitForExit()
+                    Process.Start("xdotool", "key Return")
+                    Pump(1500)
+                    Assert.Equal(CLng(3 * Steps_MM), Stub.Pos()(0))
+                    Process.Start("xdotool", "key Escape")
+                    Pump(500)
+                    Assert.Same(F.CNC_Anzeige, F.ActiveControl)
+                    For Each K As String In {"F5", "F6"}
+                        Process.Start("xdotool", "keydown " & K & " sleep 0.3 keyup " & K)
+                        Pump(1500)
+                    Next
+                    ' Output 1 of the E_328B boards is PC0 (PORTC at 0x28).
+                    Assert.Equal("REG 40 1", Stub.Cmd("REG 0x28"))
+                    Assert.Equal(0L, Stub.Pos()(0))
+                End Sub)
+        Finally
+            OS_Hotkeys(New c_Setting("", True, "Key O1 1=None" & vbCrLf & "Key M1 1=None", "", False))
+            CNC.MA.Makro(0) = ""
+        End Try
+    End Sub
+
     <Fact> Public Sub MousePadJogsTowardsThePointerWhileTheButtonIsHeld()
         With_Window("E_328B_PB",
             Sub(F, Stub)
