@@ -398,8 +398,9 @@ Partial Public Class CncDialog
                     e.SuppressKeyPress = True
                 End If
             Case Keys.Escape
-                ' The press is taken from the key table here, or a macro started next would read it as ESC.
-                If ActiveControl Is CNC_EDT_CMD OrElse Is_Value_Editor(ActiveControl) Then Focus_Anzeige() : e.SuppressKeyPress = True : KEY_P(Keys.Escape)
+                If ActiveControl Is CNC_EDT_CMD OrElse Is_Value_Editor(ActiveControl) Then Focus_Anzeige() : e.SuppressKeyPress = True
+                ' With nothing running the press stops nothing; taken from the key table, it does not stop the next macro.
+                If CNC.Ready Then KEY_P(Keys.Escape)
         End Select
     End Sub
 
