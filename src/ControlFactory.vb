@@ -125,10 +125,10 @@ Public NotInheritable Class ControlFactory
     ''' <summary>
     ''' Parses a layout string, e.g. "X=2;Y=3;L=2;ALIGN=R;SCALE=2,5;BOLD". Keys ignore case, flags
     ''' may carry =N to stay off (MEASURE_ALL=N). Defaults: L=1, H=1, Scale=1, Align=L,
-    ''' TB_Color=White. The result is Loaded, also for an empty string.
+    ''' TB_Color=White, Measure and Measure_All on. The result is Loaded, also for an empty string.
     ''' </summary>
     Public Shared Function Get_Props(ByVal Layout As String) As _Props
-        Dim P As New _Props With {.Loaded = True, .L = 1, .H = 1, .Scale = 1, .Align = Alignment2.L, .TB_Color = Color.White, .Group = ""}
+        Dim P As New _Props With {.Loaded = True, .L = 1, .H = 1, .Scale = 1, .Align = Alignment2.L, .TB_Color = Color.White, .Group = "", .Measure = True, .Measure_All = True}
         For Each Entry As String In Split_Str(Layout, ";", False, True)
             Dim Key As String = Bis_First(Entry, "="c, False).Trim.ToUpperInvariant
             Dim Val As String = Ab_First(Entry, "="c, True).Trim

@@ -38,7 +38,7 @@ Public Class DLG_GE
         If Not Visible Then RW_Config(True)
     End Sub
 
-    Private Sub _CL(o As Object, e As FormClosingEventArgs) Handles Me.FormClosing, Me.Closing
+    Private Sub _CL(o As Object, e As EventArgs) Handles Me.FormClosing, Me.Closing
         mw.BringToFront()
     End Sub
 

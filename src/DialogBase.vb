@@ -39,6 +39,14 @@ Public Class DialogBase : Inherits Form
         Translate_Title()
     End Sub
 
+    ''' <summary>
+    ''' A modal dialog closed by hiding (Visible = False) with no DialogResult ends Mono's modal loop
+    ''' without the closed events, which give the other forms back; Cancel raises them.
+    ''' </summary>
+    Private Sub _HD(o As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Not Visible AndAlso Modal AndAlso DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
+    End Sub
+
     Private Sub _D(o As Object, e As EventArgs) Handles Me.Disposed
         RemoveHandler Global_Events.Translate, AddressOf Translate_Title
     End Sub

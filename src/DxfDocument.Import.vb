@@ -947,6 +947,8 @@ Partial Public Class DxfDocument
 
         If OpenEditor Then
             Try
+                ' Another program opens the file by the system's own path, not the program's backslash one.
+                D = D.Replace("\"c, IO.Path.DirectorySeparatorChar)
                 If DXF_Editor <> "" Then
                     mw.DXF_Edit_Process = Process.Start(DXF_Editor, """" & D & """")
                 Else

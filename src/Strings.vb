@@ -518,13 +518,13 @@ Module Strings
 #Region "Datei-Name: NAME.EXT"
 
     Function File_Name_Ext(S As String) As String
-        Return Ab_Last(S, "\"c)
+        Return Ab_Last(Ab_Last(S, "\"c), "/"c)
     End Function
     ''' <summary>
-    ''' "C:\cam\part.v2.nc" → "part.v2".
+    ''' "C:\cam\part.v2.nc" or "/cam/part.v2.nc" → "part.v2".
     ''' </summary>
     Function File_Name(S As String) As String
-        Return Ab_Last(Bis_Last(S, "."c), "\"c)
+        Return File_Name_Ext(Bis_Last(S, "."c))
     End Function
     ''' <summary>
     ''' Returned lower-cased without the dot. A name with no dot returns the whole input
@@ -534,10 +534,12 @@ Module Strings
         Return Ab_Last(S, "."c).ToLowerInvariant
     End Function
     ''' <summary>
-    ''' Always ends with "\". With no "\" in S, one is appended to S.
+    ''' Ends with the last "\" or "/" of S. With neither in S, "\" is appended to S.
     ''' </summary>
     Function File_Dir(S As String) As String
-        Return Bis_Last(S, "\"c) & "\"
+        Dim I As Integer = If(S, "").LastIndexOfAny({"\"c, "/"c})
+        If I = -1 Then Return S & "\"
+        Return S.Substring(0, I + 1)
     End Function
     Function IS_Drawing(S As String) As String
         Return ContainsAnyOf(File_Ext(S), {"dxf", "plt", "svg"})
