@@ -102,6 +102,48 @@ Public Class DialogTests
         End Try
     End Sub
 
+    <Fact> Public Sub AnsweredQuestionsShowTheirTextAndGiveTheWindowsBack()
+        ProgramStart.Ensure()
+        Dim Other As New Form With {.ShowInTaskbar = False}
+        Other.Show()
+        Dim Info As DLG_Info = DefaultForms.Form(Of DLG_Info)()
+        Dim Unit As dlg_Unit = DefaultForms.Form(Of dlg_Unit)()
+        Dim Text_Width As Integer = 0
+        ' Answers from inside the modal loop as the buttons do: Yes to the question, inch to the unit.
+        Dim Answer As New Timer With {.Interval = 100}
+        AddHandler Answer.Tick, Sub()
+                                    If Info.Visible Then Text_Width = Info.IN_CT.Suggest_Width() : Info.Schließen(True)
+                                    If Unit.Visible Then Unit.UN_chk_Inch.Checked = True : Unit.Visible = False
+                                End Sub
+        Answer.Start()
+        Try
+            Assert.True(MessageDialog.Yes_No("MSG_Autolayer"))
+            Assert.True(Text_Width > 0)
+            Assert.True(Other.Enabled)
+            Assert.Equal(Unit2.Inch, Unit.Get_Unit(Unit2.Ask, False))
+            Assert.True(Other.Enabled)
+        Finally
+            Answer.Dispose()
+            Other.Close()
+        End Try
+    End Sub
+
+    <Fact> Public Sub BasicSettingsKeepAValueChangedBeforeOk()
+        ProgramStart.Ensure()
+        Dim F As DLG_GE = DefaultForms.Form(Of DLG_GE)()
+        Dim Keep As String = DXF_Editor
+        F.Anzeigen(Nothing, False, False)
+        Try
+            F.GE_EDT_DXF_App.Text = "/usr/bin/editor"
+            ' OK closes the dialog, for which Mono raises Closing (CancelEventArgs) and FormClosing.
+            Jobs.Press(F.GE_BTN_OK)
+            Assert.False(F.Visible)
+            Assert.Equal("/usr/bin/editor", DXF_Editor)
+        Finally
+            DXF_Editor = Keep
+        End Try
+    End Sub
+
     <Fact> Public Sub ZoomMenuCommandReachesTheMainWindow()
         ProgramStart.Ensure()
         Dim W As mw = DefaultForms.Form(Of mw)()

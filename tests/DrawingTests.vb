@@ -112,4 +112,19 @@ Public Class DrawingTests
         ' Filled black by default, so it renders as one part.
         Assert.Single(SVG.Render_Items)
     End Sub
+
+    <Fact> Public Sub DxfEditorIsHandedAPathItCanOpen()
+        Dim DXF As DxfDocument = Imported()
+        Dim Keep As String = DXF_Editor
+        Try
+            ' cat ends with 0 only when it reads the file by the path it is handed.
+            DXF_Editor = "/bin/cat"
+            DXF.Export(AppPaths.Datei.DXF_Edit, True)
+            Jobs.W.DXF_Edit_Process.WaitForExit()
+            Assert.Equal(0, Jobs.W.DXF_Edit_Process.ExitCode)
+        Finally
+            Jobs.W.T_DXF_Edit.Stop()
+            DXF_Editor = Keep
+        End Try
+    End Sub
 End Class

@@ -57,4 +57,40 @@ Public Class SettingsTests
             Mausblock = Date.MinValue
         End Try
     End Sub
+
+    <Fact> Public Sub FontFromASettingsFileEngravesItsOwnStrokes()
+        Fresh()
+        ' Beside the settings file, as a file dialog gives it: a template with one "A" cell (Grid 100)
+        ' holding a caret, one polyline on layer FONT.
+        Dim D As String = ProgramStart.Temp_Dir()
+        File.WriteAllText(Path.Combine(D, "template.dxf"), "0" & vbLf & "SECTION" & vbLf & "2" & vbLf & "HEADER" & vbLf & "9" & vbLf & "$INSUNITS" & vbLf & "70" & vbLf & "4" & vbLf & "0" & vbLf & "ENDSEC" & vbLf &
+            "0" & vbLf & "SECTION" & vbLf & "2" & vbLf & "ENTITIES" & vbLf & "0" & vbLf & "TEXT" & vbLf & "8" & vbLf & "0" & vbLf & "10" & vbLf & "0" & vbLf & "20" & vbLf & "0" & vbLf & "40" & vbLf & "5" & vbLf & "1" & vbLf & "A (65)" & vbLf &
+            "0" & vbLf & "LWPOLYLINE" & vbLf & "8" & vbLf & "FONT" & vbLf & "90" & vbLf & "3" & vbLf & "70" & vbLf & "0" & vbLf & "10" & vbLf & "20" & vbLf & "20" & vbLf & "20" & vbLf & "10" & vbLf & "40" & vbLf & "20" & vbLf & "60" & vbLf & "10" & vbLf & "60" & vbLf & "20" & vbLf & "20" & vbLf &
+            "0" & vbLf & "ENDSEC" & vbLf & "0" & vbLf & "EOF" & vbLf)
+        File.WriteAllText(Path.Combine(D, "Test Stroke.txt"), "Setting type=Font" & vbLf & "Name=Test Stroke" & vbLf & "Template=template.dxf" & vbLf & "Grid=100" & vbLf & "Font Layer=FONT" & vbLf & "Space=30" & vbLf)
+        Try
+            W.Open_File(Path.Combine(D, "Test Stroke.txt"))
+            Fresh()
+            Mausblock = Date.MinValue
+            AM_Start(MachiningMode.Text)
+            Click(50, 50)
+            ' The row the font list shows for it, picked as the user picks it.
+            W.MW_LST_Text_Font.Update_Liste()
+            Dim Row As String = W.MW_LST_Text_Font.ItemList.Zeilen.Select(Function(Z) CStr(Z.Zellen(0).Data)).Single(Function(T) T.Contains("Test Stroke"))
+            Command(W.MW_LST_Text_Font, 0, Row)
+            TXT.Add_Str("A")
+            ' The caret's three points, one open stroke, not a system font's outline.
+            Assert.Equal(3, TXT.Text(0).Bögen.Single().Arcs.Count)
+        Finally
+            File.Delete(AppPaths.Dir.Fonts & "Test Stroke.dat")
+            Schrift = New _Schrift(True)
+        End Try
+    End Sub
+
+    <Fact> Public Sub FileNameAndFolderAreCutAtEitherSeparator()
+        Assert.Equal("part", File_Name("/home/cam/part.dxf"))
+        Assert.Equal("part", File_Name("C:\cam\part.dxf"))
+        Assert.Equal("/home/cam/", File_Dir("/home/cam/part.dxf"))
+        Assert.Equal("C:\cam\", File_Dir("C:\cam\part.dxf"))
+    End Sub
 End Class
