@@ -84,6 +84,7 @@ Public Class SettingsTests
         Finally
             File.Delete(AppPaths.Dir.Fonts & "Test Stroke.dat")
             Schrift = New _Schrift(True)
+            TXT = Nothing
         End Try
     End Sub
 
