@@ -495,7 +495,7 @@ Partial Public Class CncCommands
 
     ''' <summary>
     ''' Streams the moves NC(A) to NC(B). The machine first goes to the start of NC(A) unless it is there: up to the
-    ''' program's highest point (unless higher), across, and down at the feed of NC(A). The moves are planned together: each runs at its feed (rapid moves as fast as the axes
+    ''' program's highest point (unless higher), then across and down at the feed of NC(A). The moves are planned together: each runs at its feed (rapid moves as fast as the axes
     ''' allow), every axis within Fmax; speeds change with the acceleration that reaches the feed from MECH.Min_F over
     ''' MECH.Acc_Dist (as a single move does); at a corner no axis changes its speed by more than MECH.Min_F, and the
     ''' first move starts and the last one ends at MECH.Min_F. Ramps are split into up to 8 blocks, the run at full
@@ -507,7 +507,7 @@ Partial Public Class CncCommands
         If Not _Punkt.XYZ_Gleich(Pos.InMillimeters, Start, 0.01) Then
             If Not _Punkt.XY_Gleich(Pos.InMillimeters, Start, 0.01) Then
                 MA_M(Double.MinValue, Double.MinValue, Math.Max(Pos.InMillimeters.Z, Prog_Z_Max), -1)
-                MA_M(Start.X, Start.Y, Double.MinValue, -1)
+                MA_M(Start.X, Start.Y, Double.MinValue, PickDouble(NC(A).G00, -1, NC(A).F))
             End If
             MA_M(Double.MinValue, Double.MinValue, Start.Z, PickDouble(NC(A).G00, -1, NC(A).F))
         End If

@@ -538,7 +538,19 @@ Partial Public Class CncDialog
     ''' that come keep the display and the gauges up to date.
     ''' </summary>
     Private Sub T_Status_T(o As Object, e As EventArgs) Handles T_Status.Tick
-        If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf Status_Tick))
+        If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf Status_Tick_Posted))
+    End Sub
+
+    ''' <summary>
+    ''' Mono drops what posted work throws: an error goes to the program's error handler, as one in the Tick itself
+    ''' does, and does not leave a run holding the link.
+    ''' </summary>
+    Private Sub Status_Tick_Posted()
+        Try
+            Status_Tick()
+        Catch ex As Exception
+            Application.OnThreadException(ex)
+        End Try
     End Sub
 
     Private Sub Status_Tick()

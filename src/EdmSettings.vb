@@ -115,7 +115,7 @@ Public Class EdmSettings
 
     Public Sub Plattendicke(S As String)
         Dim Plattendicke As Single
-        For Each NL As String In Split_Str(S, vbNewLine, False, False)
+        For Each NL As String In Split_Str(S.Replace(vbCr, ""), vbLf, False, False)
             If NL = "" Then Continue For
             ' Empty lines are skipped. Example: "20" and "30" give 20 + 1.38 + 30 + 1.38 = 52.76
             ' mm.
@@ -140,7 +140,7 @@ Public Class EdmSettings
             .MR_M(Länge, Länge, 0, F, False, False, -1, False, False, True)
             If Länge > 900 Then .CMD_Wait_ms(30000, True, "", False)
 
-            Dim Zeilen As List(Of String) = Split_Str(S, vbNewLine, False, False)
+            Dim Zeilen As List(Of String) = Split_Str(S.Replace(vbCr, ""), vbLf, False, False)
             For I = 0 To Zeilen.Count - 1
                 Dim NPL2 As Double = ParseValue(Zeilen(I), Unit2.None, 0) + Abbrand
                 ' Lines whose thickness plus Abbrand falls outside 3 to 150 are skipped without

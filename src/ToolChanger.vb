@@ -101,7 +101,8 @@ Public Class ToolChanger
     Public Sub Tool_Change(T As Integer, CMNT As String, First_Tool As Boolean)
         If EN Then
             If Not T_Valid(T) Then Exit Sub
-            If First_Tool AndAlso Measurement_Required(T) Then CNC.TLS.Tool_Measure(True, False, True, True)
+            ' A first tool with no tool loaded is measured by Load_Tool after loading.
+            If First_Tool AndAlso Tool <> Double.MinValue AndAlso Measurement_Required(T) Then CNC.TLS.Tool_Measure(True, False, True, True)
             Load_Tool(False, T, Measurement_Required(T))
             ' The program restart is requested only if the change was not aborted.
             If Not ESC Then CNC.Req_Prog_Start = True

@@ -29,6 +29,18 @@ Public Class CncTests
         CNC.CMD_Queue_Run()
     End Sub
 
+    ''' <summary>The lines as the CNC window opens them (CncDialog.Open_File) and starts them (Play, then its status timer).</summary>
+    Private Shared Sub Run_Program(Lines As IEnumerable(Of String))
+        Dim L As New List(Of c_Code_Line)
+        For Each S As String In Lines
+            L.Add(New c_Code_Line(S, False, L.Count, Double.MinValue))
+        Next
+        CNC.Load_Program(L)
+        CNC.Aktuelle_Zeile = 0
+        CNC.Req_Prog_Start = True
+        CNC.Prog_Check()
+    End Sub
+
     <Fact> Public Sub LinkIdentifiesTheControllerReadsItsStatusAndShutsDownWhenItStopsAnswering()
         ProgramStart.Ensure()
         Dim Old_Type As InputType = CNC.IP.InputTypes(0)
@@ -143,15 +155,7 @@ Public Class CncTests
             Try
                 Connect()
                 Typed("NULL")
-                ' The file as the CNC window opens it (CncDialog.Open_File) and starts it (Play, then its status timer).
-                Dim L As New List(Of c_Code_Line)
-                For Each S As String In Textfiles.Read_Textdatei_Lines(D)
-                    L.Add(New c_Code_Line(S, False, L.Count, Double.MinValue))
-                Next
-                CNC.Load_Program(L)
-                CNC.Aktuelle_Zeile = 0
-                CNC.Req_Prog_Start = True
-                CNC.Prog_Check()
+                Run_Program(Textfiles.Read_Textdatei_Lines(D))
 
                 Assert.False(ESC)
                 Assert.False(CNC.Prog_Running)
@@ -161,6 +165,22 @@ Public Class CncTests
                 For A As Integer = 0 To 2
                     Assert.InRange(P(A), CLng(Math.Round(Ende(A) * Steps_MM)) - 1, CLng(Math.Round(Ende(A) * Steps_MM)) + 1)
                 Next
+            Finally
+                Disconnect()
+            End Try
+        End Using
+    End Sub
+
+    <Fact> Public Sub FirstMoveOfAProgramRunsAtItsFeed()
+        ' Issue 40: the way to the first move's end (X 1 from X 0) went at rapid; at F30 (0.5 mm/s) it takes 2 s.
+        Using Stub As New ControllerStubProcess("E_328B_PB")
+            Try
+                Connect()
+                Typed("NULL")
+                Dim T As Stopwatch = Stopwatch.StartNew()
+                Run_Program({"G21 G90", "G1 X1 F30", "M30"})
+                Assert.InRange(T.ElapsedMilliseconds, 1800, 6000)
+                Assert.Equal(CLng(Steps_MM), Stub.Pos()(0))
             Finally
                 Disconnect()
             End Try

@@ -221,7 +221,10 @@ Public Class CncWindowTests
                     CNC.EDM.FeedRg30 = 35
                     Global_Events.Send_Change(New eInfo(F.CNC_EDT_Pos_Z, 0, 0, "100"))
                     F.CNC_UD_EPP_Länge.Value = 150
-                    F.CNC_EDT_EPP_Blöcke.Text = "10" & vbNewLine & "20"
+                    ' Lines typed into Mono's box end in LF only; the plate list shows their sum in the title.
+                    F.CNC_EDT_EPP_Blöcke.Text = "10" & vbLf & "20"
+                    Global_Events.Send_Change(New eInfo(F.CNC_EDT_EPP_Blöcke))
+                    Assert.EndsWith(": " & CSng(CSng(10 + CNC.EDM.Abbrand) + CSng(20 + CNC.EDM.Abbrand)) & " mm", F.Text)
                     F.CNC_CHK_EPP_Halten.Checked = False
                     F.CNC_CHK_Shutdown.Checked = False
                     Global_Events.Send_Change(New eInfo(F.CNC_BTN_RG))
@@ -236,6 +239,47 @@ Public Class CncWindowTests
                 End Sub)
         Finally
             CNC.EDM.FeedRg30 = Old_Feed
+        End Try
+    End Sub
+
+    <Fact> Public Sub ProgramChangingToAnUnmeasuredToolLoadsAndMeasuresIt()
+        ' Issue 40: tool 1, in socket A at machine X 10 Y 10 Z -2 and never measured, with no tool loaded: the change
+        ' loads it and measures it on the tool setter (input 1, its top at the stand-in's Z -960), and the run goes on.
+        Dim Old_ATC As ToolChanger = CNC.ATC, Old_TLS As ToolLengthSensorSettings = CNC.TLS, Old_Type As InputType = CNC.IP.InputTypes(0)
+        CNC.ATC = New ToolChanger With {.EN = True, .Pos = New Point4D(10, 10, -2, 0), .Z_Clear = 0}
+        CNC.ATC.Sockets(0).Tool = 1
+        CNC.TLS = New ToolLengthSensorSettings With {.Pos = New Point4D(5, 5, 0, 0)}
+        CNC.IP.InputTypes(0) = InputType.Probe_TLS
+        ' An error in the run goes where the program's error handler takes it.
+        Dim Fehler As Exception = Nothing
+        Dim H As New Threading.ThreadExceptionEventHandler(Sub(o, e) Fehler = e.Exception)
+        AddHandler Application.ThreadException, H
+        Try
+            With_Window("E_328B_PB",
+                Sub(F, Stub)
+                    Assert.Equal("OK", Stub.Cmd("TRIGGER 1 Z BELOW -960"))
+                    Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Werkzeug.nc")
+                    File.WriteAllLines(D, {"G21 G90", "T1 M6", "G0 X20", "M30"})
+                    F.Open_File(D)
+                    Global_Events.Send_Change(New eInfo(F.CNC_BTN_Play))
+                    Dim T As Stopwatch = Stopwatch.StartNew()
+                    Do
+                        Pump(200)
+                    Loop Until (Not CNC.Prog_Running AndAlso Not CNC.Req_Prog_Start) OrElse Fehler IsNot Nothing OrElse T.ElapsedMilliseconds > 30000
+                    Assert.Null(Fehler)
+                    Assert.False(CNC.Prog_Running)
+                    Assert.Equal(1.0, CNC.ATC.Tool)
+                    ' Machine Z (mm) where the stand-in's Z is -960, as the window counts it.
+                    Assert.Equal((CNC.Abs_Pos().Z - Stub.Pos()(2) - 960) / Steps_MM, CNC.ATC.Tool_Length(1), 2)
+                    Assert.Equal(20, CNC.Pos.InMillimeters.X, 2)
+                End Sub)
+        Finally
+            RemoveHandler Application.ThreadException, H
+            CNC.ATC = Old_ATC
+            CNC.TLS = Old_TLS
+            CNC.IP.InputTypes(0) = Old_Type
+            ' The window wrote the tools into the state file.
+            CNC.OS_State(AppPaths.Datei.State_CNC, False)
         End Try
     End Sub
 
