@@ -77,6 +77,7 @@ Public Module Einstellungen
             .ReadWriteStringList(Bookmarks, "Bookmarks")
 
             ToolListOptions.SerializeOptions(S)
+            DowelSettings.Save(S)
 
             .Comment("")
             .Comment("Tool list columns")

@@ -167,6 +167,7 @@ Partial Public Class mw
         PP.Save(AppPaths.Datei.Settings_PP)
         TLS.Save()
         Standards.SyncFile(AppPaths.Datei.Settings_Controls, False)
+        Check_Registry()
     End Sub
 
     Private Sub MW_DD(ByVal o As Object, ByVal e As DragEventArgs) Handles Me.DragDrop

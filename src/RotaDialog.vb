@@ -1,7 +1,7 @@
 Namespace Calleza
 Public Class RotaDialog
 
-    Private Sub _SN() Handles MyBase.Shown
+    Private Sub _SN() Handles MyBase.VisibleChanged
 
         If Me.Visible Then
 

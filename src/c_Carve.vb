@@ -282,7 +282,7 @@ WRITE_TAG:
 
         ' The cached neighbourhood is reused while the found circle stays at least 0.1 inside it.
         ' CP_R starts at -1, so the first call always scans every line in PL and then caches the
-        ' drawing lines within R·4 + 10 of the new centre.
+        ' lines of PL within R·4 + 10 of the new centre.
         If CP_R - _Punkt.Distance2D(CP, CP_P) - R < 0.1 Then                     'Umfeld des zu suchenden Punktes neu ermitteln, wenn neben der halben MaxR liegt
             For Each L In PL
                 SetIfLower(Max_R(RM.Rotate(L, False)), R)
@@ -291,7 +291,7 @@ WRITE_TAG:
 
             CP_P = CP
             CP_R = R * 4 + 10
-            CP_L = DXF.Matrix.Get_Umfeld(CP_P, CP_R)
+            CP_L = PL.FindAll(Function(L) _Linie.Distance2D(L, CP_P) <= CP_R)
         End If
     End Function
 

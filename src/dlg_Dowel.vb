@@ -184,6 +184,7 @@ Public Class dlg_Dowel
             Preview()
         Else
             AM_Start(MachiningMode.Selektieren)
+            Einstellungen.CAM_Setup_Changed = True
         End If
     End Sub
 

@@ -94,4 +94,20 @@ Public Class ModelTests
         Assert.True(Cut.Min(Function(Q) Q.Z) < -15)
         Assert.True(Cut.Select(Function(Q) Math.Round(Q.Z, 3)).Distinct.Count > 5)
     End Sub
+
+    <Fact> Public Sub EachShowingOfTheRotationDialogTurnsTheCurrentDrawing()
+        ' The second drawing hides the dialog as opening a drawing does; the menu shows it again.
+        For Each Outer As Double In {10, 15}
+            Fresh()
+            Dim Body As New Contour
+            For Each Q In {Pt(0, 0, 0), Pt(Outer, 0, 0), Pt(Outer, 20, 0), Pt(0, 20, 0)} : Body.Add(Q) : Next
+            Body.Close()
+            DXF.Add_Kontur(Body, DXF.Add_Layer("0", Nothing, 0))
+            DXF.Add_Kontur(Rectangle(0, 40, T_R(TLS.Tool), 10), 0)
+            Drawing_Done()
+            Command(W.MW_MNU_Auto_RO)
+            Assert.Equal(Outer, Rota.OuterRadius, 6)
+        Next
+        W.PM_Start(PathMode.DXF)
+    End Sub
 End Class

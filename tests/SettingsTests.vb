@@ -57,4 +57,27 @@ Public Class SettingsTests
             Mausblock = Date.MinValue
         End Try
     End Sub
+
+    <Fact> Public Sub DowelDialogValuesAreKeptInTheCamSettings()
+        Fresh()
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Settings CAM.txt")
+        Dim F As dlg_Dowel = DefaultForms.Form(Of dlg_Dowel)()
+        Try
+            Einstellungen.CAM_Setup_Changed = False
+            Command(W.MW_MNU_Dowel)
+            F.DW_LST_Tool_Top.Set_Tag_S(TLS.Tool)
+            ' As a preset of the dialog sets it.
+            DowelSettings.PocketLength = 12
+            ' Hidden, the dialog keeps its values; the main window's closing writes them, the next start reads them.
+            F.Visible = False
+            Setup_CAM(False, D)
+            DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
+            Setup_CAM(True, D)
+            Assert.Equal(TLS.Tool, DowelSettings.Tool_Top)
+            Assert.Equal(12, DowelSettings.PocketLength)
+        Finally
+            F.Visible = False
+            DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
+        End Try
+    End Sub
 End Class
