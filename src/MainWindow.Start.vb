@@ -157,7 +157,8 @@ Partial Public Class mw
 
     ''' <summary>
     ''' Stores the window, the settings, the post-processor settings and the tool list. Writes are
-    ''' skipped by the settings code itself while Dont_Save is set.
+    ''' skipped by the settings code itself while Dont_Save is set. The program count is kept as the
+    ''' start keeps it (Check_Registry).
     ''' </summary>
     Private Sub MW_FC(ByVal o As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         Einstellungen.Prog_Is_Closing = True

@@ -8,6 +8,7 @@ Public Class dlg_Dowel
         ' per event.
         RemoveHandler Global_Events.Change, AddressOf _C
         AddHandler Global_Events.Change, AddressOf _C
+        Einstellungen.CAM_Setup_Changed = True
         Update_Presets()
     End Sub
     Private Sub Update_Presets()
@@ -58,7 +59,8 @@ Public Class dlg_Dowel
                 Preview()
 
             Case "OK"
-                Close()
+                ' Hiding keeps the form, so its values are read back (_VC) and kept in the CAM settings.
+                Visible = False
 
             Case "Delete"
                 'alle dowels löschen
@@ -184,7 +186,6 @@ Public Class dlg_Dowel
             Preview()
         Else
             AM_Start(MachiningMode.Selektieren)
-            Einstellungen.CAM_Setup_Changed = True
         End If
     End Sub
 

@@ -79,18 +79,20 @@ Public Class LicenceTests
     <Fact> Public Sub ProgramCountIsKeptWhenTheMainWindowCloses()
         ProgramStart.Ensure()
         Dim Keep As Integer = Lizenz.Prog_Counter, Kept_Dont_Save As Boolean = Dont_Save
-        ' The closing writes the tool list and the controls beside the settings; they are put back.
-        Dim Files = {AppPaths.Datei.Tools, AppPaths.Datei.Settings_Controls}.Where(Function(D) File.Exists(D)).ToDictionary(Function(D) D, Function(D) File.ReadAllBytes(D))
+        ' The closing writes the tool list and the controls beside the settings; they are put back as they were.
+        Dim Files = {AppPaths.Datei.Tools, AppPaths.Datei.Settings_Controls}.ToDictionary(Function(D) D, Function(D) If(File.Exists(D), File.ReadAllBytes(D), Nothing))
         Try
             ' Two programs written in this session, counted in memory.
             Lizenz.Prog_Counter = ParseInteger(Get_Reg_Key("PC12"), 0) + 2
             Dont_Save = True
-            DefaultForms.Raise(W, "OnFormClosing", New FormClosingEventArgs(CloseReason.UserClosing, False))
+            GetType(mw).GetMethod("MW_FC", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(W, {W, New FormClosingEventArgs(CloseReason.UserClosing, False)})
             Assert.Equal(CStr(Lizenz.Prog_Counter), Get_Reg_Key("PC12"))
         Finally
             Lizenz.Prog_Counter = Keep
             Dont_Save = Kept_Dont_Save : Einstellungen.Prog_Is_Closing = False
-            For Each F In Files : File.WriteAllBytes(F.Key, F.Value) : Next
+            For Each F In Files
+                If F.Value Is Nothing Then File.Delete(F.Key) Else File.WriteAllBytes(F.Key, F.Value)
+            Next
         End Try
     End Sub
 End Class

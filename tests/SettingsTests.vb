@@ -68,8 +68,8 @@ Public Class SettingsTests
             F.DW_LST_Tool_Top.Set_Tag_S(TLS.Tool)
             ' As a preset of the dialog sets it.
             DowelSettings.PocketLength = 12
-            ' Hidden, the dialog keeps its values; the main window's closing writes them, the next start reads them.
-            F.Visible = False
+            ' OK keeps the values; the main window's closing writes them, the next start reads them.
+            Press(F.DW_BTN_OK)
             Setup_CAM(False, D)
             DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
             Setup_CAM(True, D)
