@@ -142,9 +142,9 @@ Public Class PictureTests
             F.Anzeigen(Save(B, "carve.png"))
             Press(F.CA_BTN_OK)
             Assert.All(OBJ.Items, Sub(I) Assert.Equal(ContourKind.Carve, I.Kind))
-            Console.Error.WriteLine("DBG items " & OBJ.Items.Count & " msg " & Pending_Message())
+            ' The new items come selected, and a selected carve is not cut; a click elsewhere deselects them.
+            OBJ.Deselect_All()
             Cut = Simulated_Cuts()
-            Console.Error.WriteLine("DBG sim " & Gcode.Sim.Count & " msg " & Pending_Message() & " cut " & Cut.Count)
         End Using
         ' Disc from 10 to 50 mm across and 5 to 45 up, square from 60 to 90 across and 10 to 40 up.
         Assert.Contains(Cut, Function(P) P.X < 50)

@@ -68,7 +68,8 @@ Public Class SettingsTests
             F.DW_LST_Tool_Top.Set_Tag_S(TLS.Tool)
             ' As a preset of the dialog sets it.
             DowelSettings.PocketLength = 12
-            ' OK keeps the values; the main window's closing writes them, the next start reads them.
+            ' OK keeps the values (the window idle); the main window's closing writes them, the next start reads them.
+            Updating = False
             Press(F.DW_BTN_OK)
             Setup_CAM(False, D)
             DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
