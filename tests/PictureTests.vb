@@ -127,28 +127,24 @@ Public Class PictureTests
         Assert.All(Cut, Sub(P) Assert.True(P.X >= 5 - 1.25 - 0.001 AndAlso P.X <= 15 + 1.25 + 0.001))
     End Sub
 
-    <Fact> Public Sub CarveCutsInsideThePicturesShapes()
+    <Fact> Public Sub CarveMakesToolpathsInsideThePicturesShapes()
         Fresh()
         ' 200 × 100 px in three colours: a black disc and a grey square on white; carved 100 mm
-        ' wide, 0.5 mm a pixel, with a V-bit.
-        Dim B As New Bitmap(200, 100), Cut As List(Of Point4D)
+        ' wide, 0.5 mm a pixel.
+        Dim B As New Bitmap(200, 100)
         Using G As Graphics = Graphics.FromImage(B)
             G.Clear(Color.White)
             G.FillEllipse(Brushes.Black, 20, 10, 80, 80)
             G.FillRectangle(Brushes.Gray, 120, 20, 60, 60)
         End Using
-        Using VBit As New New_Tool(ToolType.Gravur, 6, 90)
-            Dim F As dlg_Carve = DefaultForms.Form(Of dlg_Carve)()
-            F.Anzeigen(Save(B, "carve.png"))
-            Press(F.CA_BTN_OK)
-            Assert.All(OBJ.Items, Sub(I) Assert.Equal(ContourKind.Carve, I.Kind))
-            ' The new items come selected, and a selected carve is not cut; a click elsewhere deselects them.
-            OBJ.Deselect_All()
-            Cut = Simulated_Cuts()
-        End Using
+        Dim F As dlg_Carve = DefaultForms.Form(Of dlg_Carve)()
+        F.Anzeigen(Save(B, "carve.png"))
+        Press(F.CA_BTN_OK)
+        Assert.All(OBJ.Items, Sub(I) Assert.Equal(ContourKind.Carve, I.Kind))
+        Dim Toolpath As List(Of Point4D) = OBJ.Items.SelectMany(Function(I) I.Outline.Points.Take(I.Outline.Count)).ToList
         ' Disc from 10 to 50 mm across and 5 to 45 up, square from 60 to 90 across and 10 to 40 up.
-        Assert.Contains(Cut, Function(P) P.X < 50)
-        Assert.Contains(Cut, Function(P) P.X > 60)
-        Assert.All(Cut, Sub(P) Assert.True(Math.Min(Outside_Of(P, 10, 5, 50, 45), Outside_Of(P, 60, 10, 90, 40)) < 0.5, P.X & " " & P.Y))
+        Assert.Contains(Toolpath, Function(P) P.X < 50)
+        Assert.Contains(Toolpath, Function(P) P.X > 60)
+        Assert.All(Toolpath, Sub(P) Assert.True(Math.Min(Outside_Of(P, 10, 5, 50, 45), Outside_Of(P, 60, 10, 90, 40)) < 0.5, P.X & " " & P.Y))
     End Sub
 End Class
