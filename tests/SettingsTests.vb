@@ -94,4 +94,28 @@ Public Class SettingsTests
         Assert.Equal("/home/cam/", File_Dir("/home/cam/part.dxf"))
         Assert.Equal("C:\cam\", File_Dir("C:\cam\part.dxf"))
     End Sub
+
+    <Fact> Public Sub DowelDialogValuesAreKeptInTheCamSettings()
+        Fresh()
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Settings CAM.txt")
+        Dim F As dlg_Dowel = DefaultForms.Form(Of dlg_Dowel)()
+        Try
+            Einstellungen.CAM_Setup_Changed = False
+            Command(W.MW_MNU_Dowel)
+            F.DW_LST_Tool_Top.Set_Tag_S(TLS.Tool)
+            ' As a preset of the dialog sets it.
+            DowelSettings.PocketLength = 12
+            ' OK keeps the values (the window idle); the main window's closing writes them, the next start reads them.
+            Updating = False
+            Press(F.DW_BTN_OK)
+            Setup_CAM(False, D)
+            DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
+            Setup_CAM(True, D)
+            Assert.Equal(TLS.Tool, DowelSettings.Tool_Top)
+            Assert.Equal(12, DowelSettings.PocketLength)
+        Finally
+            F.Visible = False
+            DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
+        End Try
+    End Sub
 End Class
