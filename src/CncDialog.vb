@@ -575,6 +575,8 @@ Partial Public Class CncDialog
         CNC_BTN_Play.Aktiv = CNC.Prog_Running AndAlso Not Prog_Pause
         If Not CNC.Prog_Running Then Prog_Pause = False
         If CNC.Prog_Running Then CNC_LST_Code.Check_Refresh()
+        ' The gamepad's overrides while a program runs (its poller serves the free machine).
+        If CNC.Prog_Running AndAlso Gamepad IsNot Nothing Then Gamepad.CNC_Fred_Support()
         If P <> Last_P Then Last_P = P : CNC_Anzeige.Invalidate()
         If CNC_MSG_Refresh.ReadAndClearFlag() Then CNC_Anzeige.Invalidate()
 
