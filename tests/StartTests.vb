@@ -44,7 +44,13 @@ Public Class StartTests
         ProgramStart.Ensure()
         Assert.Equal(0, CNC_Process_Count())
         Jobs.Command(Jobs.W.MW_MNU_Controller)
-        Dim P As Process = Process.GetProcesses().FirstOrDefault(Function(x) Command_Line(x).Contains("Calleza12_CNC.exe"))
+        ' Started through the shell, the process may show a moment later.
+        Dim P As Process = Nothing
+        For I As Integer = 1 To 50
+            P = Process.GetProcesses().FirstOrDefault(Function(x) Command_Line(x).Contains("Calleza12_CNC.exe"))
+            If P IsNot Nothing Then Exit For
+            Thread.Sleep(100)
+        Next
         Assert.NotNull(P)
         Try
             Assert.Equal(1, CNC_Process_Count())
