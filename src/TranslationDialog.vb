@@ -17,6 +17,8 @@ Public Class TranslationDialog
         Call Reset(T_Translator, 1000)
         Einstellungen.CAM_Setup_Changed = True
         Me.Text = "Translation / User: " & Hex(Lizenz.Hashcode) & " / ID: " & Current_ID
+        ' Designed wider than most screens: it is cut down to the working area of its screen.
+        Me.Bounds = Rectangle.Intersect(Me.Bounds, System.Windows.Forms.Screen.FromControl(Me).WorkingArea)
     End Sub
 
     Private Sub dlg_TR_Shown(ByVal o As Object, ByVal e As EventArgs) Handles Me.Shown

@@ -144,6 +144,18 @@ Public Class DialogTests
         End Try
     End Sub
 
+    <Fact> Public Sub TranslationDialogFitsTheScreen()
+        ProgramStart.Ensure()
+        Dim F As TranslationDialog = DefaultForms.Form(Of TranslationDialog)()
+        ' Shown as Setup > Translate shows it; it is designed wider than the screen.
+        F.Visible = True
+        Try
+            Assert.True(System.Windows.Forms.Screen.FromControl(F).WorkingArea.Contains(F.Bounds), F.Bounds.ToString)
+        Finally
+            F.Visible = False
+        End Try
+    End Sub
+
     <Fact> Public Sub ZoomMenuCommandReachesTheMainWindow()
         ProgramStart.Ensure()
         Dim W As mw = DefaultForms.Form(Of mw)()
