@@ -168,7 +168,7 @@ Partial Class DLG_TE
         Me.TE_E_Name.ForeColor = System.Drawing.Color.Black
         Me.TE_E_Name.Linecount = 1
         Me.TE_E_Name.Location = New System.Drawing.Point(128, -2)
-        Me.TE_E_Name.LayoutName = ""
+        Me.TE_E_Name.LayoutName = "X=4;Y=1"
         Me.TE_E_Name.Name = "TE_E_Name"
         Me.TE_E_Name.OPS = ""
         Me.TE_E_Name.Size = New System.Drawing.Size(200, 21)
@@ -1303,7 +1303,7 @@ Partial Class DLG_TE
         Me.TE_LBL_Number.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.TE_LBL_Number.ForeColor = System.Drawing.Color.Black
         Me.TE_LBL_Number.Location = New System.Drawing.Point(0, 0)
-        Me.TE_LBL_Number.LayoutName = ""
+        Me.TE_LBL_Number.LayoutName = "X=1;Y=1"
         Me.TE_LBL_Number.Name = "TE_LBL_Number"
         Me.TE_LBL_Number.Size = New System.Drawing.Size(20, 20)
         Me.TE_LBL_Number.ToolTipText = "TE_LBL_Number"
@@ -2185,7 +2185,7 @@ Partial Class DLG_TE
         Me.TE_L_Name.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
         Me.TE_L_Name.ForeColor = System.Drawing.Color.Black
         Me.TE_L_Name.Location = New System.Drawing.Point(87, 0)
-        Me.TE_L_Name.LayoutName = ""
+        Me.TE_L_Name.LayoutName = "X=3;Y=1"
         Me.TE_L_Name.Name = "TE_L_Name"
         Me.TE_L_Name.Size = New System.Drawing.Size(35, 20)
         Me.TE_L_Name.ToolTipText = "TE_L_Name"

@@ -209,6 +209,31 @@ Partial Public Class DLG_TE
         For Each X As String In {"", "_F", "_D"}
             SDR_Show(X)
         Next
+        Layout_TE()
+    End Sub
+
+    ''' <summary>
+    ''' Laid out after each fill, when the labels have their texts and the fields their values, so
+    ''' that each shows whole: number and name at the top, below them the type buttons, the tool
+    ''' data and the cutting data side by side, the parameter sets and the preview at the right,
+    ''' the buttons and the comment at the bottom.
+    ''' </summary>
+    Private Sub Layout_TE()
+        For Each P As LayoutPanel In {TE_G_BL, TE_G_M, TE_G_BR, TE_G_SD, TE_G_LU}
+            ControlFactory.Grid_Layout(P, "RS", Nothing)
+        Next
+        ControlFactory.Grid_Layout(Me, "", {TE_LBL_Number, TE_V_Number, TE_L_Name, TE_E_Name})
+        Dim Y As Integer = TE_E_Name.Bottom
+        ControlFactory.U(TE_G_BL, 0, Y, -1, -1)
+        ControlFactory.U(TE_G_M, TE_G_BL.Right, Y, -1, -1)
+        ControlFactory.U(TE_G_BR, TE_G_M.Right, Y, -1, -1)
+        ControlFactory.U(TE_G_SD, TE_G_BR.Right, Y, -1, -1)
+        ControlFactory.U(TE_L_PS, ControlFactory.Dock_X(TE_G_SD), Y + ControlFactory.Rand(), -1, -1)
+        ControlFactory.U(TE_P_Preview, TE_L_PS.Left, TE_L_PS.Bottom + ControlFactory.Rand(), -1, -1)
+        Y = Math.Max(Math.Max(TE_G_BL.Bottom, TE_G_M.Bottom), Math.Max(TE_G_BR.Bottom, TE_G_SD.Bottom))
+        ControlFactory.U(TE_G_LU, 0, Y, -1, -1)
+        ControlFactory.U(TE_E_Comment, ControlFactory.Dock_X(TE_G_LU), Y + ControlFactory.Rand(), -1, -1)
+        ControlFactory.Adjust_ClientSize(Me, False)
     End Sub
 
     Private Sub Fill_Controls(Parent As Control)

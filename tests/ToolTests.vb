@@ -45,6 +45,27 @@ Public Class ToolTests
             End Sub)
     End Sub
 
+    <Fact> Public Sub EditorShowsEveryLabelAndValueWhole()
+        With_Editor(
+            Sub(F, Old)
+                Dim All As New List(Of Control)(F.Controls.Cast(Of Control))
+                For Each P As LayoutPanel In F.Controls.OfType(Of LayoutPanel)
+                    All.AddRange(P.Controls.Cast(Of Control))
+                Next
+                For Each C As Control In All
+                    Dim Need As Integer = -1
+                    If TypeOf C Is LabelControl Then Need = DirectCast(C, LabelControl).Suggest_Width()
+                    If TypeOf C Is NumericUpDownControl Then Need = DirectCast(C, NumericUpDownControl).Suggest_Width()
+                    If Need < 0 Then Continue For
+                    ' As wide as its text (with its value filled in) asks, and inside the window.
+                    Assert.True(C.Width >= Need, C.Name & " " & C.Width & " < " & Need)
+                    Dim B As Rectangle = C.Bounds
+                    If C.Parent IsNot F Then B.Offset(C.Parent.Location)
+                    Assert.True(F.ClientRectangle.Contains(B), C.Name)
+                Next
+            End Sub)
+    End Sub
+
     <Fact> Public Sub LockedToolRefusesTheEdit()
         With_Editor(
             Sub(F, Old)
