@@ -113,7 +113,8 @@ Public Class DropDown2 : Inherits cB_USER
         ' drops reuse them, so the handler is attached once.
         If Me.WND Is Nothing Then
             AddHandler ItemList.Changed, AddressOf LST_Changed
-            Me.WND = New Form With {.StartPosition = FormStartPosition.Manual, .AutoScaleMode = AutoScaleMode.None, .FormBorderStyle = FormBorderStyle.None, .ShowIcon = False, .ShowInTaskbar = False, .BackColor = Color.White, .TopMost = True}
+            ' No ShowIcon = False: under Mono it frames the window, whose inside then cuts the list.
+            Me.WND = New Form With {.StartPosition = FormStartPosition.Manual, .AutoScaleMode = AutoScaleMode.None, .FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .BackColor = Color.White, .TopMost = True}
             Me.WND.Controls.Add(Me.ItemList)
             Me.ItemList.Props.FWD = Me.Props.FWD
             Me.ItemList.Name = Me.Name : Me.ItemList.ControlText = Me.ControlText : Me.ItemList.BackColor = Me.Get_Props.TB_Color

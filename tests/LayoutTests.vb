@@ -55,4 +55,19 @@ Public Class LayoutTests
             ControlFactory.U(B, -1, -1, -1, -1, TriState.False)
         End Try
     End Sub
+
+    <Fact> Public Sub DropDownListWindowHoldsTheWholeList()
+        ProgramStart.Ensure()
+        Dim F As DLG_GE = DefaultForms.Form(Of DLG_GE)()
+        Dim L As DropDown2 = F.GE_LST_L_Calleza
+        F.Anzeigen(Nothing, False, False)
+        Try
+            L.Drop_Down()
+            ' The pop-up window's inside is as big as the list, so its last row shows whole.
+            Assert.Equal(L.ItemList.Size, L.ItemList.Parent.ClientSize)
+        Finally
+            L.Drop_Up()
+            F.Visible = False
+        End Try
+    End Sub
 End Class
