@@ -1028,7 +1028,7 @@ Partial Class CncSettingsDialog
         Me.CS_BTN_WC_Path.Align = Alignment2.Center2
         Me.CS_BTN_WC_Path.CT = "CAM Path"
         Me.CS_BTN_WC_Path.Font = New System.Drawing.Font("Segoe UI", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
-        Me.CS_BTN_WC_Path.LYO = "X=3;Y=1;Fixed_W;Fixed_H"
+        Me.CS_BTN_WC_Path.LYO = "X=3;Y=1;Fixed_H"
         Me.CS_BTN_WC_Path.Location = New System.Drawing.Point(100, 0)
         Me.CS_BTN_WC_Path.Name = "CS_BTN_WC_Path"
         Me.CS_BTN_WC_Path.Size = New System.Drawing.Size(20, 20)

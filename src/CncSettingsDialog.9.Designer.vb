@@ -250,7 +250,7 @@ Partial Class CncSettingsDialog
 		Me.CS_EDT_WC_Path.CT = ""
 		Me.CS_EDT_WC_Path.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel)
 		Me.CS_EDT_WC_Path.Linecount = 1
-		Me.CS_EDT_WC_Path.LYO = "X=2;Y=1"
+		Me.CS_EDT_WC_Path.LYO = "X=2;Y=1;W_MIN=200"
 		Me.CS_EDT_WC_Path.Location = New System.Drawing.Point(60, 0)
 		Me.CS_EDT_WC_Path.Name = "CS_EDT_WC_Path"
 		Me.CS_EDT_WC_Path.OPS = ""

@@ -88,11 +88,11 @@ Public Class DropDown2 : Inherits cB_USER
         With e.Graphics
             Sonstige.Make_HQ(e.Graphics)
             ' The text box stops Height+2 px short of the right edge, leaving a square for the
-            ' arrow image drawn at Width-Height-1.
+            ' arrow image drawn at Width-Height-1. Right-aligned text ends 2 px inside the box.
             .FillRectangle(New SolidBrush(Get_Props.TB_Color), 0, 0, Me.Width - 2 - Me.Height, Me.Height - 1)
             .DrawRectangle(Pens.Black, 0, 0, Me.Width - 2 - Me.Height, Me.Height - 1)
             If Get_Props.Align = Alignment2.L Then .DrawString(PickString(Me.DesignMode, ToolTipText, Me.Text), Me.Font, Brushes.Black, 0, 0)
-            If Get_Props.Align = Alignment2.R Then .DrawString(PickString(Me.DesignMode, ToolTipText, Me.Text), Me.Font, Brushes.Black, Me.Width - ControlFactory.W_Box(), 0, Konstanten.Rechtsbündig)
+            If Get_Props.Align = Alignment2.R Then .DrawString(PickString(Me.DesignMode, ToolTipText, Me.Text), Me.Font, Brushes.Black, Me.Width - 4 - Me.Height, 0, Konstanten.Rechtsbündig)
             .DrawImage(Renderhelper.Render_BMP("DN", Me.Height, Me.Height, Me.Mouse_Inside, 0, True), Me.Width - Me.Height - 1, 0)
         End With
     End Sub

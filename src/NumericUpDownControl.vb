@@ -9,7 +9,9 @@ Namespace Calleza
 ''' </summary>
 Public Class NumericUpDownControl : Inherits cB_USER
     Private My_SZ As Size = New Size(-1, -1)
-    Private WithEvents TB As New TextBox With {.BorderStyle = BorderStyle.None, .TextAlign = HorizontalAlignment.Right}
+    ' Multi-line only for its height: Mono keeps a single-line box as high as its font and cuts the
+    ' descenders. TB_KD takes Enter, so no second line comes.
+    Private WithEvents TB As New TextBox With {.BorderStyle = BorderStyle.None, .TextAlign = HorizontalAlignment.Right, .Multiline = True, .WordWrap = False}
     Public Sub New()
         DoubleBuffered = True
         ForeColor = Color.Black
@@ -253,11 +255,11 @@ Public Class NumericUpDownControl : Inherits cB_USER
         Place_TB()
     End Sub
     ''' <summary>
-    ''' Vertically centred left of the up/down boxes. Reads no layout props, since it also runs
+    ''' Inside the border, left of the up/down boxes. Reads no layout props, since it also runs
     ''' while the designer is still setting LayoutName.
     ''' </summary>
     Private Sub Place_TB()
-        TB.SetBounds(2, Math.Max(0, (Height - TB.Height) \ 2), Math.Max(1, Width - Box_W() - 5), TB.Height)
+        TB.SetBounds(2, 1, Math.Max(1, Width - Box_W() - 5), Math.Max(1, Height - 2))
         Refresh()
     End Sub
     Private Sub _SC() Handles Me.SizeChanged, Me.FontChanged

@@ -70,4 +70,17 @@ Public Class LayoutTests
             F.Visible = False
         End Try
     End Sub
+
+    <Fact> Public Sub RightAlignedDropDownTextEndsInsideItsBox()
+        ProgramStart.Ensure()
+        Dim L As New DropDown2 With {.LayoutName = "ALIGN=R", .Font = ControlFactory.Font_Def, .Size = New Size(113, ControlFactory.H_Def()), .Text = "62500Hz"}
+        Using B As New Bitmap(L.Width, L.Height)
+            L.DrawToBitmap(B, New Rectangle(Point.Empty, B.Size))
+            ' The column just inside the box's right border (drawn at Width-2-Height) stays blank.
+            Dim X As Integer = L.Width - 3 - L.Height
+            For Y As Integer = 1 To L.Height - 2
+                Assert.Equal(Color.White.ToArgb, B.GetPixel(X, Y).ToArgb)
+            Next
+        End Using
+    End Sub
 End Class
