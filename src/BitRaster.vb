@@ -217,7 +217,7 @@ Public Class BitRaster
     End Sub
 
     ''' <summary>
-    ''' Sets every pixel within P.Radius + Extra (mm) of the carve centre line K; the radius runs
+    ''' Sets every pixel within P.Radius - Extra (mm) of the carve centre line K; the radius runs
     ''' linearly between points. Negative radii count as 0.
     ''' </summary>
     Public Sub Draw_Carve(K As Contour, Extra As Double)
@@ -239,7 +239,7 @@ Public Class BitRaster
     End Sub
 
     ''' <summary>
-    ''' World: K in mm and the radius is P.Radius + R (Draw) or R (Clear), in mm. Otherwise K and R
+    ''' World: K in mm and the radius is P.Radius - R (Draw) or R (Clear), in mm. Otherwise K and R
     ''' are in pixels.
     ''' </summary>
     Private Sub Stroke(K As Contour, World As Boolean, R As Double, Closed As Boolean, Draw As Boolean)
@@ -249,9 +249,9 @@ Public Class BitRaster
         For I As Integer = 0 To N - 1
             Dim P As Point4D = K.Points(I)
             If World Then
-                X(I) = PX_of(P.X) : Y(I) = PY_of(P.Y) : RR(I) = If(Draw, P.Radius + R, R) * Res
+                X(I) = PX_of(P.X) : Y(I) = PY_of(P.Y) : RR(I) = If(Draw, P.Radius - R, R) * Res
             Else
-                X(I) = P.X : Y(I) = P.Y : RR(I) = If(Draw, P.Radius + R, R)
+                X(I) = P.X : Y(I) = P.Y : RR(I) = If(Draw, P.Radius - R, R)
             End If
         Next
         If N = 1 Then Capsule(X(0), Y(0), RR(0), X(0), Y(0), RR(0), Draw) : Return

@@ -134,7 +134,7 @@ Public Class PocketToolpath
         Dim _K1 As List(Of Contour) = SBB.Trace(True, True)
 
         SBB = New BitRaster(New BoundingBox(K, False), 50, TR_Zu + 1)
-        ' This raster is drawn wider by at most 0.1, so its trace lies just outside the first one.
+        ' This raster is drawn narrower by at most 0.1, so its trace lies just inside the first one.
         SBB.Draw_Carve(K, Item.Carve_T_Breite + Min(TR_Zu, 0.1))
 
         If Singletool() Then

@@ -114,7 +114,7 @@ Public Class dlg_Carve
 		' The pixel check above must run before this, because G_Safe takes pixel coordinates.
 		U.T_Carvescale(Skalierung, Height, BMP_Border)
 
-		OBJ.Neu(U, ContourKind.Carve, 0, True, True, Double.MinValue, "")
+		OBJ.Neu(U, ContourKind.Carve, 0, True, False, Double.MinValue, "")
 
 		' Repaints at most every half second.
 		If Last_Repaint.Sekunden > 0.5 Then Neuzeichnen(PreviewOptimization.Normal, "")

@@ -137,14 +137,21 @@ Public Class PictureTests
             G.FillEllipse(Brushes.Black, 20, 10, 80, 80)
             G.FillRectangle(Brushes.Gray, 120, 20, 60, 60)
         End Using
-        Dim F As dlg_Carve = DefaultForms.Form(Of dlg_Carve)()
-        F.Anzeigen(Save(B, "carve.png"))
-        Press(F.CA_BTN_OK)
-        Assert.All(OBJ.Items, Sub(I) Assert.Equal(ContourKind.Carve, I.Kind))
-        Dim Toolpath As List(Of Point4D) = OBJ.Items.SelectMany(Function(I) I.Outline.Points.Take(I.Outline.Count)).ToList
-        ' Disc from 10 to 50 mm across and 5 to 45 up, square from 60 to 90 across and 10 to 40 up.
-        Assert.Contains(Toolpath, Function(P) P.X < 50)
-        Assert.Contains(Toolpath, Function(P) P.X > 60)
-        Assert.All(Toolpath, Sub(P) Assert.True(Math.Min(Outside_Of(P, 10, 5, 50, 45), Outside_Of(P, 60, 10, 90, 40)) < 0.5, P.X & " " & P.Y))
+        Using VBit As New New_Tool(ToolType.Gravur, 6, 90)
+            Dim F As dlg_Carve = DefaultForms.Form(Of dlg_Carve)()
+            F.Anzeigen(Save(B, "carve.png"))
+            Press(F.CA_BTN_OK)
+            Assert.All(OBJ.Items, Sub(I) Assert.Equal(ContourKind.Carve, I.Kind))
+            Dim Toolpath As List(Of Point4D) = OBJ.Items.SelectMany(Function(I) I.Outline.Points.Take(I.Outline.Count)).ToList
+            ' Disc from 10 to 50 mm across and 5 to 45 up, square from 60 to 90 across and 10 to 40 up.
+            Assert.Contains(Toolpath, Function(P) P.X < 50)
+            Assert.Contains(Toolpath, Function(P) P.X > 60)
+            Assert.All(Toolpath, Sub(P) Assert.True(Math.Min(Outside_Of(P, 10, 5, 50, 45), Outside_Of(P, 60, 10, 90, 40)) < 0.5, P.X & " " & P.Y))
+            ' The items program as carves, in both shapes.
+            Dim Cut As List(Of Point4D) = Simulated_Cuts().Where(Function(P) P.Z < -0.01).ToList
+            Assert.Contains(Cut, Function(P) P.X < 50)
+            Assert.Contains(Cut, Function(P) P.X > 60)
+            Assert.All(Cut, Sub(P) Assert.True(Math.Min(Outside_Of(P, 10, 5, 50, 45), Outside_Of(P, 60, 10, 90, 40)) < 0.5, P.X & " " & P.Y))
+        End Using
     End Sub
 End Class
