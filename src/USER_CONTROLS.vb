@@ -10,7 +10,13 @@ Public Class CustomPictureBox : Inherits PictureBox
 
     Private Sub _Paint(o As Object, e As PaintEventArgs) Handles Me.Paint
         ' Drawn at the top-left without scaling, so anything larger than the control is clipped.
-        If Picture IsNot Nothing Then e.Graphics.DrawImageUnscaled(Picture, 0, 0)
+        ' Under Mono a large picture without alpha (24 bit) leaves the double-buffered paint blank
+        ' on X, so any other format is drawn through a 32 bit ARGB copy.
+        If Picture Is Nothing Then Exit Sub
+        If Picture.PixelFormat = Imaging.PixelFormat.Format32bppArgb Then e.Graphics.DrawImageUnscaled(Picture, 0, 0) : Exit Sub
+        Using B As New Bitmap(Picture)
+            e.Graphics.DrawImageUnscaled(B, 0, 0)
+        End Using
     End Sub
     Private Sub FWD(E As UiEvent)
         If Me.Get_Props.FWD Then
