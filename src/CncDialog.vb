@@ -215,7 +215,7 @@ Partial Public Class CncDialog
             Layout_AT_Panel("RS;Hide=5,6,10", X_Rechts, CNC_BTN_AT.Top)
             If Modus = CalibrationAction.AT_XYZ Then
                 ControlFactory.Grid_Layout(CNC_PNL_AT_XYZ, "RS", Nothing)
-                Place_Panel(CNC_PNL_AT_XYZ, CNC_PNL_AT.Left, CNC_BTN_AT.Top)
+                Place_Panel(CNC_PNL_AT_XYZ, CNC_PNL_AT.Right + R, CNC_PNL_AT.Bottom + R)
             End If
         End If
         Select Case Modus
