@@ -695,7 +695,7 @@ Partial Public Class CncDialog
         If Not Keyboard_Active OrElse CNC.Prog_Running OrElse Not CNC.Modus(ControlMessage.Frei) Then Exit Sub
         Speed_Abfragen()
         Dim D As _Punkt.Point4D = Key_Dir()
-        If _Punkt.Null(D) Then Exit Sub
+        If _Punkt.Null(D) OrElse Not Frei_Start() Then Exit Sub
         If Not CNC.Lock(ControlMessage.Tastatur) Then Exit Sub
         ' The ticks that come during the loop (DoEvents) only refresh the display.
         Tastatur_Busy = True
@@ -756,7 +756,7 @@ Partial Public Class CncDialog
     ''' farther it is from the middle; the left button moves X and Y, the right one Z.
     ''' </summary>
     Private Sub MM_MD(o As Object, e As MouseEventArgs) Handles CNC_PIC_MM.MouseDown
-        If Not CNC.MKB.MouseEnabled OrElse CNC.Prog_Running OrElse Not CNC.Modus(ControlMessage.Frei) Then Exit Sub
+        If Not CNC.MKB.MouseEnabled OrElse Not Frei_Start() Then Exit Sub
         If Not CNC.Lock(ControlMessage.Maus) Then Exit Sub
         Dim Z_Achse As Boolean = e.Button = Windows.Forms.MouseButtons.Right
         Dim D As _Punkt.Point4D = Pad_Dir(Z_Achse)
@@ -797,7 +797,7 @@ Partial Public Class CncDialog
     ''' only with MW_DIR (both directions).
     ''' </summary>
     Private Sub _MW(o As Object, e As MouseEventArgs) Handles Me.MouseWheel
-        If _Punkt.Null(Wheel_Dir) OrElse Not CNC.MKB.MouseEnabled OrElse CNC.Prog_Running Then Exit Sub
+        If _Punkt.Null(Wheel_Dir) OrElse Not CNC.MKB.MouseEnabled OrElse Not Frei_Start() Then Exit Sub
         If e.Delta < 0 AndAlso Not CNC.MKB.MW_DIR Then Exit Sub
         If Not CNC.Lock(ControlMessage.Mausrad) Then Exit Sub
         Dim D As _Punkt.Point4D = Wheel_Dir * (Math.Sign(e.Delta) * CNC.MKB.MouseWheelLevels(Speed_Level))

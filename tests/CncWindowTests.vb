@@ -218,6 +218,33 @@ Public Class CncWindowTests
             End Sub)
     End Sub
 
+    <Fact> Public Sub MousePadJogsAfterAProbeThatFoundNoContact()
+        ' Issue 44: the probe's no-contact stop left ESC set, and the pad's jog ended before it began.
+        Dim Old_Limit As Point4D = CNC.REF.TravelLimit
+        Dim Old_Enabled As Boolean = CNC.REF.TravelLimitEnabled
+        Dim Old_Homed As Boolean = CNC.REF.Homed
+        Try
+            With_Window("E_328B_PB",
+                Sub(F, Stub)
+                    ' No probe input; the probe goes down to the travel limit, machine Z 0, 2 mm below (REF).
+                    CNC.REF.TravelLimitEnabled = True
+                    CNC.REF.TravelLimit.Z = 2
+                    CNC.CMD_Execute("REF")
+                    Global_Events.Send_Change(New eInfo(F.CNC_BTN_Autotouch_XYZ))
+                    Assert.Contains(CNC_MSG_List, Function(M) M.MSG = "AT_No_Contact")
+                    Assert.True(CNC.Ready)
+                    Dim P As Point = F.CNC_PIC_MM.PointToScreen(New Point(F.CNC_PIC_MM.Width * 9 \ 10, F.CNC_PIC_MM.Height \ 2))
+                    Process.Start("xdotool", "mousemove " & P.X & " " & P.Y & " mousedown 1 sleep 0.5 mouseup 1")
+                    Pump(2000)
+                    Assert.True(Stub.Pos()(0) > 0)
+                End Sub)
+        Finally
+            CNC.REF.TravelLimitEnabled = Old_Enabled
+            CNC.REF.TravelLimit = Old_Limit
+            CNC.REF.Homed = Old_Homed
+        End Try
+    End Sub
+
     ''' <summary>Act after MS, from the message loop: a program runs inside the status timer's tick.</summary>
     Private Shared Sub After(MS As Integer, Act As Action)
         Dim T As New Windows.Forms.Timer With {.Interval = MS}
