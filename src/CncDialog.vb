@@ -57,6 +57,8 @@ Partial Public Class CncDialog
     Private Anzeige_NC As Object = Nothing
     Private Anzeige_Count As Integer = -1
     Private Anzeige_S, Anzeige_OX, Anzeige_OY As Double
+    ' The part of the view between the left column and the button column, where the program is fitted.
+    Private Anzeige_Rect As Rectangle = Rectangle.Empty
     ' The gamepad poller, while the window is open and the gamepad is enabled (GP).
     Private Gamepad As c_Gamepad = Nothing
 #End Region
@@ -201,6 +203,8 @@ Partial Public Class CncDialog
         BTNs.Add(CNC_BTN_CNC)
         Dim X_Rechts As Integer = W - ControlFactory.Stack_Width(BTNs.ToArray) - R
         ControlFactory.Stack_BTNs(BTNs.ToArray, X_Rechts, R, Modus, H)
+        Dim Sicht As Rectangle = Rectangle.FromLTRB(R + W_Links + R, 0, X_Rechts - R, H)
+        If Sicht <> Anzeige_Rect Then Anzeige_Rect = Sicht : Anzeige_Count = -1
         ' These three are switches or a group, not a Modus of their own.
         CNC_BTN_AT.Aktiv = Is_AT(Modus)
         CNC_BTN_Keyboard.Aktiv = Keyboard_Active
@@ -621,6 +625,7 @@ Partial Public Class CncDialog
         Text = "CNC - " & File_Name_Ext(D)
         CNC_LST_Code.Adjust_Scrollbar(0)
         Goto_Codeline(0)
+        CNC_Anzeige.Invalidate()
     End Sub
 
     ''' <summary>
@@ -832,9 +837,10 @@ Partial Public Class CncDialog
                 Next
             End If
             Dim M As Double = 2 * ControlFactory.H_Def
-            Anzeige_S = Math.Max(Math.Min((W - 2 * M) / Math.Max(X1 - X0, 0.001), (H - 2 * M) / Math.Max(Y1 - Y0, 0.001)), 0.000001)
-            Anzeige_OX = (W - (X1 - X0) * Anzeige_S) / 2 - X0 * Anzeige_S
-            Anzeige_OY = (H + (Y1 - Y0) * Anzeige_S) / 2 + Y0 * Anzeige_S
+            Dim V As Rectangle = If(Anzeige_Rect.Width > 0 AndAlso Anzeige_Rect.Height > 0, Anzeige_Rect, CNC_Anzeige.ClientRectangle)
+            Anzeige_S = Math.Max(Math.Min((V.Width - 2 * M) / Math.Max(X1 - X0, 0.001), (V.Height - 2 * M) / Math.Max(Y1 - Y0, 0.001)), 0.000001)
+            Anzeige_OX = V.Left + (V.Width - (X1 - X0) * Anzeige_S) / 2 - X0 * Anzeige_S
+            Anzeige_OY = V.Top + (V.Height + (Y1 - Y0) * Anzeige_S) / 2 + Y0 * Anzeige_S
             Using G As Graphics = Graphics.FromImage(Anzeige_BMP), P_G00 As New Pen(Color.DarkGray), P_G01 As New Pen(Color_Blau, 2)
                 G.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
                 G.Clear(Color_Light_Gray)

@@ -245,6 +245,26 @@ Public Class CncWindowTests
         End Try
     End Sub
 
+    <Fact> Public Sub OpenedProgramIsDrawnBetweenTheReadoutsAndTheButtonColumn()
+        ' Issue 44: the program was fitted to the whole view, under the left column and the button column.
+        With_Window("E_328B_PB",
+            Sub(F, Stub)
+                Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Breit.nc")
+                File.WriteAllLines(D, {"G21 G90", "G1 X200 F600", "G1 Y20", "G1 X0", "G1 Y0", "M30"})
+                F.Open_File(D)
+                Pump(300)
+                Dim V As Control = F.CNC_Anzeige
+                Using B As New Bitmap(V.Width, V.Height)
+                    V.DrawToBitmap(B, New Rectangle(0, 0, V.Width, V.Height))
+                    ' The columns where the feed moves (blue) are drawn.
+                    Dim Blau As List(Of Integer) = Enumerable.Range(0, B.Width).Where(Function(X) Enumerable.Range(0, B.Height).Any(Function(Y) CInt(B.GetPixel(X, Y).B) - B.GetPixel(X, Y).R > 100)).ToList()
+                    Assert.NotEmpty(Blau)
+                    Assert.True(Blau.Min() > F.CNC_EDT_Pos_X.Right, Blau.Min() & " " & F.CNC_EDT_Pos_X.Right)
+                    Assert.True(Blau.Max() < F.CNC_BTN_Open.Left, Blau.Max() & " " & F.CNC_BTN_Open.Left)
+                End Using
+            End Sub)
+    End Sub
+
     ''' <summary>Act after MS, from the message loop: a program runs inside the status timer's tick.</summary>
     Private Shared Sub After(MS As Integer, Act As Action)
         Dim T As New Windows.Forms.Timer With {.Interval = MS}
