@@ -41,7 +41,7 @@ namespace Calleza
         }
         public void H(c_Hash V)
         {
-            HF(V.M);
+            HF((byte[])V.M.Clone());
         }
         public void H(bool V) { HF(new s_I64.I64(V).To_Bytearray()); }
         public void H(int V) { HF(new s_I64.I64(V).To_Bytearray()); }
