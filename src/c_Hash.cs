@@ -5,7 +5,7 @@ namespace Calleza
 
     public class c_Hash
     {
-        public byte[]/* UChar */ M;
+        public byte[] M;
 
 
         [DebuggerNonUserCode]
@@ -29,7 +29,7 @@ namespace Calleza
                 do
                 {
                     // A XOR of two bytes is always 0..255, so HM needs at least 256 entries.
-                    M[x] = m_Hash.HM[checked((int)(M[x] ^ V[Z]))];
+                    M[x] = m_Hash.HM[M[x] ^ V[Z]];
                     Z += 1;
                 }
                 while (Z <= 7);
@@ -45,7 +45,7 @@ namespace Calleza
         }
         public void H(bool V) { HF(new s_I64.I64(V).To_Bytearray()); }
         public void H(int V) { HF(new s_I64.I64(V).To_Bytearray()); }
-        public void H(List<int/* Int32 */> V)
+        public void H(List<int> V)
         {
             foreach (int I in V)
                 { H(I); }
