@@ -18,7 +18,7 @@ Partial Class CncDialog
     Private components As System.ComponentModel.IContainer
 
     ' The controls that InitializeComponent (CncDialog.Designer.vb) creates and that
-    ' CncDialog.2.Designer.vb does not declare.
+    ' CncDialog.Fields.Designer.vb does not declare.
     Friend WithEvents CNC_PNL_TLM As LayoutPanel
     Friend WithEvents CNC_LST_TLM_Missing As GridList
     Friend WithEvents CNC_LBL_Tool_2 As LabelControl
