@@ -1,6 +1,0 @@
-Namespace Calleza
-Partial Public Class CncSettingsDialog
-    Inherits DialogBase
-
-End Class
-End Namespace

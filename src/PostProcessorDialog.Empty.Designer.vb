@@ -1,6 +1,0 @@
-Namespace Calleza
-Partial Class PostProcessorDialog
-    Inherits DialogBase
-
-End Class
-End Namespace
