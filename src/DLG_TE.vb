@@ -333,7 +333,7 @@ Partial Public Class DLG_TE
 
     ''' <summary>
     ''' Height of the tool's cutting edge above the tip at radius R. Profil rises in a straight line
-    ''' from the tip diameter to the full diameter at H_Cut (inferred); thread, laser, T-slot and
+    ''' from the tip diameter to the full diameter at H_Cut; thread, laser, T-slot and
     ''' top-bottom tools are drawn flat.
     ''' </summary>
     Private Function Preview_Z(R As Double) As Double
