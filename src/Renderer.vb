@@ -96,7 +96,7 @@ Module Renderer
                             Case "[ORANGE]"
                                 CBG = Brushes.Orange
                             Case "[MONO]"
-                                MonoMode = CInt(Y_Pos) <> 0
+                                MonoMode = Y_Pos <> 0
                                 FSF = "Courier New"
                             Case "[REG]"
                                 MonoMode = False

@@ -391,12 +391,12 @@ Public Class TranslationDialog
         If ID = "" Then
             Return 0
         ElseIf TR_CHK_Untranslated.Checked Then
-            Return CBool(Not Sprache.ID_Translated(ID))
+            Return Not Sprache.ID_Translated(ID)
         ElseIf TR_CHK_External.Checked Then
-            Return CBool(Not Sprache.ID_Own(ID))
+            Return Not Sprache.ID_Own(ID)
         ElseIf TR_CHK_Changed.Checked Then
             ' "Changed" means the target entry is older than the base entry.
-            Return CBool(Sprache.ID_Date(ID) < Sprache_Basis.ID_Date(ID))
+            Return Sprache.ID_Date(ID) < Sprache_Basis.ID_Date(ID)
         End If
     End Function
 

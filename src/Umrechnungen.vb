@@ -5,7 +5,7 @@ Module Umrechnungen
 
     Public Function X2SS(X As Double) As Single
         'Umwandlung in Single Screen
-        Return CDbl(modul_paint.Screen.C.X - modul_paint.Screen.S.X + X * modul_paint.Screen.Z)
+        Return modul_paint.Screen.C.X - modul_paint.Screen.S.X + X * modul_paint.Screen.Z
     End Function
 
     Public Function Zoom(D As Double) As Single
@@ -14,17 +14,17 @@ Module Umrechnungen
 
     Public Function X2SI(X As Double) As Integer
         'Umwandlung in Single Screen
-        Return CDbl(modul_paint.Screen.C.X - modul_paint.Screen.S.X + X * modul_paint.Screen.Z)
+        Return modul_paint.Screen.C.X - modul_paint.Screen.S.X + X * modul_paint.Screen.Z
     End Function
 
     Public Function Y2SS(Y As Double) As Single
         'Umwandlung in Single Screen
-        Return CDbl(modul_paint.Screen.C.Y - modul_paint.Screen.S.Y - Y * modul_paint.Screen.Z)
+        Return modul_paint.Screen.C.Y - modul_paint.Screen.S.Y - Y * modul_paint.Screen.Z
     End Function
 
     Public Function Y2SI(Y As Double) As Integer
         'Umwandlung in Single Screen
-        Return CDbl(modul_paint.Screen.C.Y - modul_paint.Screen.S.Y - Y * modul_paint.Screen.Z)
+        Return modul_paint.Screen.C.Y - modul_paint.Screen.S.Y - Y * modul_paint.Screen.Z
     End Function
 
     Public Function P2SS(P As Point4D) As PointF

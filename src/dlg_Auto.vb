@@ -34,7 +34,7 @@ Public Class dlg_Auto
                 For Each d As ImageCheckBox In iAr
                     ' Only the sender stays checked, and only if now active, so unchecking it
                     ' leaves the group empty.
-                    d.Checked = CBool(d Is e.Sender AndAlso e.Aktiv)
+                    d.Checked = d Is e.Sender AndAlso e.Aktiv
                 Next
         End Select
     End Sub

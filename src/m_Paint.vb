@@ -249,7 +249,7 @@ Public Module m_Paint
     Public Sub Draw_B(ByVal G As Graphics, ByVal E As _Kreis, ByVal S As Pen)
         With E
             Try
-                If .Dont_Paint_Below < modul_paint.Screen.Z Then G.DrawArc(S, X2SS(.Point.X - .Point.Radius), Y2SS(.Point.Y + .Point.Radius), SCR_Dist(.Point.Radius * 2), SCR_Dist(.Point.Radius * 2), CSng(-.EndAngle), CSng(.P_Sweep))
+                If .Dont_Paint_Below < modul_paint.Screen.Z Then G.DrawArc(S, X2SS(.Point.X - .Point.Radius), Y2SS(.Point.Y + .Point.Radius), SCR_Dist(.Point.Radius * 2), SCR_Dist(.Point.Radius * 2), CSng(-.EndAngle), .P_Sweep)
             Catch ex As Exception
                 ' Once Dont_Paint_Below holds this zoom, the arc is skipped until the zoom rises
                 ' above it.
