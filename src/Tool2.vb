@@ -31,7 +31,7 @@ Public Class Tool2
         Dim _B As ParameterSet = Base_PS()
         ' Only non-base properties are copied, and only where the value is still Double.MinValue,
         ' meaning inherited.
-        For P As ToolProperty = ToolProperty.None To CType(55, ToolProperty)
+        For P As ToolProperty = ToolProperty.None To ToolProperty.Last
             If Not TP(CInt(P)).Is_Base Then
                 If X.Items(P).Number = Double.MinValue Then
                     X.Items(P).Number = _B.Items(P).Number

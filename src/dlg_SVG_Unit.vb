@@ -18,25 +18,25 @@ Public Class dlg_SVG_Unit
     End Sub
     Public Function Get_Faktor() As Double
         If SU_CHK_mm.Checked Then
-            Return EH.Entries(2).Faktor
+            Return EH.Entries(Unit2.mm).Faktor
         ElseIf SU_CHK_cm.Checked Then
-            Return EH.Entries(3).Faktor
+            Return EH.Entries(Unit2.cm).Faktor
         ElseIf SU_CHK_m.Checked Then
-            Return EH.Entries(4).Faktor
+            Return EH.Entries(Unit2.m).Faktor
         ElseIf SU_CHK_Inch.Checked Then
-            Return EH.Entries(6).Faktor
+            Return EH.Entries(Unit2.Inch).Faktor
         ElseIf SU_CHK_ft.Checked Then
-            Return EH.Entries(7).Faktor
+            Return EH.Entries(Unit2.ft).Faktor
         ElseIf SU_CHK_pc.Checked Then
             ' A pica is 1/6 inch, so its factor is the inch factor divided by 6.
-            Return EH.Entries(6).Faktor / 6
+            Return EH.Entries(Unit2.Inch).Faktor / 6
         ElseIf SU_CHK_pt.Checked Then
             ' A point is 1/72 inch.
-            Return EH.Entries(6).Faktor / 72
+            Return EH.Entries(Unit2.Inch).Faktor / 72
         ElseIf SU_CHK_px.Checked Then
             ' A pixel is 1/DPI inch, so at the default 90 DPI it is the inch factor / 90. The DPI
             ' minimum of 1 keeps the divisor above zero.
-            Return EH.Entries(6).Faktor / SU_UD_DPI.Value
+            Return EH.Entries(Unit2.Inch).Faktor / SU_UD_DPI.Value
         ElseIf SU_CHK_Scale.Checked Then
             ' Gives the factor that makes the drawing width equal the entered width.
             Return SU_UD_Width.Value / DXF_Parent.Bereich.Size().X
