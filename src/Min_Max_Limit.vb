@@ -1,23 +1,23 @@
 Namespace Calleza
 Module Min_Max_Limit
-  Public Function Max(A As Double, B As Double) As Double
-    If A > B Then Max = B Else Max = A
-  End Function
-
-  Public Function Max(A As Integer, B As Integer) As Integer
-    If A > B Then Max = B Else Max = A
-  End Function
-
-  Public Function Max(A As Byte, B As Byte) As Byte
-    If A > B Then Max = B Else Max = A
-  End Function
-
   Public Function Min(A As Double, B As Double) As Double
-    If A < B Then Min = B Else Min = A
+    If A > B Then Min = B Else Min = A
   End Function
 
   Public Function Min(A As Integer, B As Integer) As Integer
-    If A < B Then Min = B Else Min = A
+    If A > B Then Min = B Else Min = A
+  End Function
+
+  Public Function Min(A As Byte, B As Byte) As Byte
+    If A > B Then Min = B Else Min = A
+  End Function
+
+  Public Function Max(A As Double, B As Double) As Double
+    If A < B Then Max = B Else Max = A
+  End Function
+
+  Public Function Max(A As Integer, B As Integer) As Integer
+    If A < B Then Max = B Else Max = A
   End Function
 
   ''' <summary>

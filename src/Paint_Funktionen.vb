@@ -129,7 +129,7 @@ Public Module Paint_Funktionen
         End If
 
         ' SCR.Z scales world units to pixels.
-        Return Min(_Durchmesser * SCR.Z, 3)
+        Return Max(_Durchmesser * SCR.Z, 3)
 
     End Function
 

@@ -191,7 +191,7 @@ Public Class c_Schrift
                     ' height.
                     B.Width = 0.5
                 Else
-                    B.Width = Min_Max_Limit.Min(MM.D.X / B.Scale)
+                    B.Width = Min_Max_Limit.Max(MM.D.X / B.Scale)
                 End If
                 ' Tag_I gathers how many other contours contain the first point of K; its parity
                 ' then decides hole or part.
@@ -463,7 +463,7 @@ Public Class c_Char
 
     Public Function Endbreite(Extra As Double) As Double
         ' With Width 0.6, Size 10 and Extra 1 this gives 7.
-        Return Min_Max_Limit.Min(Width * Size + Extra)
+        Return Min_Max_Limit.Max(Width * Size + Extra)
     End Function
 
     Public Function Copy(Optional Size As Double = Double.MinValue, Optional Char_Width As Double = 100) As c_Char
