@@ -172,7 +172,7 @@ Public Class CncTests
     End Sub
 
     <Fact> Public Sub FirstMoveOfAProgramRunsAtItsFeed()
-        ' Issue 40: the way to the first move's end (X 1 from X 0) went at rapid; at F30 (0.5 mm/s) it takes 2 s.
+        ' The way to the first move's end (X 1 from X 0) once went at rapid; at F30 (0.5 mm/s) it takes 2 s.
         Using Stub As New ControllerStubProcess("E_328B_PB")
             Try
                 Connect()

@@ -149,7 +149,7 @@ Public Class CncWindowTests
     End Sub
 
     <Fact> Public Sub WindowStartsTheGamepadPollerAndDrawsItsMessage()
-        ' Issue 40: no joystick can be read here, so the poller posts Gamepad_Inactive; the view draws it at its bottom.
+        ' No joystick can be read here, so the poller posts Gamepad_Inactive; the view draws it at its bottom.
         ProgramStart.Ensure()
         Dim Old_GP As Boolean = CNC.GP.Enabled
         CNC.GP.Enabled = True
@@ -170,7 +170,7 @@ Public Class CncWindowTests
     End Sub
 
     <Fact> Public Sub HotkeysSwitchAnOutputAndRunAMacroAfterATypedCommand()
-        ' Issue 40: Escape leaves the command line for the view (Mono ignores ActiveControl = Nothing), and its press
+        ' Escape leaves the command line for the view (Mono ignores ActiveControl = Nothing), and its press
         ' must not stop the macro that F6 starts next.
         ProgramStart.Ensure()
         OS_Hotkeys(New c_Setting("", True, "Key O1 1=F5" & vbCrLf & "Key M1 1=F6", "", False))
@@ -219,7 +219,7 @@ Public Class CncWindowTests
     End Sub
 
     <Fact> Public Sub MousePadJogsAfterAProbeThatFoundNoContact()
-        ' Issue 44: the probe's no-contact stop left ESC set, and the pad's jog ended before it began.
+        ' The probe's no-contact stop once left ESC set, and the pad's jog ended before it began.
         Dim Old_Limit As Point4D = CNC.REF.TravelLimit
         Dim Old_Enabled As Boolean = CNC.REF.TravelLimitEnabled
         Dim Old_Homed As Boolean = CNC.REF.Homed
@@ -246,7 +246,7 @@ Public Class CncWindowTests
     End Sub
 
     <Fact> Public Sub OpenedProgramIsDrawnBetweenTheReadoutsAndTheButtonColumn()
-        ' Issue 44: the program was fitted to the whole view, under the left column and the button column.
+        ' The program was once fitted to the whole view, under the left column and the button column.
         With_Window("E_328B_PB",
             Sub(F, Stub)
                 Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "Breit.nc")
@@ -354,7 +354,7 @@ Public Class CncWindowTests
     End Sub
 
     <Fact> Public Sub ProgramChangingToAnUnmeasuredToolLoadsAndMeasuresIt()
-        ' Issue 40: tool 1, in socket A at machine X 10 Y 10 Z -2 and never measured, with no tool loaded: the change
+        ' Tool 1, in socket A at machine X 10 Y 10 Z -2 and never measured, with no tool loaded: the change
         ' loads it and measures it on the tool setter (input 1, its top at the stand-in's Z -960), and the run goes on.
         Dim Old_ATC As ToolChanger = CNC.ATC, Old_TLS As ToolLengthSensorSettings = CNC.TLS, Old_Type As InputType = CNC.IP.InputTypes(0)
         CNC.ATC = New ToolChanger With {.EN = True, .Pos = New Point4D(10, 10, -2, 0), .Z_Clear = 0}
@@ -430,7 +430,7 @@ Public Class CncWindowTests
     End Sub
 
     <Fact> Public Sub FirmwareImageIsFlashedAndHeldByTheController()
-        ' Issue 34: an Uno (M328 bootloader) takes a 16-byte image through the flasher and holds it.
+        ' An Uno (M328 bootloader) takes a 16-byte image through the flasher and holds it.
         ProgramStart.Ensure()
         Using Stub As New ControllerStubProcess("E_328", 255, Port_Link, "--bootloader M328")
             Dim Old_Port As String = CNC.Port
