@@ -159,7 +159,7 @@ End Module
 
 Public Class JobTests
 
-#Region "Project, selection, order (issues 12, 16)"
+#Region "Project, selection, order"
 
     <Fact> Public Sub ProjectWithDrawingAndItemReadsBack()
         Fresh()
@@ -234,7 +234,7 @@ Public Class JobTests
 
 #End Region
 
-#Region "Mouse and transforms (issue 23)"
+#Region "Mouse and transforms"
 
     <Fact> Public Sub ClickOnADrawnRectangleInPartModeMakesAnOutsideContour()
         Dim Item As MachiningItem = Clicked_Rectangle(MachiningMode.Part)
@@ -285,7 +285,7 @@ Public Class JobTests
 
 #End Region
 
-#Region "Text (issue 25)"
+#Region "Text"
 
     ''' <summary>A click in text mode, then "AB", Enter, "A" typed in DejaVu Sans, centred.</summary>
     Private Shared Sub Two_Line_Text()
@@ -326,7 +326,7 @@ Public Class JobTests
 
 #End Region
 
-#Region "Machining jobs (issue 26)"
+#Region "Machining jobs"
 
     <Fact> Public Sub InsideContourRunsInsideTheHole()
         Dim Item As MachiningItem = Clicked_Rectangle(MachiningMode.Hole)
