@@ -41,7 +41,7 @@ Public Class DialogTests
                 .PlotAxisZ = True : .ZUpCode = "M11" : .ZDownCode = "M10" : .RapidFeedXY = "F3000" : .RapidFeedZ = "F500"
                 .N_Start = 100 : .Commands = {"G00", "G01", "G02", "G03"} : .CMD_Order = 2 : .CMD_Repeat = False
                 .Encoder = TextEncoding.UTF8 : .Delimiter = "" : .Decimal_Point = "," : .Line_End = ";"
-                .Replace_Chars = "Ä|AE" & vbCrLf & "Ö|OE" : .Special_Formatter = CType(1, SerialFormat)
+                .Replace_Chars = "Ä|AE" & vbCrLf & "Ö|OE" : .Special_Formatter = SerialFormat.VHF
             End With
             Length_CNC = Unit2.Inch : Feed_CNC = Unit2.inch_min
             Einstellungen.CAM_Setup_Changed = True
