@@ -335,7 +335,7 @@ Public Class CncWindowTests
                     ' Lines typed into Mono's box end in LF only; the plate list shows their sum in the title.
                     F.CNC_EDT_EPP_Blöcke.Text = "10" & vbLf & "20"
                     Global_Events.Send_Change(New eInfo(F.CNC_EDT_EPP_Blöcke))
-                    Assert.EndsWith(": " & CSng(CSng(10 + CNC.EDM.Abbrand) + CSng(20 + CNC.EDM.Abbrand)) & " mm", F.Text)
+                    Assert.EndsWith(": " & CSng(10 + CNC.EDM.Abbrand) + CSng(20 + CNC.EDM.Abbrand) & " mm", F.Text)
                     F.CNC_CHK_EPP_Halten.Checked = False
                     F.CNC_CHK_Shutdown.Checked = False
                     Global_Events.Send_Change(New eInfo(F.CNC_BTN_RG))
