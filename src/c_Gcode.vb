@@ -404,15 +404,15 @@ Public Class c_Gcode
 
         CLL.TextX = Me.Format_Weg(PX - Nullpunkt.X, PP.CoordX.Scale, PP.CoordX.Format)
         CLL.TextY = Me.Format_Weg(PY - Nullpunkt.Y, PP.CoordY.Scale, PP.CoordY.Format)
-        ' Z scale is negated because internal Z is positive below the surface. With Z_Up_Dn, any Z
-        ' at or above 0 writes Z_Up and anything deeper writes Z_Dn.
+        ' Z scale is negated because internal Z is positive below the surface. With PlotAxisZ, any Z
+        ' at or above 0 writes ZUpCode and anything deeper writes ZDownCode.
         CLL.TextZ = Me.Format_Weg(PZ - Nullpunkt.Z, -PP.CoordZ.Scale, PP.CoordZ.Format)
         If PP.PlotAxisZ AndAlso PZ <= 0 Then CLL.TextZ = PP.ZUpCode
         If PP.PlotAxisZ AndAlso PZ > 0 Then CLL.TextZ = PP.ZDownCode
         CLL.TextI = Me.Format_Weg(I - Nullpunkt.X, PP.CoordI.Scale, PP.CoordI.Format)
         CLL.TextJ = Me.Format_Weg(J - Nullpunkt.Y, PP.CoordJ.Scale, PP.CoordJ.Format)
         CLL.TextFeed = Me.Format_F(F)
-        ' Rapid feed text uses F_G00Z when Z changes and F_G00 otherwise. F = -1 marks that no
+        ' Rapid feed text uses RapidFeedZ when Z changes and RapidFeedXY otherwise. F = -1 marks that no
         ' numeric feed applies.
         If G = 0 AndAlso (PP.RapidFeedXY <> "" OrElse PP.RapidFeedZ <> "") Then
             CLL.TextFeed = PickString(Line_L.Point.Z <> PZ, PP.RapidFeedZ, PP.RapidFeedXY)
@@ -665,7 +665,7 @@ Public Class c_Gcode
             Next
             If PP.CoordN.Enable Then
                 Dim N% = 1
-                ' Numbering restarts at 1 and steps by C_N.Scale.
+                ' Numbering restarts at 1 and steps by CoordN.Scale.
                 For C = 0 To Code_N.Count - 1
                     Code_N(C) = PP.CoordN.Name + Format(IntHelpers.Post_Inc(N, CInt(PP.CoordN.Scale), Integer.MaxValue), PP.CoordN.Format).PadLeft(PP.CoordN.Format.Length, " "c) + PP.Delimiter + Code_N(C)
                 Next
