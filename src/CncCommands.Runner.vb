@@ -339,8 +339,8 @@ Partial Public Class CncCommands
 
         If Not Rest_Synced Then Get_Kommandorest()
         Get_State()
-        If State.ERR <> 0 OrElse (State.Status And 4) <> 0 Then USB.Send(CByte(CMD.Clear_Errors))
-        USB.Send(CByte(CMD.Prog_start))
+        If State.ERR <> 0 OrElse (State.Status And 4) <> 0 Then USB.Send(CMD.Clear_Errors)
+        USB.Send(CMD.Prog_start)
         Send_OVR(True)
         Prog_Outputs(OP.Autostart_CNC, True)
         If Prog_Lines(NC(I).Zeile).Spindle_On AndAlso Not SPINDLE_ON Then Spindle_SET(True, NC(I).S, True, False)
@@ -366,7 +366,7 @@ Partial Public Class CncCommands
 
         Dim Ende As Boolean = I >= NC.Count AndAlso Not ESC
         If ESC Then
-            USB.Send(CByte(CMD.Cleanup))
+            USB.Send(CMD.Cleanup)
             Spindle_SET(False, -1, False, False)
         End If
         Prog_Queue.Clear()
@@ -423,23 +423,23 @@ Partial Public Class CncCommands
             For K As Integer = 0 To 15
                 If UInt32Bits.IsBitSet(State.INP_ERR, K) Then Strings.Add(Namen, IP.Name(K), ", ")
             Next
-            USB.Send(CByte(CMD.Clear_Errors))
+            USB.Send(CMD.Clear_Errors)
             CNC_MSG("Limit_Switch", {Namen}, RunState.Lock)
             ESC = True
         ElseIf (State.ERR And 4) <> 0 Then
-            USB.Send(CByte(CMD.Clear_Errors))
+            USB.Send(CMD.Clear_Errors)
             CNC_MSG("Prog_Block_Lost", Nothing, RunState.Lock)
             ESC = True
         End If
         If ESC Then
-            USB.Send(CByte(CMD.Cleanup))
+            USB.Send(CMD.Cleanup)
             Return False
         End If
 
         Dim P As Boolean = Prog_Paused()
         If P <> Paused_Sent Then
             Paused_Sent = P
-            USB.Send(CByte(If(P, CMD.Prog_pause, CMD.Prog_start)))
+            USB.Send(If(P, CMD.Prog_pause, CMD.Prog_start))
             If P Then
                 For K As Integer = 0 To 15
                     If OP.Autostop_Pause(K) AndAlso Output_On(K) Then Pause_Outputs.Add(K) : OUT_SET(K, False, False, True)
