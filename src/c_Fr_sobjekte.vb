@@ -698,8 +698,7 @@ Public Class c_Fräsobjekte
     ''' </summary>
     Public Sub Write(F As BinaryFile, Nur_Selektierte As Boolean)
         Dim L As List(Of MachiningItem) = If(Nur_Selektierte, SEL_Items(), Items)
-        Dim C As Integer = L.Count
-        F.IOInt(C)
+        F.IOInt(L.Count)
         For Each I As MachiningItem In L : I.Serialize(F) : Next
         F.IO_S(Gruppierungen.Groups)
     End Sub
