@@ -218,7 +218,7 @@ Public Class ToolLengthSensorSettings
             If Enum_Extensions.Contains(Mode, {ToolLengthMode.Man_Fixed, ToolLengthMode.Auto}) Then If Not _Punkt.IsDefined(Pos) Then CNC_MSG("TLS_Pos_NDEF") : Exit Sub
 
             ' Returns without unlocking when the lock fails, so Unlock below must stay tied to L.
-            If L AndAlso Not .Lock(22, 11) Then Exit Sub
+            If L AndAlso Not .Lock(ControlMessage.Werkzeuglängenmessung, ControlMessage.Kommandointerpreter) Then Exit Sub
 
             ' Captured before measuring because Change_Length overwrites it; Double.MinValue is
             ' treated as having no previous length.
@@ -362,9 +362,9 @@ Public Class ToolLengthSensorSettings
 L0:
             CNC_MSG_CLR("TLM")
 
-            If L Then .Unlock(11)
+            If L Then .Unlock(ControlMessage.Kommandointerpreter)
 
-            If Not .Modus(11) AndAlso Not Auto Then
+            If Not .Modus(ControlMessage.Kommandointerpreter) AndAlso Not Auto Then
                 CncWindow.Tastatur(True, True)
             End If
 
