@@ -16,11 +16,11 @@ Friend Module Arbeitsmodusmodul
 #End Region
 
     ''' <summary>
-    ''' Acts only when PM = 0. The first call finishes the current mode, so Selektieren is then
+    ''' Acts only when PM is DXF. The first call finishes the current mode, so Selektieren is then
     ''' entered from None and AM_Last ends as None.
     ''' </summary>
     Public Sub Enter_Safe_State()
-        If PM = 0 Then
+        If PM = PathMode.DXF Then
             AM_Start(MachiningMode.None)
             AM_Start(MachiningMode.Selektieren)
         End If
@@ -46,10 +46,10 @@ Friend Module Arbeitsmodusmodul
         End If
 
         WorkMode = Neu
-        ' PM containing STL_FREI gets the STL setup and PM = 0 gets the DXF setup. Any other PM
+        ' PM containing STL_FREI gets the STL setup and PM = DXF gets the DXF setup. Any other PM
         ' gets neither.
         If PM.Contains(PathMode.STL_FREI) Then AM_Start_STL()
-        If PM = 0 Then AM_Start_DXF()
+        If PM = PathMode.DXF Then AM_Start_DXF()
 
         mw.Update_MW()
         modul_paint.Neuzeichnen(PreviewOptimization.Normal, "")

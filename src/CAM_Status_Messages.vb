@@ -39,7 +39,7 @@ Public Module CAM_Status_Messages
         '2 - löscht alle Meldungen, bis auf die angegebene mit Parameter
 
         SyncLock (CAM_MSG_SL)
-            If Reset = 0 Then 'alle löschen
+            If Reset = RunState.All Then 'alle löschen
                 CAM_MSG_List.Clear()
                 CncSettingsDialog.CT_Status.DocumentText = ""
             End If
