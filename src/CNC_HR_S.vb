@@ -310,9 +310,9 @@ Public Class ToolLengthSensorSettings
 
                 If Not Auto Then
 
-                    ' Mode value 0 sets the Z coordinate to Height, so the sensor top becomes work
+                    ' Man_Work sets the Z coordinate to Height, so the sensor top becomes work
                     ' Z; other manual modes store a length for tool 1.
-                    If 0 = Mode Then
+                    If Mode = ToolLengthMode.Man_Work Then
                         .Set_Pos_MM(Axis.Z, Height, )
                     Else
                         .ATC.Change_Length(1, .S2MM(.Abs_Pos.Z, Axis.Z))

@@ -206,7 +206,7 @@ Partial Public Class CncSettingsDialog
         If Not R Then Show_Port()
         With CNC.MECH
             ControlFactory.E(CS_LST_Controller, .Controller, R)
-            For i As Axis = 0 To 2
+            For i As Axis = Axis.X To Axis.Z
                 Dim A As String = [Enum].GetName(GetType(Axis), i)
                 ControlFactory.V(Me, "CS_UD_Steps_Rev_" & A, .Steps_Rev(i), R)
                 ControlFactory.V(Me, "CS_UD_Distance_Rev_" & A, .Distance_Rev(i), R)
