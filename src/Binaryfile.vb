@@ -494,7 +494,7 @@ Retry:  ' 5 secs for Retry
 
     '#############################################################################################################################
     '########    VERTICES.
-    Public Sub IOClearingContours(ByRef L As List(Of _Vertex))
+    Public Sub IOVertices(ByRef L As List(Of _Vertex))
         If IsReading Then
             For N As Integer = 0 To ReadInt() - 1 : L.Add(New _Vertex(Me)) : Next N
         End If

@@ -401,7 +401,7 @@ Again:
     Public Sub Serialize(F As BinaryFile)
         ' Vertices are normalised after reading, which recomputes Bereich and R_Shift. Field order
         ' must stay identical for reading and writing.
-        F.IOClearingContours(Vertices) : If F.IsReading Then Normalisieren()
+        F.IOVertices(Vertices) : If F.IsReading Then Normalisieren()
         F.IOEnum(OriginPosition, Nothing) : F.IOEnum(Arbeitsbereich, Nothing)
         F.IODouble(Border) : F.IODouble(Z_Limit) : F.IOBool(Beidseitig) : F.IOPoint(Block) : F.IODouble(Tab_L) : F.IODouble(Tab_T)
         F.IODouble(Z_Down) : F.IODouble(Präzision) : F.IODouble(Strict) : Schlichten.SerializeState(F) : Schruppen.SerializeState(F) : F.IOBool(Blockbearbeitung) : F.IOContours(Umrisse) : F.IOLines(Tabs)
