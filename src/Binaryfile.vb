@@ -488,7 +488,7 @@ Retry:  ' 5 secs for Retry
         End If
         If IsWriting Then
             IOInt(L.Count)
-            For Each Z In L : Z.Deserialize(Me) : Next Z
+            For Each Z In L : Z.Serialize(Me) : Next Z
         End If
     End Sub
 
@@ -500,7 +500,7 @@ Retry:  ' 5 secs for Retry
         End If
         If IsWriting Then
             IOInt(L.Count)
-            For Each Z In L : Z.ReadBinary(Me) : Next Z
+            For Each Z In L : Z.Serialize(Me) : Next Z
         End If
     End Sub
 

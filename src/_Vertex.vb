@@ -11,13 +11,13 @@ Public Class _Vertex
         Me.Third = R
     End Sub
     Public Sub New(ByVal F As BinaryFile)
-        ReadBinary(F)
+        Serialize(F)
     End Sub
     ''' <summary>
-    ''' Reads the three corners first and the normal last, so the file layout must follow this
-    ''' order.
+    ''' Reads or writes the three corners first and the normal last, so the file layout must follow
+    ''' this order.
     ''' </summary>
-    Public Sub ReadBinary(ByVal F As BinaryFile)
+    Public Sub Serialize(ByVal F As BinaryFile)
         F.IOPoint(First)
         F.IOPoint(Second)
         F.IOPoint(Third)

@@ -40,7 +40,7 @@ Public Class c_Räumkontur
 
     End Sub
     Public Sub New(ByVal F As BinaryFile)
-        Deserialize(F)
+        Serialize(F)
     End Sub
     Private TMP As Boolean = False
     ''' <summary>
@@ -124,7 +124,7 @@ Public Class c_Räumkontur
     ''' The order of these calls is the file layout. Reordering or inserting fields makes saved
     ''' projects read wrong.
     ''' </summary>
-    Public Sub Deserialize(ByVal F As BinaryFile)
+    Public Sub Serialize(ByVal F As BinaryFile)
 
         F.IOString(Title)
         F.IOInt(Number)
