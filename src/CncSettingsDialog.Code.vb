@@ -206,7 +206,7 @@ Partial Public Class CncSettingsDialog
         If Not R Then Show_Port()
         With CNC.MECH
             ControlFactory.E(CS_LST_Controller, .Controller, R)
-            For i As Axis = 0 To 2
+            For i As Axis = Axis.X To Axis.Z
                 Dim A As String = [Enum].GetName(GetType(Axis), i)
                 ControlFactory.V(Me, "CS_UD_Steps_Rev_" & A, .Steps_Rev(i), R)
                 ControlFactory.V(Me, "CS_UD_Distance_Rev_" & A, .Distance_Rev(i), R)
@@ -264,7 +264,7 @@ Partial Public Class CncSettingsDialog
     ''' Lays out the panel of the selected tab beside the tab strip and fits the dialog to it;
     ''' the other panels are hidden. Sections with tabs of their own (outputs, macros, sensors, spray
     ''' programs) lay out their inner panel beside their tab strip. The button of the hardware
-    ''' programmer (HW_Prog) is not shown: DLG_HW_Prog is only a stand-in here.
+    ''' programmer (HW_Prog) is not shown: its window (DLG_HW_Prog) only holds the Testboard's info view.
     ''' </summary>
     Private Sub Update_Layout()
         If Not Layout_Ready OrElse Not Visible Then Exit Sub
