@@ -264,7 +264,7 @@ Partial Public Class CncSettingsDialog
     ''' Lays out the panel of the selected tab beside the tab strip and fits the dialog to it;
     ''' the other panels are hidden. Sections with tabs of their own (outputs, macros, sensors, spray
     ''' programs) lay out their inner panel beside their tab strip. The button of the hardware
-    ''' programmer (HW_Prog) is not shown: its window (DLG_HW_Prog) only holds the Testboard's info view.
+    ''' programmer (HW_Prog) is not shown: DLG_HW_Prog is only a stand-in here.
     ''' </summary>
     Private Sub Update_Layout()
         If Not Layout_Ready OrElse Not Visible Then Exit Sub

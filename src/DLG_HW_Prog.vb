@@ -1,6 +1,6 @@
-' The device programmer window. It is the main form only when Version.HWProg is True
-' (MyApplication.Designer.vb), which this build never is. It only holds the info view that the
-' Testboard module writes to.
+' Stand-in for the device programmer window. The programmer itself is not part of this copy: it is
+' the main form only when Version.HWProg is True (MyApplication.Designer.vb), which this build
+' never is. It only holds the info view that the Testboard module writes to.
 Namespace Calleza
 Public Class DLG_HW_Prog
     Inherits System.Windows.Forms.Form
