@@ -488,19 +488,19 @@ Retry:  ' 5 secs for Retry
         End If
         If IsWriting Then
             IOInt(L.Count)
-            For Each Z In L : Z.Deserialize(Me) : Next Z
+            For Each Z In L : Z.Serialize(Me) : Next Z
         End If
     End Sub
 
     '#############################################################################################################################
     '########    VERTICES.
-    Public Sub IOClearingContours(ByRef L As List(Of _Vertex))
+    Public Sub IOVertices(ByRef L As List(Of _Vertex))
         If IsReading Then
             For N As Integer = 0 To ReadInt() - 1 : L.Add(New _Vertex(Me)) : Next N
         End If
         If IsWriting Then
             IOInt(L.Count)
-            For Each Z In L : Z.ReadBinary(Me) : Next Z
+            For Each Z In L : Z.Serialize(Me) : Next Z
         End If
     End Sub
 
