@@ -1661,10 +1661,11 @@ clear_AB_Punkt:
         Dim HI As Double = ((BridgeLength + PickDouble(AB_Inv, 0.2, 0) + T_D_Final(RoughTool)) / K.Länge()) / 2
         ' With a start point S (Start_Bridge) the tabs follow it in order from S on; a tab S lies
         ' on is left out.
-        Dim S As Double = If(Start_Bridge(), K.P_Pos_Proz(Bridges.First(), True, 0), 0)
-        For I As Integer = PickInt(Start_Bridge(), 1, 0) To Bridges.Count - 1
+        Dim Mit_Start As Boolean = Start_Bridge()
+        Dim S As Double = If(Mit_Start, K.P_Pos_Proz(Bridges.First(), True, 0), 0)
+        For I As Integer = PickInt(Mit_Start, 1, 0) To Bridges.Count - 1
             Dim AV As Double = K.P_Pos_Proz(Bridges.Points(I), True, 0)
-            If Not Start_Bridge() OrElse Min(Math.Abs(AV - S), 1 - Math.Abs(AV - S)) > HI Then AL.Add(AV)
+            If Not Mit_Start OrElse Min(Math.Abs(AV - S), 1 - Math.Abs(AV - S)) > HI Then AL.Add(AV)
         Next
         If AL.Count > 0 Then
             AL = AL.OrderBy(Function(AV) If(AV < S, AV + 1, AV)).ToList
@@ -1678,7 +1679,7 @@ clear_AB_Punkt:
             ' across 1.
             If Kind = ContourKind.Engraving Then ERG.Add(1) Else ERG.Insert(0, ERG(ERG.Count - 1))
             ' The cut runs from the start to the first tab and from the last tab back to the start.
-            If Start_Bridge() AndAlso Not AB_Inv Then ERG(0) = S : ERG.Add(S)
+            If Mit_Start AndAlso Not AB_Inv Then ERG(0) = S : ERG.Add(S)
         Else
             If Kind = ContourKind.Engraving Then
                 ERG.AddRange({0.0, 1.0})
