@@ -23,14 +23,16 @@ Public Class AVR
         If ADDR = -1 Then DebugPrint("AVR ADDR NOT FOUND", S, "", "", "", "", "", "", "", "", "", "")
     End Function
     Public Shared Function B_CONST(ByVal S As String) As Byte
-        Return ADDR(S)
+        Return CByte(ADDR(S) And &HFF)
     End Function
     Public Shared Function PRT_REG(ByVal P As String, ByVal R As PORT_REG) As Integer
         If P = "" Then Return -1
 
         ' The register address is the port base plus the register offset, both read from the same
         ' table.
-        Return ADDR("PORT" & P.Trim) + ADDR("PORT_OFFSET_" & R.ToString)
+        Dim B As Integer = ADDR("PORT" & P.Trim)
+        If B = -1 Then Return -1
+        Return B + ADDR("PORT_OFFSET_" & R.ToString)
     End Function
 End Class
 End Namespace
