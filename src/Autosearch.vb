@@ -78,8 +78,9 @@ Public Module Autosearch
                     End If
                     If l.Enthält("F_Tasche_") Then
                         Ty = "TASCHE"
-                        ' A pocket that is a full circle becomes a circular pocket.
-                        If Vorschau.Is_Vollkreis(0.02, 0.1).IsDefined Then Ty = "KREISTASCHE"
+                        ' A pocket that is a full circle becomes a circular pocket, with the
+                        ' tolerance of Kreis below, so the circle is defined there.
+                        If Vorschau.Is_Vollkreis(0.01, 0.1).IsDefined Then Ty = "KREISTASCHE"
                     End If
                     l = l.Remove(Pytha)
                     ' The depth is the text before the first "T", with underscores as the decimal
@@ -122,7 +123,7 @@ Public Module Autosearch
                         Case "GRAVUR", "ENGRAVING"
                             OBJ.Neu(Vorschau, ContourKind.Engraving, , , , D, T)
                         Case "KREISTASCHE", "HELICALDRILL"
-                            OBJ.Neu(New Contour(Kreis), ContourKind.Circular_Pocket, Kreis.Radius * 2, , , D, T)
+                            If Kreis.IsDefined Then OBJ.Neu(New Contour(Kreis), ContourKind.Circular_Pocket, Kreis.Radius * 2, , , D, T)
                         Case "CARVE"
                             ' Carve contours are turned counterclockwise before creation.
                             If Vorschau.Is_Uhrzeigersinn Then Vorschau.Umdrehen_Me()
