@@ -86,12 +86,12 @@ Public Module Autosearcher
                                 Next
                             End If
                             If W = "" Then Message.AIU("[-][b]" & D2 & ": kein exakt passender Bohrer in Werkzeugliste gefunden...[]")
-                            If W = "" AndAlso W.T_D > Du + 0.1 Then Message.AIU("[-][br]" & D2 & ": wird mit aktuell in Werkzeugliste ausgewähltem Werkzeug """ & TLS.Tool & """ zu groß![]")
+                            If W = "" AndAlso TLS.Tool.T_D > Du + 0.1 Then Message.AIU("[-][br]" & D2 & ": wird mit aktuell in Werkzeugliste ausgewähltem Werkzeug """ & TLS.Tool & """ zu groß![]")
                             If W <> "" AndAlso W.T_D > Du + 0.1 Then Message.AIU("[-][br]" & D2 & ": wird mit angegebenem Werkzeug """ & W & """ zu groß![]")
 
                             ' A drill more than 0.2 smaller than the hole makes a circular pocket
                             ' instead. For example, an 8 hole with a 6 tool becomes a pocket.
-                            If W.T_D < Du - 0.2 Then
+                            If W.Alt(TLS.Tool).T_D < Du - 0.2 Then
                                 LT = _KT.Circular_Pocket
                                 Message.AIU("[-][bb]" & D2 & ": Herstellung als Kreistasche mit Werkzeug """ & W.Alt(TLS.Tool) & """...[]")
                             End If
@@ -213,6 +213,7 @@ Public Module Autosearcher
 
                     Dim MiMa As New _MiMa(I.KO, True)
                     For Each EP As _P In MiMa.Eck_und_Mitten_Punkte
+                        I.AB.Clear()
                         I.Add_Anbindung(EP, Tool_Wrapper.T_Lead_In(TLS.Tool))
                         Dim Lfa As New _L(I.AB.First, I.Anfahrpunkt.First)
 
