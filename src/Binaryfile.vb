@@ -152,7 +152,10 @@ Retry:  ' 5 secs for Retry
         Catch ex As Exception
 
             '#### Schließen. ####
-            Close()
+            Try
+                Close()
+            Catch
+            End Try
 
             '#### Fehlschlagtimer <5 Sekunden. ####
             If Sekunden(DT) < 5 AndAlso Not Prog_Is_Closing Then
@@ -228,15 +231,18 @@ Retry:  ' 5 secs for Retry
     Public Sub Close()
 
         '#### Alle Closing! ####
-        Try
-
-            Dim Objects() As Object = {BW, BR, CS, CO, FS, MS}
-            For Each Objekt In Objects
+        Dim Fehler As Exception = Nothing
+        Dim Objects() As Object = {BW, BR, CS, CO, FS, MS}
+        For Each Objekt In Objects
+            Try
                 If Objekt IsNot Nothing Then Objekt.Close()
-            Next
+            Catch ex As Exception
+                If Fehler Is Nothing Then Fehler = ex
+            End Try
+        Next
 
-        Catch ex As Exception
-        End Try
+        '#### Schreibfehler melden. ####
+        If IsWriting AndAlso Fehler IsNot Nothing Then Throw Fehler
 
     End Sub
 

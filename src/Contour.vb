@@ -583,7 +583,7 @@ Passt:
     ' Only results that took more than 0.1 s are written to the disk cache, which is keyed by the
     ' point hash.
     If Sekunden(S) > 0.1 Then
-      SyncLock File_Access_Lock : ERG.Serialize(New BinaryFile(Hash.Cachefile, False, False, False, True), True, False) : End SyncLock
+      SyncLock File_Access_Lock : Try : ERG.Serialize(New BinaryFile(Hash.Cachefile, False, False, False, True), True, False) : Catch : File_Delete(Hash.Cachefile) : End Try : End SyncLock
     End If
     Return ERG
   End Function
@@ -1075,7 +1075,7 @@ Erneut:
     Loop
 
     If Sekunden(S) > 0.1 Then
-      SyncLock File_Access_Lock : Dim F As New BinaryFile(Hash.Cachefile, False, False, False, True) : F.IOContours(ERG) : F.Close() : End SyncLock
+      SyncLock File_Access_Lock : Try : Dim F As New BinaryFile(Hash.Cachefile, False, False, False, True) : F.IOContours(ERG) : F.Close() : Catch : File_Delete(Hash.Cachefile) : End Try : End SyncLock
     End If
     Return (ERG)
   End Function

@@ -168,9 +168,13 @@ Public Class PocketToolpath
         End If
 
         SyncLock File_Access_Lock
-            Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
-            Serialize(BW)
-            BW.Close()
+            Try
+                Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
+                Serialize(BW)
+                BW.Close()
+            Catch
+                File_Delete(H.Cachefile)
+            End Try
         End SyncLock
     End Sub
 
@@ -289,9 +293,13 @@ Public Class PocketToolpath
             Next
         End If
         SyncLock File_Access_Lock
-            Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
-            Serialize(BW)
-            BW.Close()
+            Try
+                Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
+                Serialize(BW)
+                BW.Close()
+            Catch
+                File_Delete(H.Cachefile)
+            End Try
         End SyncLock
     End Sub
 #End Region
@@ -604,9 +612,13 @@ Public Class PocketToolpath
                 .K_Hits = CType(HS.Clone(), Integer())
 
                 SyncLock File_Access_Lock
-                    Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
-                    BW.IOArcContours(L, False)
-                    BW.Close()
+                    Try
+                        Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
+                        BW.IOArcContours(L, False)
+                        BW.Close()
+                    Catch
+                        File_Delete(H.Cachefile)
+                    End Try
                 End SyncLock
 
 

@@ -83,7 +83,12 @@ Public Class _Parallelräumer
             End If
 
             SyncLock File_Access_Lock
-                Transfer(New BinaryFile(H.Cachefile, False, False, False, True))
+                Try
+                    Transfer(New BinaryFile(H.Cachefile, False, False, False, True))
+                Catch
+                    ' A failed cache write keeps the paths; the partial file is removed.
+                    File_Delete(H.Cachefile)
+                End Try
             End SyncLock
         Catch ex As Exception
         End Try

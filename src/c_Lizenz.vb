@@ -307,7 +307,11 @@ Mach_D_Registry:
         Catch Ex As Exception
 
         End Try
-        F.Close()
+        ' A failed write leaves the licence as it is; Close reports it, and it is ignored here as before.
+        Try
+            F.Close()
+        Catch Ex As Exception
+        End Try
     End Sub
 
     Public Sub Read(ByVal F As BinaryFile)

@@ -46,9 +46,14 @@ Module m_Cache
                 Return
             End If
 
-            Dim BF_neu As New BinaryFile(H.Cachefile(), False, False, False, True)
-            BF_neu.IOContour(K)
-            BF_neu.Close()
+            Try
+                Dim BF_neu As New BinaryFile(H.Cachefile(), False, False, False, True)
+                BF_neu.IOContour(K)
+                BF_neu.Close()
+            Catch
+                ' A cache file not written whole is removed, so it is never read back.
+                File_Delete(H.Cachefile())
+            End Try
 
         End SyncLock
     End Sub
