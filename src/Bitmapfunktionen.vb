@@ -10,14 +10,18 @@ Module Bitmapfunktionen
         ' instead.
         Dim BMP As New Bitmap(1, 1, Imaging.PixelFormat.Format24bppRgb)
         Try
-            BMP = New Bitmap(D)
+            Dim L As New Bitmap(D)
+            BMP.Dispose()
+            BMP = L
         Catch ex As Exception
 
         End Try
         ' Any other pixel format is redrawn at the same size into 24-bit RGB, and any alpha is
         ' dropped.
         If BMP.PixelFormat <> Imaging.PixelFormat.Format24bppRgb Then
-            BMP = BMP_Copy(BMP, -1, -1, InterpolationMode.NearestNeighbor, False)
+            Dim Old As Bitmap = BMP
+            BMP = BMP_Copy(Old, -1, -1, InterpolationMode.NearestNeighbor, False)
+            Old.Dispose()
         End If
 
         Return BMP
@@ -39,7 +43,7 @@ Module Bitmapfunktionen
         Dim NB As New Bitmap(W, H, Imaging.PixelFormat.Format24bppRgb)
         Dim G As Graphics = BMP_Graphics(NB, Interpolation, SmoothingMode.None, CompositingQuality.Invalid, Drawing.Text.TextRenderingHint.ClearTypeGridFit)
         G.DrawImage(B, New Rectangle(0, 0, W, H), New Rectangle(0, 0, B.Width, B.Height), GraphicsUnit.Pixel)
-        If White_Rect Then G.DrawRectangle(Pens.White, 0, 0, W, H)
+        If White_Rect Then G.DrawRectangle(Pens.White, 0, 0, W - 1, H - 1)
         G.Dispose()
         Return NB
     End Function
