@@ -34,9 +34,9 @@ Public Module CAM_Status_Messages
 
     Public Sub CAM_MSG_CLR(Optional MSG As String = "", Optional Reset As RunState = RunState.None)
         'Reset definiert den Löschmodus:
-        '0 - löscht alle Meldungen
-        '1 - löscht alle Meldungen, bis auf die angegebene
-        '2 - löscht alle Meldungen, bis auf die angegebene mit Parameter
+        'All - löscht alle Meldungen
+        'None - löscht nur die angegebene Meldung
+        'sonst - löscht alle Meldungen, bis auf die angegebene
 
         SyncLock (CAM_MSG_SL)
             If Reset = RunState.All Then 'alle löschen
@@ -44,11 +44,11 @@ Public Module CAM_Status_Messages
                 CncSettingsDialog.CT_Status.DocumentText = ""
             End If
             If Reset.DoesNotContain(RunState.None, RunState.All) Then 'alles löschen, außer MSG
-                CAM_MSG_List.Clear()
+                CAM_MSG_List.RemoveAll(Function(x) x.MSG <> MSG)
+            ElseIf MSG <> "" Then
+                ' Removes every entry with this key, whatever its parameters.
+                CAM_MSG_List.RemoveAll(Function(x) x.MSG = MSG) 'bestimmte Meldung löschen
             End If
-
-            ' Removes every entry with this key, whatever its parameters.
-            If MSG <> "" Then CAM_MSG_List.RemoveAll(Function(x) x.MSG = MSG) 'bestimmte Meldung löschen
 
             CAM_MSG_Refresh = True
         End SyncLock
