@@ -778,7 +778,7 @@ Partial Class CncSettingsDialog
         Me.CS_UD_S_1.BackColor = System.Drawing.Color.White
         Me.CS_UD_S_1.CT = ""
         Me.CS_UD_S_1.Custom_Format = ""
-        Me.CS_UD_S_1.Def = 0.0R
+        Me.CS_UD_S_1.Def = 0.1R
         Me.CS_UD_S_1.Inc = -1.0R
         Me.CS_UD_S_1.LYO = "X=7;Y=7"
         Me.CS_UD_S_1.Location = New System.Drawing.Point(270, 110)
