@@ -128,6 +128,7 @@ Public Class Contour
 
   Public Sub Is_Dirty()
     _Bereich = Nothing
+    _Lima = Nothing
   End Sub
   Private Sub Check_Bounds(Optional I As Int32 = 1)
     Is_Dirty()
@@ -228,7 +229,7 @@ Public Class Contour
         DP += D
         If Add_Original Then ERG.Add(Points(I + 1))
         ' The last segment is used up, so the end point closes the result early.
-        If I.Post_Inc <> Count - 1 Then Continue Do
+        If I.Post_Inc <> Count - 2 Then Continue Do
         ERG.Add(Last) : ERG.Resize() : Return ERG
       End If
       ERG.Add(Line(I).Interp_P3D(DC - DP))
@@ -329,7 +330,7 @@ Public Class Contour
     Dim X, Y As Double : Y = Double.MaxValue : X = Double.MaxValue
     For I = 0 To Count - 1
       If Points(I).Y < Y + 0.02 AndAlso Points(I).X < X Then Most_LF_P_Index = I : X = Points(I).X
-      If Points(I).Y < Y Then Most_LF_P_Index = I : Y = Points(I).Y : X = Double.MaxValue
+      If Points(I).Y < Y Then Most_LF_P_Index = I : Y = Points(I).Y : X = Points(I).X
     Next I
   End Function
   Public Function Order() As Contour
@@ -437,6 +438,7 @@ Public Class Contour
   Public Function Simplify_XY(Präzision As Double) As Contour
     Swap_YZ()
     Simplify_XY = Simplify(Präzision * 2, False)
+    Swap_YZ()
     Simplify_XY.Swap_YZ()
     Simplify_XY.Tag_I = Tag_I
   End Function
@@ -1023,7 +1025,7 @@ Erneut:
     For I = 1 To Count - 1
       If Points(Z) <> Points(I) Then Z += 1 : Points(Z) = Points(I)
     Next I
-    Count = Z + 1
+    If Count > 0 Then Count = Z + 1
   End Sub
 
   Private _Bereich As BoundingBox
