@@ -72,7 +72,7 @@ Module Controls
             If Ziel Is Nothing Then Exit While
             ' Restarts the row search from that row's outer edge, so its first control in
             ' direction is chosen.
-            Pos = New Point(If(DIR, 0, 10000), Ziel.Location.Y)
+            Pos = New Point(If(DIR, -1, 10000), Ziel.Location.Y)
          End While
          ' Past the last row, wraps around to the first (forward) or last (backward) control in
          ' reading order, Y*10000+X.
