@@ -49,7 +49,7 @@ Partial Public Class DLG_Halftoner
     Private Sub _C3(e As eInfo) Handles HT_BTN_Prog.Changed, HT_BTN_Cancel.Changed
         If e.ContourType = "Prog" Then Programming.Programmieren(False, False, False)
         ' Closes before clearing Halftoner, then returns to DXF mode.
-        If e.ContourType = "Cancel" Then Me.Close() : Halftoner = Nothing : My.Forms.mw.PM_Start(PathMode.DXF)
+        If e.ContourType = "Cancel" Then t_Update.Stop() : Me.Close() : Halftoner = Nothing : My.Forms.mw.PM_Start(PathMode.DXF)
     End Sub
 
     Private Sub Update_Steuerelemente()
