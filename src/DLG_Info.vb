@@ -54,6 +54,8 @@ Public Class DLG_Info
             BringToFront()
             _SN()
         ElseIf Modal Then
+            ' On a repeat showing Shown does not fire, so _SN is queued to run once the dialog is up.
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf _SN))
             ' ShowDialog blocks until Schließen hides the form.
             ShowDialog()
         Else
