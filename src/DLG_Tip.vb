@@ -29,13 +29,16 @@ Partial Public Class DLG_Tip
         Dim C As Point = Cursor.Position
         Dim B As Rectangle = System.Windows.Forms.Screen.GetBounds(C)
         If Tutorial_Mode Then B = New Rectangle(0, 0, 1932, 1086)
-        Dim S As _Punkt.Point4D = Renderer.Render(CreateGraphics, Nothing, CInt(800 * ScaleFactor), CInt(100 * ScaleFactor), Str, True, 0, 0, Pic, 1).Size + New _Punkt.Point4D(20 * ScaleFactor, 20 * ScaleFactor, 0, 0)
+        Dim S As _Punkt.Point4D
+        Using G As Graphics = CreateGraphics()
+            S = Renderer.Render(G, Nothing, CInt(800 * ScaleFactor), CInt(100 * ScaleFactor), Str, True, 0, 0, Pic, 1).Size + New _Punkt.Point4D(20 * ScaleFactor, 20 * ScaleFactor, 0, 0)
+        End Using
         ' If the tip would pass the screen edge, it flips to the other side of the cursor. With
         ' X=1800, width 300 and bounds 1920, 2150 > 1920, so X becomes 1450.
         If C.X + 50 + S.X > B.Width + B.X Then C.X -= S.X + 50 Else C.X += 50
         If C.Y + 20 + S.Y > B.Height + B.Y Then C.Y -= S.Y + 20 Else C.Y += 20
-        If C.X < 0 Then C.X = 0
-        If C.Y < 0 Then C.Y = 0
+        If C.X < B.X Then C.X = B.X
+        If C.Y < B.Y Then C.Y = B.Y
         '
         Size = New Size(S.X, S.Y)
         Location = C
