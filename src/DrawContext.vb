@@ -50,8 +50,8 @@ Public Class DrawContext
         Me.Graphics.FillRectangle(BrushOrDefault(Me.Brush, BR), X, Y, IntHelpers.OrIfNegative(W, MyClass.Width), IntHelpers.OrIfNegative(H, MyClass.Height))
     End Sub
     Public Sub Rect(Optional ByVal X As Integer = 0, Optional ByVal Y As Integer = 0, Optional ByVal W As Integer = -1, Optional ByVal H As Integer = -1, Optional ByVal PN As Pen = Nothing, Optional ByVal BR As Brush = Nothing)
-        MyClass.Rect_D(X, Y, W, H, PN)
         MyClass.Rect_F(X, Y, W, H, BR)
+        MyClass.Rect_D(X, Y, W, H, PN)
     End Sub
     ''' <summary>
     ''' Null or empty text draws nothing.
