@@ -89,7 +89,9 @@ Public Class DropDown2 : Inherits cB_USER
             Sonstige.Make_HQ(e.Graphics)
             ' The text box stops Height+2 px short of the right edge, leaving a square for the
             ' arrow image drawn at Width-Height-1. Right-aligned text ends 2 px inside the box.
-            .FillRectangle(New SolidBrush(Get_Props.TB_Color), 0, 0, Me.Width - 2 - Me.Height, Me.Height - 1)
+            Using B As New SolidBrush(Get_Props.TB_Color)
+                .FillRectangle(B, 0, 0, Me.Width - 2 - Me.Height, Me.Height - 1)
+            End Using
             .DrawRectangle(Pens.Black, 0, 0, Me.Width - 2 - Me.Height, Me.Height - 1)
             If Get_Props.Align = Alignment2.L Then .DrawString(PickString(Me.DesignMode, ToolTipText, Me.Text), Me.Font, Brushes.Black, 0, 0)
             If Get_Props.Align = Alignment2.R Then .DrawString(PickString(Me.DesignMode, ToolTipText, Me.Text), Me.Font, Brushes.Black, Me.Width - 4 - Me.Height, 0, Konstanten.Rechtsbündig)
@@ -120,11 +122,11 @@ Public Class DropDown2 : Inherits cB_USER
             Me.ItemList.Name = Me.Name : Me.ItemList.ControlText = Me.ControlText : Me.ItemList.BackColor = Me.Get_Props.TB_Color
         End If
         Me.ItemList.Prepare_Dropdown(Me, Me.Width)
-        ' Keeps a 25 px margin above the screen bottom. Example: screen height 1080, control at
+        ' Keeps a 25 px margin above the screen bottom. Example: screen bottom at 1080, control at
         ' Y=900, height 20, list 200: 900+20+200+25=1145 exceeds 1080, so P.Y becomes
         ' 1080-200-20-25=835 and the list top lands at 855.
-        If (P.Y + Me.Height + Me.ItemList.Height + 25) > System.Windows.Forms.Screen.FromControl(Me).Bounds.Height Then
-            P.Y = System.Windows.Forms.Screen.FromControl(Me).Bounds.Height - Me.ItemList.Height - Me.Height - 25
+        If (P.Y + Me.Height + Me.ItemList.Height + 25) > System.Windows.Forms.Screen.FromControl(Me).Bounds.Bottom Then
+            P.Y = System.Windows.Forms.Screen.FromControl(Me).Bounds.Bottom - Me.ItemList.Height - Me.Height - 25
         End If
         ' Aligns the right edge of the list with the right edge of the control, so a list wider
         ' than the control extends to the left.
@@ -244,10 +246,11 @@ Public Class DropDown2 : Inherits cB_USER
                     Call Me.Add(s_Font, Nothing, s_Font, -1, s_Font)
                 Next
                 Call Add(Ü("Regular_Fonts"), Nothing, "", -1, "Segoe UI", Color_Blau, 0, False)
-                Dim P As New System.Drawing.Text.InstalledFontCollection
-                For Each F As FontFamily In P.Families
-                    Call Me.Add(F.Name, Nothing, F.Name, -1, F.Name)
-                Next
+                Using P As New System.Drawing.Text.InstalledFontCollection
+                    For Each F As FontFamily In P.Families
+                        Call Me.Add(F.Name, Nothing, F.Name, -1, F.Name)
+                    Next
+                End Using
             Case DataDialogType.Ports ' Alle COM-Ports
                 For Each S As String In System.IO.Ports.SerialPort.GetPortNames
                     Call Me.Add(S, Nothing, S)
@@ -297,6 +300,7 @@ Public Class DropDown2 : Inherits cB_USER
             Case DataDialogType.Presets ' Items
                 Dim L As List(Of String) = Split_Str(Me.Items, ";", False, False)
                 For Each S As String In L
+                    Dim I_S As Integer = L.IndexOf(S)
                     Dim Z As String
                     ' An entry containing a double quote is shown literally, with the quotes
                     ' removed. Otherwise its own translation is used if it exists and is not
@@ -309,7 +313,7 @@ Public Class DropDown2 : Inherits cB_USER
                         Z = Ü(ToolTipText + "_" + S)
                     End If
                     ' Tag_S is the raw entry and Tag_I its position in Items.
-                    Call Add(Z, Nothing, S, L.IndexOf(S))
+                    Call Add(Z, Nothing, S, I_S)
                 Next
             Case DataDialogType.Paramset
                 For Each S As String In TLS.PS_List("LIST_ALL")
