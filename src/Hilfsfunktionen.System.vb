@@ -83,6 +83,7 @@ Module Hilfsfunktionen
                 Process.Start(New ProcessStartInfo(Exe, D) With {.WindowStyle = ProcessWindowStyle.Normal})
             End If
         Catch ex As Exception
+            MsgBox("Das CNC-Programm konnte nicht gestartet werden..." + vbCrLf + ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -99,18 +100,21 @@ Module Hilfsfunktionen
             RK = RK.OpenSubKey("FTDIBUS")
             For Each S In RK.GetSubKeyNames
                 Dim RK2 = RK.OpenSubKey(S + "\0000\Device Parameters")
-                If RK2.GetValue("PortName").ToString = CNC.Port Then
+                If RK2 IsNot Nothing AndAlso CStr(RK2.GetValue("PortName")) = CNC.Port Then
                     DebugPrint("FTDI PORT Latency is " & RK2.GetValue("LatencyTimer") & "ms")
                     If RK2.GetValue("LatencyTimer").ToString <> "2" Then
                         ' The machine connection is stopped around the change and reinitialised
                         ' afterwards.
                         CNC.Stoppen(False)
-                        ' The key is under HKLM, so the write goes through reg.exe with the
-                        ' "runas" verb, which needs elevation. WaitForExit keeps the re-read below
-                        ' from running early.
-                        Process.Start(New ProcessStartInfo With {.Verb = "runas", .FileName = "reg.exe", .Arguments = "ADD """ + RK2.ToString + """ /v LatencyTimer /t REG_DWORD /d 0x02 /f"}).WaitForExit()
-                        DebugPrint("FTDI PORT Latency changed to " & RK2.GetValue("LatencyTimer") & "ms")
-                        CNC.Init()
+                        Try
+                            ' The key is under HKLM, so the write goes through reg.exe with the
+                            ' "runas" verb, which needs elevation. WaitForExit keeps the re-read below
+                            ' from running early.
+                            Process.Start(New ProcessStartInfo With {.Verb = "runas", .FileName = "reg.exe", .Arguments = "ADD """ + RK2.ToString + """ /v LatencyTimer /t REG_DWORD /d 0x02 /f"}).WaitForExit()
+                            DebugPrint("FTDI PORT Latency changed to " & RK2.GetValue("LatencyTimer") & "ms")
+                        Finally
+                            CNC.Init()
+                        End Try
                     End If
                     Return RK2.GetValue("LatencyTimer").ToString = "2"
                 End If
