@@ -23,7 +23,9 @@ Public Class PixelBitmap
         ' input is used as it is, not copied, so Save and Save_Array dispose the caller's bitmap.
         If B.PixelFormat <> PixelFormat.Format24bppRgb Then
             Source = New Bitmap(B.Width, B.Height, PixelFormat.Format24bppRgb)
-            Drawing.Graphics.FromImage(Source).DrawImage(B, 0, 0)
+            Using G As Drawing.Graphics = Drawing.Graphics.FromImage(Source)
+                G.DrawImage(B, 0, 0)
+            End Using
         Else
             Source = B
         End If
@@ -39,8 +41,19 @@ Public Class PixelBitmap
         If Unlock Then Source.UnlockBits(Data)
     End Sub
     Sub New(Datei As String)
-        Me.New(Bitmap.FromFile(Datei))
+        Me.New(Load24(Datei))
     End Sub
+    Private Shared Function Load24(Datei As String) As Bitmap
+        Dim I As Bitmap = CType(Bitmap.FromFile(Datei), Bitmap)
+        If I.PixelFormat = PixelFormat.Format24bppRgb Then Return I
+        Using I
+            Dim B As New Bitmap(I.Width, I.Height, PixelFormat.Format24bppRgb)
+            Using G As Drawing.Graphics = Drawing.Graphics.FromImage(B)
+                G.DrawImage(I, 0, 0)
+            End Using
+            Return B
+        End Using
+    End Function
     ''' <summary>
     ''' The pixel accessors assume 3 bytes per pixel, so they fit only the default format. Init -1
     ''' leaves all bytes zero. Any other value must be 0 to 255 and is written to every byte, so 255
