@@ -97,8 +97,11 @@ Public Module IO_funktionen
 
     Public Sub File_Rename(ByVal A As String, ByVal B As String)
         ' Done as an overwriting copy followed by a delete, so an existing B is replaced.
-        File_Copy(A, B)
-        File_Delete(A)
+        Try
+            IO.File.Copy(A, B, True)
+            File_Delete(A)
+        Catch ex As Exception
+        End Try
     End Sub
 
     Public Function File_Date(ByVal S As String) As String
