@@ -9,6 +9,9 @@ Public Class CellEditor : Inherits TextBox
     Public Sub New()
         AddHandler Global_Events.Translate, AddressOf Translate
     End Sub
+    Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
+    End Sub
 
     ''' <summary>
     ''' Number of text rows; Suggest_Height is this many rows high.

@@ -25,6 +25,14 @@ Public Class DropDown2 : Inherits cB_USER
         AddHandler Global_Events.Drop_Up, AddressOf Drop_Up_Event
         AddHandler Global_Events.Tool_Change, AddressOf Tool_Change_Event
     End Sub
+    Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
+        RemoveHandler Global_Events.Drop_Up, AddressOf Drop_Up_Event
+        RemoveHandler Global_Events.Tool_Change, AddressOf Tool_Change_Event
+        ' No Drop_Up broadcast reaches it any more, so an open list goes with it, and so does the
+        ' list itself.
+        If WND IsNot Nothing Then WND.Dispose() Else ItemList.Dispose()
+    End Sub
     Public Sub New(Name As String, CT As String, ST As String, LO As String, Optional Typ As DataDialogType = DataDialogType.Presets, Optional Parent As System.Windows.Forms.Control = Nothing, Optional Handler As [Delegate] = Nothing)
         Me.New()
         Me.Name = Name : Me.ControlText = CT : Me.ToolTipText = ST : Me.LayoutName = LO : Me.DropType = Typ

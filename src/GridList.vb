@@ -39,6 +39,9 @@ Public Class GridList : Inherits cB_USER
         Controls.Add(ScrollBar)
         AddHandler Global_Events.Translate, AddressOf Translate
     End Sub
+    Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
+    End Sub
 
 #Region " Rows "
 

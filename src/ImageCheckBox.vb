@@ -143,6 +143,9 @@ Public Class ImageCheckBox
     Private Sub Translate()
         Resize_Me()
     End Sub
+    Private Sub _D(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
+    End Sub
     Event Changed(e As eInfo)
     Private Sub Send_Change()
         Dim E As eInfo = New eInfo(Me, 0, 0, "") With {.Aktiv = Checked}

@@ -11,6 +11,9 @@ Public Class LabelControl : Inherits Label
     Public Sub New()
         AddHandler Global_Events.Translate, AddressOf Translate
     End Sub
+    Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
+    End Sub
 
     <System.ComponentModel.DisplayName("_01_CT")>
     Public Property ControlText As String = ""

@@ -20,6 +20,10 @@ Public Class NumericUpDownControl : Inherits cB_USER
         AddHandler Global_Events.Translate, AddressOf Show_Value
         AddHandler Global_Events.Unit_Change, AddressOf Show_Value
     End Sub
+    Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Show_Value
+        RemoveHandler Global_Events.Unit_Change, AddressOf Show_Value
+    End Sub
 
     Private _Unit As Unit2 = Unit2.None
     <System.ComponentModel.DisplayName("_10_Unit")>

@@ -35,6 +35,9 @@ Public Class _Slider :Inherits CustomPictureBox
 
             AddHandler Global_Events.Translate, AddressOf Translate
         End Sub
+        Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+            RemoveHandler Global_Events.Translate, AddressOf Translate
+        End Sub
 
         Dim _Min As Double = 0.0,
             _Max As Double = 100.0,
