@@ -117,7 +117,7 @@ Public Class c_Bogen
         Center += New _Punkt.Point4D(X, Y, 0, 0)
     End Sub
     Function Kreisbogenmitte() As _Punkt.Point4D
-        Kreisbogenmitte = _Punkt.Winkel_Abstand(Center, StartAngle + Anglespan() / 2.0, Radius)
+        Kreisbogenmitte = _Punkt.Winkel_Abstand(Center, (StartAngle + EndAngle) / 2.0, Radius)
     End Function
     Function Line() As _Linie.Segment2
         Line = New _Linie.Segment2(LastPoint, Point)
@@ -155,6 +155,7 @@ Public Class c_Halftoner : Implements IDisposable
     End Sub
     Sub Scale(W As Double, L As Double, Raster As Double)
         ' Raster must be set before Update, because Get_Params scales every parameter by it.
+        If Scaled IsNot Nothing Then Scaled.Dispose()
         Me.Raster = Raster : Scaled = BMP_Copy(Original, W / Raster, L / Raster, InterpolationMode.Low, False) : Abbild = New c_Byte_BMP(Scaled, 0) : Update()
     End Sub
     Sub Berechne_Punkte()
@@ -210,7 +211,8 @@ Public Class c_Halftoner : Implements IDisposable
 
             Dim Item As New Contour
             If Mode = HatchType.Lines Then
-                Iter_Line(Item, New _Punkt.Point4D(Start.X - DS, Start.Y, 0, 0), New _Punkt.Point4D(Start.X + DS * Frequenz, Start.Y, 0, 0), RM)
+                Iter_Line(Item, New _Punkt.Point4D(Start.X - DS, Start.Y, 0, 0), New _Punkt.Point4D(Start.X + DS, Start.Y, 0, 0), RM)
+                If Item.Count > 1 Then Konturen.Add(Item)
             Else
                 Dim Half_S_Mini As Integer = Math.Ceiling(DS / Frequenz / 2)
                 For X As Double = -Half_S_Mini To Half_S_Mini
@@ -281,8 +283,9 @@ Public Class c_Halftoner : Implements IDisposable
     End Sub
 
     Sub Prog_Punkte()
-        ' At least one point is required. Each Prog_Punkt ends at Q, so the next call starts
+        ' Without points nothing is cut. Each Prog_Punkt ends at Q, so the next call starts
         ' there.
+        If Punkte.Count = 0 Then Exit Sub
         Gcode.Anfahren(Punkte(0), False, False)
         For P = 0 To Punkte.Count - 2
             Prog_Punkt(Punkte(P), Punkte(P + 1))
