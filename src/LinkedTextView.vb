@@ -14,6 +14,9 @@ Public Class LinkedTextView
     DoubleBuffered = True
     AddHandler Global_Events.Translate, AddressOf Translate
   End Sub
+  Private Sub _DS(ByVal o As Object, ByVal e As EventArgs) Handles Me.Disposed
+    RemoveHandler Global_Events.Translate, AddressOf Translate
+  End Sub
 
 #Region "SIZES"
   Private Sub _VC(ByVal o As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
@@ -64,7 +67,9 @@ Public Class LinkedTextView
   Private Sub _P(ByVal o As Object, ByVal e As PaintEventArgs) Handles Me.Paint
 #If Not _Clean Then
     Check_ST()
-    e.Graphics.FillRectangle(New SolidBrush(BackColor), 0, 0, Width, Height)
+    Using BR As New SolidBrush(BackColor)
+      e.Graphics.FillRectangle(BR, 0, 0, Width, Height)
+    End Using
     Info = Renderer.Render(e.Graphics, Nothing, Width - PickInt(Scrollbars, W_Box, 0), 0, Doc, False, 0, -ScrollBar.Value * H_Def, Nothing, 1)
     ' Text 500 px high in a 210 px control with H_Def 20 gives Ceiling(290 / 20) = 15 steps.
     Adjust_Scrollbar(Ceiling((Info.Size.Y - Height) / H_Def))
@@ -149,7 +154,9 @@ Public Class LinkedTextView
 
     If IsDisposed Then Return Nothing
     Check_ST()
-    Return Renderer.Render(CreateGraphics, Nothing, DefaultSize.Width * ScaleFactor - PickInt(ScrollBar.Visible, ScrollBar.Width, 0), 0, Doc, True, 0, 0, Nothing, 1).Size
+    Using G As Graphics = CreateGraphics()
+      Return Renderer.Render(G, Nothing, DefaultSize.Width * ScaleFactor - PickInt(ScrollBar.Visible, ScrollBar.Width, 0), 0, Doc, True, 0, 0, Nothing, 1).Size
+    End Using
   End Function
 #End Region
 
