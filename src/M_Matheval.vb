@@ -43,7 +43,9 @@ Module M_Matheval
     Public Sub Insert_Vars(ByRef S As String)
         While Enthält_Alle(S, {"<", ">"})
             Dim V_Name = Zwischen(S, "<", ">", 0, 0)
+            Dim Before = S
             Replace_Me(S, "<" + V_Name + ">", GetOrDefault(Math_Vars, V_Name, 0))
+            If S = Before Then Exit While
         End While
     End Sub
 
