@@ -12,7 +12,7 @@ Partial Public Class MachiningItem
     End Function
     Public Sub HP_Calc()
         ' The axis is computed lazily. HP_Analyze leaves it empty when no symmetry axis is found.
-        If HalfpipeAxis.Count = 0 Then HP_Analyze()
+        If HalfpipeAxis.Count = 0 AndAlso Not HP_Analyze() Then Return
         Outline.Resize()
         OffsetOutline = Outline.Copy(False, False)
         Dim RM As New Rotation2D(-Winkel(HalfpipeAxis.Line(0)), HalfpipeAxis.First())
@@ -54,6 +54,8 @@ Partial Public Class MachiningItem
         ' Both path lists come from one HP_Calc call. They are built together whenever either one
         ' is missing.
         If HalfpipeRoughPaths Is Nothing OrElse HalfpipeFinishPaths Is Nothing Then HP_Calc()
+        ' Without a symmetry axis HP_Calc leaves both lists unset, so there is nothing to cut.
+        If HalfpipeRoughPaths Is Nothing OrElse HalfpipeFinishPaths Is Nothing Then Exit Sub
         Dim Fly_Low As Boolean = False
         With Globale_Variablen.Gcode
             If Finishing Then
@@ -217,13 +219,15 @@ next_kl2:
         Return False
     End Function
     Public Sub HP_Paint(G As Graphics)
+        If HalfpipeAxis.Count = 0 Then Exit Sub
 
         Dim AX As _Linie.Segment2 = _Linie.Senkrechte(HalfpipeAxis.Line(0), HalfpipeAxis.First())
         ' The gradient runs across the axis. The triangular blend at 0.5 puts the end colour in
         ' the middle and the start colour at both edges.
-        Dim GB As New System.Drawing.Drawing2D.LinearGradientBrush(Umrechnungen.P2SS(AX.StartPoint), Umrechnungen.P2SS(AX.EndPoint), PickColor(Selected, Color.LightSalmon, Color.LightGray), PickColor(Selected, Color_Rot, Color.DimGray))
+        Using GB As New System.Drawing.Drawing2D.LinearGradientBrush(Umrechnungen.P2SS(AX.StartPoint), Umrechnungen.P2SS(AX.EndPoint), PickColor(Selected, Color.LightSalmon, Color.LightGray), PickColor(Selected, Color_Rot, Color.DimGray))
         GB.SetBlendTriangularShape(0.5F)
         m_Paint.Fill_Polygon(G, GB, HP_Screen.Points)
+        End Using
 
         HalfpipeAxis.Paint(G, Pen_Thick_Dashed_Blau, False)
 
