@@ -32,6 +32,7 @@ Partial Public Class MachiningItem
                     OffsetOutline = Calc_Kontur(R)
 
                 End If
+                Dim Rough_Too_Tight As Boolean = Too_Tight
 
                 ' The finish contour uses the plain finish radius without allowance. OffsetOutline
                 ' also includes Schlichtzugabe_Ist through Offsetradius.
@@ -58,6 +59,7 @@ Partial Public Class MachiningItem
                     End If
                     Check_Fase()
                 End If
+                Too_Tight = Too_Tight OrElse Rough_Too_Tight
 
                 If S Then RoughSegments = Create_Segments(OffsetOutline)
                 If S AndAlso FinishTool <> "" Then FinishSegments = Create_Segments(FinishOutline)
@@ -939,7 +941,7 @@ Next_Level:
             .Set_FS(T, Schlichten, False)
             ' For helix radii below half the tool radius the feed shrinks by sqrt(R / T_R).
             ' Example: R 0.75 with T_R 3 gives × 0.5.
-            If R < T_R(T) * 0.5 Then .Change_F(-1, T_F(RoughTool, False, False) * Math.Sqrt(R / T_R(T)))
+            If R < T_R(T) * 0.5 Then .Change_F(-1, T_F(T, Schlichten, False) * Math.Sqrt(R / T_R(T)))
             KTD_Start(R, T, Z_Start)
             Helix_2_Level(T, Schlichten, Startpunkt(), R, Z_End, 0, True, 1000)
             .After_Down(T)
@@ -1065,7 +1067,7 @@ Next_Level:
                 ' radius to R while Z rises from end depth to Tiefe_Start, tracing a quarter
                 ' circle.
                 Dim W As Double = (90 / N) * I
-                Bogenüberleitung(CC, Cos(W) * (CC.Radius - R) + R, Tiefe_Ist - (Sin(W) * Tiefe_Ist))
+                Bogenüberleitung(CC, Cos(W) * (CC.Radius - R) + R, Tiefe_End() - (Sin(W) * Tiefe_Ist))
             Next
             .G00_Sicher(FlyLow)
         End With
