@@ -9,7 +9,7 @@ Partial Public Class mw
     Public Sub HandleCommand(ByVal e As eInfo)
         If EV_Filter(e, "MW_") Then Exit Sub
 
-        ' An exception in any branch ends handling of this event without a message, and the checks
+        ' An exception in any branch ends handling of this event with a message, and the checks
         ' after it are not reached.
         Try
             With e
@@ -335,7 +335,7 @@ Partial Public Class mw
                 End If
             End With
         Catch ex As Exception
-
+            MessageDialog.MSG(ex.Message)
         End Try
     End Sub
 
