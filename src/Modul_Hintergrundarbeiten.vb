@@ -21,20 +21,23 @@ Module Hintergrundarbeiten
             K = Pop_CC()
             CAM_MSG("Carve_Progress", {CStr(CC_Stack.Count)}, Double.MinValue, False)
         End SyncLock
-        CC_Item = New MachiningItem(ContourKind.Carve,
+        CC_Item = Nothing
+        Try
+            CC_Item = New MachiningItem(ContourKind.Carve,
                          K,
                          True, 0, False, False, "", Double.MinValue, "")
-
-        SyncLock CC_Lock
-            ' Removed only after the item is built. Until then, CC_Complete still sees a non-empty
-            ' stack.
-            CC_Stack.Remove(K)
-        End SyncLock
+        Finally
+            SyncLock CC_Lock
+                ' Removed only after the item is built or has failed. Until then, CC_Complete still
+                ' sees a non-empty stack.
+                CC_Stack.Remove(K)
+            End SyncLock
+        End Try
     End Sub
 
     Private Sub CC_Complete() Handles CarveWorker.RunWorkerCompleted
         Try
-            OBJ.Items.Add(CC_Item)
+            If CC_Item IsNot Nothing Then OBJ.Items.Add(CC_Item)
             MW.Update_MW()
             Suggest_Repaint(False)
 
@@ -114,6 +117,7 @@ End Class
 Module Sound
     Dim Beep_Hz As Integer = 1000, Beep_L As Integer = 50
     Dim Beep_Counter As Integer = 0
+    Dim Speaker As Speech.Synthesis.SpeechSynthesizer
     Private Sub Do_Beep()
         Console.Beep(Beep_Hz, Beep_L)
         Beep_Counter -= 1
@@ -132,8 +136,8 @@ Module Sound
     Public Sub Speak(S As String, Optional S2 As String = "")
         If Not CNC.MISC.Sound Then Exit Sub
         Try
-            Dim SS As New Speech.Synthesis.SpeechSynthesizer
-            SS.SpeakAsync(Ü("Voice_" & S) & " " & Ü("Voice_" & S2))
+            If Speaker Is Nothing Then Speaker = New Speech.Synthesis.SpeechSynthesizer
+            Speaker.SpeakAsync(Ü("Voice_" & S) & " " & Ü("Voice_" & S2))
         Catch ex As Exception
         End Try
     End Sub
