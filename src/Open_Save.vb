@@ -16,8 +16,8 @@ Module Open_Save
         ' replaced by the value stored in the file.
         F.IOInt(Lesbar_ab)
         ' Versions are stored times 1000, so 12000 is shown as 12.000.
-        If F.Version < 12000 Then MessageDialog.MSG("MSG_File_Version_Old", {Format(F.Version / 1000, "0.000")}, True) : Exit Sub
-        If Version.c_Build_Int < Lesbar_ab Then MessageDialog.MSG("MSG_File_Version_New", {Format(F.Version / 1000, "0.000"), Format(Version.c_Build, "0.000")}, True) : Exit Sub
+        If F.Version < 12000 Then MessageDialog.MSG("MSG_File_Version_Old", {Format(F.Version / 1000, "0.000")}, True) : F.Close() : Exit Sub
+        If Version.c_Build_Int < Lesbar_ab Then MessageDialog.MSG("MSG_File_Version_New", {Format(F.Version / 1000, "0.000"), Format(Version.c_Build, "0.000")}, True) : F.Close() : Exit Sub
 
         ' Taken before anything is read, so it covers only the existing items and drawing. Merged
         ' content is placed to the right of it.
@@ -187,6 +187,8 @@ Module Open_Save
             F.Close()
         Else
             F.Close()
+            modul_paint.Screen.Suppress = False
+            If Not CBool(PM) Then AM_Start(MachiningMode.Selektieren)
             Exit Sub
         End If
         mw.Shift(-10000, -10000)
