@@ -79,7 +79,7 @@ Public Module ArcTools
     End Sub
 
     ''' <summary>
-    ''' The radius grows by 1 per pass starting at 6. ArcTable is emptied after each pass.
+    ''' A single pass is made with radius 6. ArcTable is emptied after the pass.
     ''' </summary>
     Public Sub Calc_Kreise()
         Dim R As Double = 5
@@ -103,6 +103,7 @@ Public Module ArcTools
                 Next
             End If
             ArcTable.Clear()
+            Exit While
         End While
     End Sub
 End Module
