@@ -196,6 +196,7 @@ Public Class ParameterSet
 		Copy = New ParameterSet
 
 		Copy.Name = Name
+		Copy.Base = Base
 
 		For I As ToolProperty = ToolProperty.None To ToolProperty.Last - 1
 
