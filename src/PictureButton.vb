@@ -17,6 +17,7 @@ Public Class PictureButton
     End Sub
 
     Sub New(Name As String, CT As String, ST As String, SZ As Size, LO As String, Optional Pic As String = "", Optional V As Boolean = True, Optional Parent As Form = Nothing)
+        Me.New()
         ' An empty tooltip falls back to the control name.
         If ST = "" Then ST = Name
         Me.Name = Name
@@ -33,6 +34,7 @@ Public Class PictureButton
     End Sub
 
     Sub New(Name As String, CT As String, ST As String, Optional Pic As String = "", Optional X As Integer = -1, Optional Y As Integer = -1, Optional W As Integer = -1, Optional H As Integer = -1, Optional Parent As Form = Nothing, Optional Handler As [Delegate] = Nothing)
+        Me.New()
         Me.Name = Name
         U(Me, X, Y, W, H, TriState.UseDefault, TriState.UseDefault, Nothing, Nothing, "NONE")
         Me.ControlText = CT
@@ -145,6 +147,7 @@ Public Class PictureButton
         End If
     End Sub
     Private Last_ID As String = ""
+    Private Last_Copy As Bitmap = Nothing
     Sub Render_Pic(Aktiv As Boolean, Inaktiv As Boolean, Highlight As Boolean)
         Dim T = Text
         If Text = "" AndAlso Not Get_Props.No_Text Then T = Ü(ToolTipText).Trim
@@ -171,7 +174,10 @@ Public Class PictureButton
 
         End If
         ' Draw on a copy so the caption never ends up in the cached bitmap.
-        Picture = New Bitmap(Picture)
+        Dim Copy = New Bitmap(Picture)
+        Picture = Copy
+        If Last_Copy IsNot Nothing Then Last_Copy.Dispose()
+        Last_Copy = Copy
         Dim G = BMP_HQ_Graphics(Picture)
         Dim MS = G.MeasureString(T, Font, Width)
         Dim MS2 = G.MeasureString("A", Font, Width)
@@ -198,6 +204,8 @@ Public Class PictureButton
         G.DrawPath(Pen_Fixed_Border, GP)
         Renderer.Render(G, H - 1, 1, Aktiv, SplitPartAsDouble(PictureSpec, 1, ";", 0), 1000, 1000)
         G.Dispose()
+        LGB.Dispose()
+        GP.Dispose()
         Return BMP
     End Function
     Sub UpdatePicture()
@@ -235,6 +243,9 @@ Public Class PictureButton
     End Sub
     Private Sub Translate()
         Resize_Me()
+    End Sub
+    Private Sub _DI(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
     End Sub
     Event Changed(e As eInfo)
     Private Sub Send_Change(Button As MouseButtons)
