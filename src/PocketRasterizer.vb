@@ -194,7 +194,7 @@ Public Class PocketRasterizer
                     ' per candidate.
                     For x = bestkreis.X - 20 To bestkreis.X + 20
                         For y As Double = bestkreis.Y - 20 To bestkreis.Y + 20
-                            If GetPixelState(x, y) = EdgePolicy.Pocket AndAlso Check_Radius(x, y, bestkreis.Radius + 1) Then
+                            If G_Safe(x, y) = EdgePolicy.Pocket AndAlso Check_Radius(x, y, bestkreis.Radius + 1) Then
                                 bestkreis = New _Punkt.Point4D(x, y, 0, bestkreis.Radius + 1)
                             End If
                         Next
