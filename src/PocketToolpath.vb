@@ -113,7 +113,7 @@ Public Class PocketToolpath
         Dim H As _Hash = New _Hash
         H.H(T1)
         H.H(TR)
-        H.H(T_DR, T_D1, TR_Zu, T1_Zu, Zugabe, RM.Angle)
+        H.H(T_DR, T_D1, TR_Zu, T1_Zu, Zugabe, RM.Angle, Item.Carve_T_Breite)
 
         For Each X In K
             X.Hash(H)
@@ -197,6 +197,12 @@ Public Class PocketToolpath
             H.H(X.Freifräsungen)
         Next
 
+        ' Ist das Vorräumwerkzeug nicht kleiner als das Hauptwerkzeug, wird nur mit einem Werkzeug geräumt
+        If Not Singletool() AndAlso T_D1 >= T_DR Then
+            Item.ReserveTool = ""
+            TR = ""
+        End If
+
         ' The lock keeps other calculations from reading a cache file while it is being written.
         ' On a hit, Serialize fills Contours and Wall_Lima from the file.
         SyncLock File_Access_Lock
@@ -213,12 +219,6 @@ Public Class PocketToolpath
 
         ' Fräsbahnen für Wände berechnen
         Wall_Lima = New _Lima(K, 50.0)
-
-        ' Ist das Vorräumwerkzeug nicht kleiner als das Hauptwerkzeug, wird nur mit einem Werkzeug geräumt
-        If Not Singletool() AndAlso T_D1 >= T_DR Then
-            Item.ReserveTool = ""
-            TR = ""
-        End If
 
         If Singletool() Then
             Dim RK As New c_Räumkontur(T1, 1, RM.Rotate(Item.List_Fräsbahnen), RM.Rotate(Item.List_Offsetkonturen(0.15, T1)))
@@ -449,7 +449,7 @@ Public Class PocketToolpath
 
 
             For Each TIEFE In Item.Z_Levels(.Title, False, False, -1.0)
-                If Gcode.Escape Then Exit Sub
+                If Gcode.Escape Then Exit For
 
                 Dim Is_First As Boolean = True
 
