@@ -1873,7 +1873,7 @@ Partial Class PostProcessorDialog
         Me.PP_UD_Order_N.BackColor = System.Drawing.Color.White
         Me.PP_UD_Order_N.ControlText = ""
         Me.PP_UD_Order_N.Custom_Format = ""
-        Me.PP_UD_Order_N.Def = 8.0R
+        Me.PP_UD_Order_N.Def = 1.0R
         Me.PP_UD_Order_N.Inc = -1.0R
         Me.PP_UD_Order_N.LayoutName = "Y=4;X=9;ALIGN=L"
         Me.PP_UD_Order_N.Location = New System.Drawing.Point(640, 60)
