@@ -51,11 +51,12 @@ Module Programming
                         Gcode.Special_Formatter()
                         Textfiles.Write_Textdatei(D_Save.FileName, Gcode.Code, PP.Encoder)
                         ' The external postprocessor gets the quoted output path. A failure to
-                        ' launch it is ignored.
+                        ' launch it is reported to the user.
                         If PP.ExternalPostProcessor <> "" Then
                             Try
                                 Process.Start(PP.ExternalPostProcessor, """" + D_Save.FileName + """")
                             Catch ex As Exception
+                                MessageDialog.MSG("MSG_Ext_PP_Start", {PP.ExternalPostProcessor})
                             End Try
                         End If
                         If CNC_Starten Then
