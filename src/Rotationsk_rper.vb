@@ -45,6 +45,7 @@ Public Class c_Rotationskörper
             Next
         End With
         If Konturen.Count > 2 Then DebugPrint("Zu viele Konturen", "", "", "", "", "", "", "", "", "", "", "") : Exit Sub
+        If Konturen.Count < 2 Then Exit Sub
         Objekt_Original = Konturen.First
         If Konturen.Count = 2 Then F = Konturen.Last
         ' With two contours, the one with the lower bounding-box bottom becomes the part and the
@@ -169,7 +170,7 @@ Public Class c_Rotationskörper
             FC(i * 2) = F.Points(i)
             FC(i * 2 + 1) = Scale_Mirror(F.Points(i), -1, 1, Nothing)
         Next
-        Dim FL(F.Count * 2 - 2) As Segment2
+        Dim FL(F.Count * 2 - 3) As Segment2
         For i = 0 To F.Count - 2
             FL(i * 2) = F.Line(i)
             FL(i * 2 + 1) = F.Line(i)
