@@ -137,6 +137,7 @@ Public Class c_Schrift
     ''' </summary>
     Public Sub OS(F As BIN_F)
         If Not F.Invalid Then
+            Try
             If F.R Then
                 For i = 0 To F.R_I - 1
                     BS.Add(New c_Char(F))
@@ -154,7 +155,9 @@ Public Class c_Schrift
                     X.OS(F)
                 Next
             End If
-            F.Close()
+            Finally
+                F.Close()
+            End Try
         End If
     End Sub
 
@@ -324,9 +327,11 @@ Public Class c_Schrift
             Dim Brush As Graphics = Graphics.FromImage(BIT)
             Brush.Clear(Color.White)
             Brush.DrawString(Text, FNT, Brushes.Black, Border, Border)
+            Brush.Dispose()
             SBB = New c_SBB(BIT)
             BIT.Dispose()
         Loop Until SBB.Check_Border()
+        FNT.Dispose()
 
         Return SBB
     End Function

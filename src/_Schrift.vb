@@ -79,27 +79,31 @@ Public Class _Schrift
     Public Sub ReadFontData(ByVal F As BinaryFile)
         If F.Invalid Then Exit Sub
 
-        If F.IsReading Then
-            For i = 0 To F.ReadInt() - 1
-                Chars.Add(New _Char(F, False))
-            Next i
+        ' A file that fails to read is closed too.
+        Try
+            If F.IsReading Then
+                For i = 0 To F.ReadInt() - 1
+                    Chars.Add(New _Char(F, False))
+                Next i
 
-            ' Kernings follow the letters, in the same order they are written below.
-            For i = 0 To F.ReadInt() - 1
-                Kernings.Add(New c_Kerning(F))
-            Next i
-        Else
-            F.IOInt(Chars.Count)
-            For Each B In Chars
-                B.Load(F, False)
-            Next B
+                ' Kernings follow the letters, in the same order they are written below.
+                For i = 0 To F.ReadInt() - 1
+                    Kernings.Add(New c_Kerning(F))
+                Next i
+            Else
+                F.IOInt(Chars.Count)
+                For Each B In Chars
+                    B.Load(F, False)
+                Next B
 
-            F.IOInt(Kernings.Count)
-            For Each K In Kernings
-                K.OS(F)
-            Next K
-        End If
-        F.Close()
+                F.IOInt(Kernings.Count)
+                For Each K In Kernings
+                    K.OS(F)
+                Next K
+            End If
+        Finally
+            F.Close()
+        End Try
     End Sub
 
     Public Sub Delete_Font(ByVal FI As _Font)
@@ -319,6 +323,7 @@ Public Class _Schrift
                 Dim trace = New BitRaster(BMP)
 
                 If trace.Check_Border() Then
+                    Drawing_Font.Dispose()
                     Return trace
                 End If
             End Using
