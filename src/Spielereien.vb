@@ -56,6 +56,7 @@ Module Spielereien
             Dim TW As New Textfile_Writer("d:\temp\Kontur.csv", TextEncoding.ASCII)
             Debugkonturen.Add(K)
             Dim C As Double = 0
+            Dim NW As Integer = 0
             Do
                 For ZC As Integer = 0 To 10000
                     C += 1
@@ -71,9 +72,12 @@ Module Spielereien
                 Next
                 Neuzeichnen(PreviewOptimization.Normal, "")
                 K.Resize()
+                Dim NP As Integer = 0
                 For Each P3 In K.Points
-                    TW.WriteLine(_Punkt.To_Str(P3, "XY_CSV"))
+                    NP += 1
+                    If NP > NW Then TW.WriteLine(_Punkt.To_Str(P3, "XY_CSV"))
                 Next
+                NW = NP
 30:             If KEY_P(Keys.Space, True, False) Then GoTo 20
                 If KEY_P(Keys.Enter, True, False) Then TW.Close() : GoTo 10
                 If KEY_P(Keys.Escape, True, False) Then TW.Close() : Exit Sub
