@@ -270,7 +270,7 @@ Public Class StlBitmap
                 Next
                 ' Job is Nothing when the parameterless constructor was used, as in Calc_Halfpipe.
                 ' No allowance is added then.
-                If Not Job Is Nothing Then
+                If Not Job Is Nothing AndAlso Max > -32768 Then
                     FinalHeights(X)(Y) = Max + Job.Aufmass * 100
                 Else
                     FinalHeights(X)(Y) = Max
@@ -313,7 +313,7 @@ Public Class StlBitmap
                     If S10 > Max2 Then Max2 = S10
                 Next
             Next
-            If Job IsNot Nothing Then
+            If Job IsNot Nothing AndAlso Max2 > -32768 Then
                 FinalHeights(X)(Y) = Max2 + Job.Aufmass * 100
             Else
                 FinalHeights(X)(Y) = Max2
@@ -349,7 +349,7 @@ Public Class StlBitmap
                     While R(A + 1) : A += 1 : End While
                     Dim Z0 As Double = K.Points(I - 1).Z
                     Dim Dz As Double = K.Points(A + 1).Z - Z0
-                    Dim SW As Double = A - I + 1
+                    Dim SW As Double = A - I + 2
                     For J = I To A
                         K.Points(J).Z = Z0 + (J - I + 1) / SW * Dz
                     Next
