@@ -154,6 +154,7 @@ Public Class StlModel
                 Threads.Run_Escapable(New System.Threading.Thread(AddressOf Fred.Run))
                 If ESC Then Exit Sub
             Catch ex As Exception
+                Throw
             End Try
             '2nd Side
             If Blockbearbeitung AndAlso Beidseitig Then
@@ -170,11 +171,12 @@ Public Class StlModel
                 Try
                     Fred = New Exec_Fred(Me, Schruppen, Z_Minus_Max_Diam, Border_Rough, False)
                     Threads.Run_Escapable(New System.Threading.Thread(AddressOf Fred.Run))
-                    If ESC Then Exit Sub
+                    If ESC Then Rotate(0, 180, 0) : Mirror_Tabs() : Exit Sub
                     Fred = New Exec_Fred(Me, Schlichten, Z_Minus_Max_Diam, Border_Finish, True)
                     Threads.Run_Escapable(New System.Threading.Thread(AddressOf Fred.Run))
-                    If ESC Then Exit Sub
+                    If ESC Then Rotate(0, 180, 0) : Mirror_Tabs() : Exit Sub
                 Catch ex As Exception
+                    Rotate(0, 180, 0) : Mirror_Tabs() : Throw
                 End Try
                 Gcode.Prog_End()
                 Write_Textdatei(Block_Filename(2), Gcode.Code, PP.Encoder)
@@ -440,6 +442,7 @@ Again:
         Dim RM As New RotationMatrix3D(X, Y, Z, Nothing)
         For Each V As _Vertex In Vertices
             V.First = RM.Transform(V.First) : V.Second = RM.Transform(V.Second) : V.Third = RM.Transform(V.Third)
+            V.Normal = RM.Transform(V.Normal)
         Next
         Normalisieren()
     End Sub
