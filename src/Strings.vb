@@ -472,6 +472,7 @@ Module Strings
         If Ind1 = -1 Then Return ""
         For i = 0 To Number - 1
             Ind1 = S.IndexOf(Von, Ind1 + 1)
+            If Ind1 = -1 Then Return ""
         Next
         Dim Ind2 = S.IndexOf(Bis, Ind1 + 1)
         If Ind1 = -1 OrElse Ind2 = -1 Then Return ""
