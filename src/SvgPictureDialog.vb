@@ -19,7 +19,14 @@ Public Class SvgPictureDialog
         Next
         ' Puts the add button at least one row below the last icon row.
         Btn_Add_SVG_Pic.LYO = "X=1;Y=" & SY + 1 & ";L=5"
+        RemoveHandler Global_Events.Change, AddressOf _C
         AddHandler Global_Events.Change, AddressOf _C
+    End Sub
+
+
+    Private Sub _VC() Handles Me.VisibleChanged
+        RemoveHandler Global_Events.Change, AddressOf _C
+        If Me.Visible Then AddHandler Global_Events.Change, AddressOf _C
     End Sub
 
 
