@@ -58,7 +58,9 @@ Public Class TabStrip
         Sonstige.Make_HQ(G)
         Dim Y As Integer = Top_Margin()
         Dim X As Integer = Tab_Width()
-        G.FillRectangle(New SolidBrush(Me.BackColor), 0, 0, Me.Width, Me.Height)
+        Using BG As New SolidBrush(Me.BackColor)
+            G.FillRectangle(BG, 0, 0, Me.Width, Me.Height)
+        End Using
         ' Only the first Max_Tabs entries are drawn.
         For I As Integer = 0 To Min(Max_Tabs - 1, Items.Count - 1)
             ' Only the drawn text goes through Ü. SEL_TAB and the Changed event carry the entry as
@@ -85,8 +87,10 @@ Public Class TabStrip
                                  New _Punkt.Point4D(XR, YB, 0, 0),
                                  New _Punkt.Point4D(XL, YB, 0, 0),
                                  New _Punkt.Point4D(XL, YT, 0, 0)})
-                G.FillPath(New SolidBrush(Tabcolor), K_2_Box(K, Nothing, 0))
-                G.DrawPath(Pen_Fixed_Border, K_2_Box(K, Nothing, 0))
+                Using TB As New SolidBrush(Tabcolor), P = K_2_Box(K, Nothing, 0)
+                    G.FillPath(TB, P)
+                    G.DrawPath(Pen_Fixed_Border, P)
+                End Using
             End If
             ' Rows are H_Def apart starting at Top_Margin, and _MD relies on the same spacing.
             G.DrawString(Text, Me.Font, Brush, Xt, IntHelpers.Post_Inc(Y, H_Def, Integer.MaxValue))
@@ -117,7 +121,7 @@ Public Class TabStrip
         Dim I As Integer = Math.Ceiling((e.Y - Top_Margin()) / H_Def) - 1
         ' Clicks right of the tab column are ignored. Clicking the tab that is already selected
         ' raises no event.
-        If e.X < Tab_Width() AndAlso IntHelpers.I_Range(I, Items) Then
+        If e.X < Tab_Width() AndAlso IntHelpers.I_Range(I, Items) AndAlso I < Max_Tabs Then
             If I <> Me.SEL_IDX Then
                 Me.SEL_IDX = I
                 Me.SEL_TAB = Items(I)
@@ -129,6 +133,10 @@ Public Class TabStrip
 
     Private Sub _VC(o As Object, e As EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then Resize_Me()
+    End Sub
+
+    Private Sub _DS(o As Object, e As EventArgs) Handles Me.Disposed
+        RemoveHandler Global_Events.Translate, AddressOf Translate
     End Sub
 
     Public Function Suggest_Width() As Integer
