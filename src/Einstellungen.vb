@@ -114,7 +114,10 @@ Public Module Einstellungen
         If File_List.Count > 10 Then File_List.RemoveRange(10, File_List.Count - 10)
 
         With mw.MW_MNU_Last_Files.DropDownItems
+            ' The old items are disposed, which takes them off the global Translate event.
+            Dim Old_Items = .Cast(Of ToolStripItem).ToList()
             .Clear()
+            For Each OI In Old_Items : OI.Dispose() : Next
             For I = 0 To File_List.Count - 1
                 ' The path in quotes is shown as it is, without translation.
                 .Add(New TipMenuItem("MW_MNU_Recent_File", CStr(I), Chr(34) & File_List(I) & Chr(34)))

@@ -11,6 +11,11 @@ Public Class TipMenuItem : Inherits ToolStripMenuItem
         AddHandler Global_Events.Translate, AddressOf Translate
     End Sub
 
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then RemoveHandler Global_Events.Translate, AddressOf Translate
+        MyBase.Dispose(disposing)
+    End Sub
+
     ''' <summary>
     ''' Me.New runs first so the Translate handler is attached. The closing Translate call sets Font
     ''' and Text at once, without waiting for a global event.
