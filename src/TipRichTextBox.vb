@@ -15,6 +15,11 @@ Public Class TipRichTextBox : Inherits RichTextBox
         Update_Font(Me, 1, False)
     End Sub
 
+    Protected Overrides Sub Dispose(disposing As Boolean)
+        If disposing Then RemoveHandler Global_Events.Translate, AddressOf Translate
+        MyBase.Dispose(disposing)
+    End Sub
+
     ''' <summary>
     ''' Tab counts as input, so it is typed into the box instead of moving focus.
     ''' </summary>
