@@ -123,8 +123,8 @@ Public Class Tool2
         Copy.Items.Add(Items.First.Copy)
         If All_PS Then
             For i As Integer = 1 To Items.Count - 1
-                ' Later sets are rebuilt by name against the copied base instead of being copied.
-                Copy.Items.Add(New ParameterSet(Copy.Items.First, Items(i).Name))
+                ' Later sets are copied with their own values and re-pointed at the copied base below.
+                Copy.Items.Add(Items(i).Copy)
             Next
         End If
         Copy.Items(0).Items(ToolProperty.Name).Text = Name
