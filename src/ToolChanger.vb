@@ -58,7 +58,7 @@ Public Class ToolChanger
         Load_Tool(False, T, False, False)
         ' The socket is cleared before Unload_Tool runs, so Socket(Tool) returns -1 and the unload
         ' takes the manual path that prompts the operator to remove the tool.
-        Sockets(Socket(T)).Tool = Double.MinValue
+        If Socket(T) <> -1 Then Sockets(Socket(T)).Tool = Double.MinValue
         CncWindow.Update_Tool_List(False)
         Unload_Tool(False, False)
         CNC.Unlock()
@@ -79,7 +79,7 @@ Public Class ToolChanger
         CNC.Unlock()
     End Sub
     Public Function Free_Socket() As Integer
-        For I = 0 To Socket_Count - 1
+        For I = 0 To Min(Socket_Count - 1, UBound(Sockets))
             ' Returns -1 when all used sockets are full or Socket_Count is 0 or less.
             If Sockets(I).Tool = Double.MinValue Then Return I
         Next I
@@ -437,7 +437,7 @@ Public Class ToolChanger
                 Tool = T
             End If
             If Not ESC AndAlso Measure Then .TLS.Tool_Measure(True, False, Measure, No_Comp)
-            If Not No_Comp Then Compensate_Length(T)
+            If Not No_Comp AndAlso Not ESC Then Compensate_Length(T)
             If L Then .Unlock()
             CncWindow.Update_Tool_List(False)
         End With
