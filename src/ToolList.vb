@@ -97,7 +97,7 @@ Public Class ToolList
         DD_Performed = False
         E_Zeile = Get_Zeile(e.Y)
         E_T_Nr = Get_Tool_Nr(E_Zeile)
-        If e.Button = MouseButtons.Right AndAlso IntHelpers.I_Range(E_Zeile, 0, TLS.Count - 1) Then
+        If e.Button = MouseButtons.Right AndAlso IntHelpers.I_Range(E_Zeile, 0, TLS.Count - 1) AndAlso E_T_Nr < TLS.Count Then
             TLS.Tool = TLS.Index_2_Name(E_T_Nr)
             Drag_Start = e.Y
         Else
