@@ -26,8 +26,9 @@ Public Class ToolListDialog
     End Sub
     Private Sub OnGlobalForward(ByVal e As eInfo)
         If e.Name = "TLO_EDT_Path" AndAlso e.EVNT = UiEvent.M_Dn Then
-            D_Folder.ShowDialog()
-            TLO_EDT_Path.Text = D_Folder.SelectedPath
+            If D_Folder.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                TLO_EDT_Path.Text = D_Folder.SelectedPath
+            End If
         End If
     End Sub
     ''' <summary>
