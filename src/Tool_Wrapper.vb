@@ -256,7 +256,7 @@ Module Tool_Wrapper
             Case ToolType.Gravur : Return Min(T_R(T), Z * T_R2Z_Faktor(T))
             Case ToolType.Fase : Return Min(T_R(T), Z * T_R2Z_Faktor(T) + T_Tip_Dia(T) / 2)
             Case ToolType.Kugel : Return Kugel_Z2R(Z, T_R(T))
-            Case ToolType.Radius : Return Kugel_Z2R(Z, T_R_Edge(T)) + T_R(T) - T_Tip_Dia(T)
+            Case ToolType.Radius : Return Kugel_Z2R(Z, T_R_Edge(T)) + T_R(T) - T_R_Edge(T)
             Case ToolType.Kegel
                 Dim Ü As Point4D = Kegel_Übergangspunkt(T)
                 ' Below Ü.Y the ball tip applies. Above it, the flank applies, capped at the tool
