@@ -128,7 +128,7 @@ Public Class LabelControl : Inherits Label
         FWD(UiEvent.M_Dn)
     End Sub
     Private Sub E_MU(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
-        FWD(UiEvent.M_L_Up)
+        If e.Button = MouseButtons.Left Then FWD(UiEvent.M_L_Up)
     End Sub
     Private Sub E_ME(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
         If Not Me.Get_Props.No_Tip Then

@@ -27,8 +27,8 @@ Public Class CustomPictureBox : Inherits PictureBox
         FWD(UiEvent.M_Dn)
     End Sub
     Private Sub E_MU(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
-        ' Every button's release is forwarded as M_L_Up, since e.Button is not checked.
-        FWD(UiEvent.M_L_Up)
+        ' Only the left button's release is forwarded as M_L_Up.
+        If e.Button = MouseButtons.Left Then FWD(UiEvent.M_L_Up)
     End Sub
     Private Sub E_ME(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
         ' No_Tip suppresses only the tooltip. The event is still forwarded.
@@ -115,7 +115,7 @@ End Class
 
 ''' <summary>
 ''' Base for user controls, with the same forwarding as CustomPictureBox. Here the tooltip is shown
-''' without a No_Tip check.
+''' unless No_Tip is set.
 ''' </summary>
 Public Class cB_USER : Inherits UserControl
     Public Sub New()
@@ -124,10 +124,12 @@ Public Class cB_USER : Inherits UserControl
         ForwardEvent(UiEvent.M_Dn)
     End Sub
     Private Sub E_MU(ByVal o As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
-        ForwardEvent(UiEvent.M_L_Up)
+        If e.Button = MouseButtons.Left Then ForwardEvent(UiEvent.M_L_Up)
     End Sub
     Private Sub E_ME(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MouseEnter
-        Tip_Wrapper.Show(ToolTipText, "")
+        If Not Me.Get_Props.No_Tip Then
+            Tip_Wrapper.Show(ToolTipText, "")
+        End If
         ForwardEvent(UiEvent.M_Enter)
     End Sub
 
