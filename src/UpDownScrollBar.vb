@@ -36,6 +36,7 @@ Public Class UpDownScrollBar : Inherits CustomPictureBox
     Private Function Slider_Pos() As Integer
         ' This is the top arrow area plus the value's share of Range. Example: H 10, Range 160,
         ' Max 40 and Value 10 give 10 + 4 * 10 = 50. Paint returns early when Max is 0.
+        If Max = 0 Then Return H()
         Return H() + (Range() / Max) * _Value
     End Function
     '== Hover =======================================================================
