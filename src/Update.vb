@@ -38,7 +38,7 @@ Module Update
                     C = Remove(C, {"<ul>" + vbCrLf, "</ul>" + vbCrLf, "<br>"})
                     C = Strings.Replace(C, {"<b>", "<b class=""red"">", "</b>", "<li>", "</li>"}, {"[b]", "[br]", "[]", "[-]", "[]"})
                     C = Remove_Zwischen(C, "<"c, ">"c)
-                    C = C.Replace(vbLf, vbCrLf)
+                    C = C.Replace(vbCrLf, vbLf).Replace(vbLf, vbCrLf)
                     MessageDialog.MSG_Modal("MSG_Update", {CStr(akt), C})
                 End If
             End If
