@@ -160,7 +160,7 @@ Public Module _Linie
         ' is never zero.
         Dim B As Boolean = AbsDeltaX(L) > AbsDeltaY(L)
         Dim K1 As Double = SlopeRatio(L, B, 1.0)
-        Dim K2 As Double = SlopeRatio(M, B, -1.0)
+        Dim K2 As Double = SlopeRatio(M, B, Double.MaxValue)
         If Math.Abs(K1 - K2) < 0.00001 Then
             ' Equal slopes alone allow parallel offset lines; the slope of the longest endpoint
             ' connection must match too, so all four points lie on one line.
@@ -178,7 +178,7 @@ Public Module _Linie
         If DeltaX(M) = 0 AndAlso DeltaY(M) = 0 Then Return New Point4D(Double.MaxValue)
         Dim B As Boolean = AbsDeltaX(L) > AbsDeltaY(L)
         Dim D1 As Double = SlopeRatio(L, B, 1.0)
-        Dim D2 As Double = SlopeRatio(M, B, -1.0)
+        Dim D2 As Double = SlopeRatio(M, B, Double.MaxValue)
         If Math.Abs(D1 - D2) < 0.00001 Then
             Dim LL As Segment2 = Longest_Endpoint_Connection(L, M)
             If DeltaX(LL) = 0 AndAlso DeltaY(LL) = 0 Then Return New Point4D(Double.MaxValue)
