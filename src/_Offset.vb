@@ -21,6 +21,7 @@ Public Class _Offset
         H.H(CInt(Gravuroffsetrichtung))
         H.H(R)
         H.H(Umdrehen)
+        H.H(Fase)
         Me.Offset = m_Cache.Get_Cache_Kontur(H)
         ' An empty contour means a cache miss.
         If Offset.Count <= 0 Then
