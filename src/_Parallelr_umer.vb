@@ -6,6 +6,8 @@ Public Class _Parallelräumer
     Dim Items As List(Of MachiningItem)
     Dim T$ = ""
     Dim D# = 0.0#
+    ' The island and outline offsets appended at the end of the order in Prog_Pocket_Loadlimiting.
+    Dim Randanzahl% = 0
 
 #Region "Datenausgabe"
     Public ClearingContours As New List(Of Contour)
@@ -31,18 +33,23 @@ Public Class _Parallelräumer
     ''' closed here.
     ''' </summary>
     Public Sub Transfer(ByVal F As BinaryFile)
-        F.IOContours(ClearingContours)
-        F.IOArcContours(ArcClearingContours, False)
-        F.IOContours(Boundaries)
-        F.IOContours(Boundaysegments)
-        F.IOContour(Eintauchpunkt)
-        F.Close()
+        Try
+            F.IOContours(ClearingContours)
+            F.IOArcContours(ArcClearingContours, False)
+            F.IOContours(Boundaries)
+            F.IOContours(Boundaysegments)
+            F.IOContour(Eintauchpunkt)
+        Finally
+            F.Close()
+        End Try
     End Sub
 
 #End Region
 
     Private Sub Calc()
         Dim I = Item
+        ' Set once the paths are complete; a failure to write the cache file then keeps them.
+        Dim Berechnet As Boolean = False
         Try
             ' A hole with no islands whose outline is a full circle within tolerance becomes a
             ' circular pocket and is not cleared, so all output lists stay empty.
@@ -81,6 +88,7 @@ Public Class _Parallelräumer
                 Umdrehen_Me(ClearingContours)
                 Umdrehen_Me(Boundaysegments)
             End If
+            Berechnet = True
 
             SyncLock File_Access_Lock
                 Try
@@ -91,6 +99,12 @@ Public Class _Parallelräumer
                 End Try
             End SyncLock
         Catch ex As Exception
+            If Berechnet Then Exit Try
+            ClearingContours.Clear()
+            ArcClearingContours.Clear()
+            Boundaries.Clear()
+            Boundaysegments.Clear()
+            Eintauchpunkt = New Contour(CType(Nothing, Point4D))
         End Try
     End Sub
 
@@ -115,7 +129,7 @@ Public Class _Parallelräumer
         ' A straight move is refused when the level does not rise from the previous contour, and
         ' for the island and outline offsets appended at the end of the order.
         If Abgearbeitet > 0 AndAlso Order(Abgearbeitet - 1).Tag_I >= Order(Abgearbeitet).Tag_I Then Return False
-        If Abgearbeitet > Order.Count - 2 - Item.Inseln.Count Then Return False
+        If Abgearbeitet > Order.Count - 1 - Randanzahl Then Return False
 
         L = Erweitern(L, -0.01)
         For Each B In Boundaries
@@ -191,6 +205,7 @@ Public Class _Parallelräumer
                 If S <> PocketKind.Peel_O Then
                     Order.Add(Item.OffsetOutline)
                 End If
+                Randanzahl = If(S <> PocketKind.Peel_I, Item.Inseln.Count, 0) + If(S <> PocketKind.Peel_O, 1, 0)
 
                 For Each A In Item.Z_Levels(T, False, False, -1)
                     If .Escape Then Exit Sub
@@ -226,7 +241,7 @@ Public Class _Parallelräumer
                     For I = 0 To Order.Count - 1
                         If Order(I).Is_Closed(0.01) Then
                             Dim K = Order(I).Anfahroptimierung(.Pos)
-                            If I > Order.Count - 2 - Item.Inseln.Count Then
+                            If I > Order.Count - 1 - Randanzahl Then
                                 .Anfahren(Find_Bogeneintauchpunkt_LL(K.First), False, False)
                                 .RapidMoveZ(A.ZPosition - 0.5)
                                 .LinearMoveZ(A.ZPosition, False)
@@ -314,8 +329,9 @@ Public Class _Parallelräumer
             K.Used = False
         Next
         For Each K In ClearingContours
+            K.Randbahn = False
             For Each O In ClearingContours
-                K.Randbahn = K IsNot O AndAlso (K.Tag_I > O.Tag_I OrElse K.Tag_I = 0) AndAlso K.Is_Inside(O.First)
+                If K IsNot O AndAlso (K.Tag_I > O.Tag_I OrElse K.Tag_I = 0) AndAlso K.Is_Inside(O.First) Then K.Randbahn = True
             Next
         Next
 
