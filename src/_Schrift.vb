@@ -316,9 +316,10 @@ Public Class _Schrift
             Border *= 2
 
             Using BMP = New Bitmap(TextSize.Width + 2 * Border, TextSize.Height + 2 * Border, PixelFormat.Format24bppRgb)
-                Dim G = Graphics.FromImage(BMP)
-                G.Clear(Color.White)
-                G.DrawString(Text, Drawing_Font, Brushes.Black, Border, Border)
+                Using G = Graphics.FromImage(BMP)
+                    G.Clear(Color.White)
+                    G.DrawString(Text, Drawing_Font, Brushes.Black, Border, Border)
+                End Using
 
                 Dim trace = New BitRaster(BMP)
 
