@@ -116,7 +116,7 @@ Public Class c_Carve
         ' held to 1.5 × KO_R, e.g. KO_R 2 and Breite 10 give R 3.
         If KO_R > wall_max AndAlso Breite = Double.MaxValue Then
             R = T_R(TLS.Tool)
-        ElseIf KO_R * 1.5 < Breite Then
+        ElseIf KO_R * 1.5 < R Then
             R = KO_R * 1.5
         End If
 
