@@ -58,9 +58,10 @@ Public Class c_DXF_Matrix
         Next
     End Sub
     Public Sub Update_All()
-        ' Range is never Int32.MinValue in the calls shown, so this forces Get_I to rebuild
-        ' against the new cells.
+        ' Range is never Int32.MinValue in the calls shown, so this forces Get_I and Get_I_Unique
+        ' to rebuild against the new cells.
         L_Range = Int32.MinValue
+        LU_Range = Int32.MinValue
         Create(LineCells, Size - 1, Size - 1)
 
         ' A line is filed in a cell only if it passes within half of VEC_L(RX, RY, 0) of the cell
@@ -228,7 +229,7 @@ Public Class c_DXF_Matrix
         Return NI
     End Function
     Public Function Nearest_Schnittpunkt(ByVal P As Point4D) As Point4D
-        Dim NI1 As Int32 = 0, NI2 As Int32 = 0
+        Dim NI1 As Int32 = -1, NI2 As Int32 = -1
         Dim BA1 As Double = Double.MaxValue, BA2 As Double = Double.MaxValue
         For Each I In Get_I_Unique(P, 1)
             ' Each line competes for whichever slot currently holds the larger best distance. The
@@ -243,6 +244,8 @@ Public Class c_DXF_Matrix
                 End If
             End If
         Next
+
+        If NI1 = -1 OrElse NI2 = -1 Then Return Nothing
 
         Dim L1 = DXF.Lines(NI1)
         Dim l2 = DXF.Lines(NI2)
