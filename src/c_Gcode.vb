@@ -459,6 +459,7 @@ Public Class c_Gcode
     Public Sub Sim_Add(P As _Punkt.Point4D, PZ As Double, G00 As Boolean)
         If _Punkt.NDEF(P) Then Exit Sub
         ' Preview points store Z negated, so up is positive for display.
+        ' The new point appends itself to Gcode.Sim.
         Dim SPK As New c_Simpunkt(New _Punkt.Point4D(P.X, P.Y, -PZ, 0), G00)
         Sim_Area.Check(SPK.Point)
         Prog_Length = SPK.Pos
@@ -641,7 +642,7 @@ Public Class c_Gcode
                         If Token(0) = "S" Then S = Token.Substring(1)
                     Next
                     ' The speed is sent only once.
-                    If S <> "" AndAlso ReadInvertedAndClearFlag(Send_S) Then Code_N.Add("RVS" & S & ";")
+                    If S <> "" AndAlso ReadAndClearFlag(Send_S) Then Code_N.Add("RVS" & S & ";")
                     If F <> "" Then Code_N.Add("VS" & F & ";")
                     ' Trailing empty coordinates are trimmed, for example "GA10,20," becomes
                     ' "GA10,20". Empty middle ones stay.
@@ -651,7 +652,7 @@ Public Class c_Gcode
                 End If
                 If PP.Special_Formatter = SerialFormat.ISEL_NCP Then
                     If Me.Code(C).Contains("RPM") Then
-                        If ReadInvertedAndClearFlag(Send_S) Then Code_N.Add("SPINDLE CW RPM" & Bis_First(Me.Code(C), " "c, False).Replace("RPM", ""))
+                        If ReadAndClearFlag(Send_S) Then Code_N.Add("SPINDLE CW RPM" & Bis_First(Me.Code(C), " "c, False).Replace("RPM", ""))
                         Me.Code(C) = Ab_First(Me.Code(C), " "c, True)
                     End If
                     If Me.Code(C).Contains("VEL") Then Code_N.Add(Bis_First(Me.Code(C), " "c, False)) : Me.Code(C) = Ab_First(Me.Code(C), " "c, True)
