@@ -70,7 +70,7 @@ Public Class c_Laserengraver
         Dim Y = -1
         ' Versatz drops by one per scan line in every direction and is stored as Z, so Z
         ' identifies the scan line for Get_Nearest_Line.
-        Dim Versatz = H - 1
+        Dim Versatz = H
         Do
             Versatz -= 1
             Select Case Richtung
