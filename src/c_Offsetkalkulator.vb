@@ -24,6 +24,7 @@ Public Class c_Offsetkalkulator
         H.H(Gravuroffsetrichtung)
         H.H(R)
         H.H(Umdrehen)
+        H.H(Fase)
 
         Offset = Get_Cache_Kontur(H)
         ' Cache hit: the stored result is relative to the first point and is shifted back.
@@ -40,7 +41,7 @@ Public Class c_Offsetkalkulator
         Lima.Add(KN, Typ <> _KT.Engraving)
         ' Cells slightly larger than R, so the one-cell search in Abstand reaches points at
         ' distance R.
-        Lima.Init(R * 1.1)
+        Lima.Init(Math.Abs(R) * 1.1)
         Dim M# = IF_T({Typ = _KT.Hole, Typ = _KT.Part}, {1, -1}, Gravuroffsetrichtung) * Umdrehen.D(-1, 1)
 
         If Typ = _KT.Engraving Then
@@ -97,7 +98,7 @@ Public Class c_Offsetkalkulator
     Private Function Add_Punkt(P As _Punkt._P) As Boolean
         ' Keeps the point only if its nearest contour line is R away, so it lies no closer to
         ' another part of the contour.
-        If _Punkt.Is_Def(P) AndAlso Math.Abs(R - Lima.Abstand(P, R - 0.001)) < 0.001 Then
+        If _Punkt.Is_Def(P) AndAlso Math.Abs(Math.Abs(R) - Lima.Abstand(P, Math.Abs(R) - 0.001)) < 0.001 Then
             If No_In_Out_Checks OrElse K.Is_Punkt_Inside(P) = Check_Inside Then 'Alle drin oder alle draußen, also toleriert
                 Last_P_valid = True
                 Offset.Add_C(P, 0.001, False)
