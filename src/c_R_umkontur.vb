@@ -110,7 +110,7 @@ Public Class c_Räumkontur
         Dim HP As Pen = New System.Drawing.Pen(Farbe)
 
         ' Pass 0 draws with a rounded pen as wide as the tool diameter on screen.
-        If Durchgang = 0 Then HP = Rounded_Pen(Farbe, SCR_Dist(ToolDiameter))
+        If Durchgang = 0 Then HP.Dispose() : HP = Rounded_Pen(Farbe, SCR_Dist(ToolDiameter))
 
         'Kanten Weg
         If Durchgang = 0 OrElse SCR_Dist(ToolDiameter) > 4 Then For Each KK In PaintWalls : KK.Paint(G, HP, False) : Next
@@ -118,6 +118,7 @@ Public Class c_Räumkontur
         ' selected items.
         If Durchgang = 0 OrElse Item.Selected AndAlso SCR_Dist((ToolDiameter / 10)) >= 3 Then For Each KK In PaintContours : KK.Paint(G, HP, False) : Next
         If Durchgang = 0 OrElse Item.Selected AndAlso SCR_Dist(Zustellung) >= 10 Then For Each KK In PaintLanes : KK.Paint(G, HP, False) : Next
+        HP.Dispose()
 
     End Sub
     ''' <summary>
