@@ -48,7 +48,7 @@ Public Class c_Reihenfolgensucher
                 For I As Integer = 1 To Min(E.Count - 1, Candidates)
                     Dim C As c_Anfahrinfo = E(I)
                     If C.Abstand / Sel.Abstand < 1.05 Then
-                        If SetIfHigher(Math.Abs(C.Delta.X / Max(C.Delta.Y, 0.001)), MinDX) Then
+                        If SetIfHigher(Math.Abs(C.Delta.X / Max(Math.Abs(C.Delta.Y), 0.001)), MinDX) Then
                             Res = C
                         End If
                     End If
