@@ -149,7 +149,7 @@ Public Class c_SVG_Path
         ' until local curvature is at most 0.01.
         Dim N As Double = 0.2
         ' Kept as the reference a following S, s, T or t reflects.
-        L_CTRL_P = R
+        If DEF Then L_CTRL_P = R Else L_CTRL_P = Q
         Dim K As Contour
         While True
             K = New Contour(Pos)
@@ -180,6 +180,10 @@ Public Class c_SVG_Path
             Dim y2 As Double
             RX = Math.Abs(RX)
             RY = Math.Abs(RY)
+            If RX = 0 OrElse RY = 0 Then
+                Add_L(P)
+                Exit Sub
+            End If
             ' Half of the chord from Pos to P.
             x1 = (Pos.X - P.X) / 2 'OX Radius
             y1 = (Pos.Y - P.Y) / 2 'OY Radius
@@ -216,8 +220,8 @@ Public Class c_SVG_Path
 
             Dim sx2 As Double = (Pos.X + P.X) / 2
             Dim sy2 As Double = (Pos.Y + P.Y) / 2
-            Dim cx As Double = sx2 + (Math.Cos(A) * cx1 - Math.Sin(A) * cy1)
-            Dim cy As Double = sy2 + (Math.Sin(A) * cx1 + Math.Cos(A) * cy1)
+            Dim cx As Double = sx2 + (Cos(A) * cx1 - Sin(A) * cy1)
+            Dim cy As Double = sy2 + (Sin(A) * cx1 + Cos(A) * cy1)
 
             'Start angle
             Dim ux As Double = (x2 - cx1) / RX
