@@ -298,7 +298,7 @@ Public Class c_Setting
                 Dim S = SplitPart(ReadString(K), Arraypoint, ";"c, "").Trim
                 If S <> "" Then V(Arraypoint) = CInt([Enum].Parse(Typ.GetType, S))
             Catch ex As Exception
-                DebugPrintIfEnabled("Exception c_Multisetting.Enumeration_Array", K, Values(CStr(Arraypoint)), "", "", "", "")
+                DebugPrintIfEnabled("Exception c_Multisetting.Enumeration_Array", K, SplitPart(ReadString(K), Arraypoint, ";"c, ""), "", "", "", "")
             End Try
         Next
     End Sub
