@@ -167,9 +167,11 @@ Public Class c_Text
                 Tiefe = .Tiefe
 
                 Line_Space = .Line_Space
+                Char_Width = .Char_Width
                 Char_Space = .Char_Space
                 Word_Space = .Word_Space
                 Base_Space = .Base_Space
+                Start_Space = .Start_Space
             End With
         End If
 
