@@ -127,7 +127,8 @@ Public Class c_Vektorrenderer
 					P.DashStyle = DashStyle.Dash
 					P.DashPattern = {10, 10}
 				End If
-				Dim B As Brush = New SolidBrush(Get_Farbe(Aktiv, .C_Fill))
+				Dim SB As New SolidBrush(Get_Farbe(Aktiv, .C_Fill))
+				Dim B As Brush = SB
 				' Items whose index lies in the highlight range get the highlight brush instead of
 				' C_Fill.
 				If IntHelpers.I_Range(Items.IndexOf(I), Highlight_From, Highlight_To) Then B = Brush_Callezarot
@@ -139,7 +140,10 @@ Public Class c_Vektorrenderer
 					Dim F = Create_Font(16 * ScaleFactor, "Segoe UI", FontStyle.Bold, Nothing)
 					Dim S = G.MeasureString(.Text, F, 1000)
 					G.DrawString(.Text, F, B, KC.First.X - S.Width / 2, KC.First.Y - S.Height / 2)
+					F.Dispose()
 				End If
+				P.Dispose()
+				SB.Dispose()
 			End With
 		Next
 	End Sub
