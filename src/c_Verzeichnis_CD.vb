@@ -443,6 +443,7 @@ Public Module Zipper
         ' ZipArchiveMode.Create refuses an existing file, which the save dialog lets the user choose.
         File_Delete(D_Save.FileName)
         Dim Z = System.IO.Compression.ZipFile.Open(D_Save.FileName, System.IO.Compression.ZipArchiveMode.Create)
+        Try
         For Each Z2 In Config_Files
             If File_Exists(Z2) Then
                 ' Entries are stored under the bare file name without folders. Files that do not
@@ -450,7 +451,9 @@ Public Module Zipper
                 System.IO.Compression.ZipFileExtensions.CreateEntryFromFile(Z, Z2, File_Name_Ext(Z2))
             End If
         Next
-        Z.Dispose()
+        Finally
+            Z.Dispose()
+        End Try
     End Sub
 
     Sub UNZip_Settings()
@@ -462,6 +465,7 @@ Public Module Zipper
                     False) = False Then Exit Sub
         Dim Z = System.IO.Compression.ZipFile.OpenRead(D_Open.FileName)
         Dim tff As Boolean = False
+        Try
         For Each Z2 In Z.Entries
             ' Entries whose names are not in Config_Files are ignored.
             If Config_Files.Any(Function(x) File_Name_Ext(x) = Z2.Name) Then
@@ -474,7 +478,9 @@ Public Module Zipper
                 tff = True
             End If
         Next
-        Z.Dispose()
+        Finally
+            Z.Dispose()
+        End Try
         If tff Then
             Dont_Save = True
             MessageDialog.MSG_Modal("MSG_Setup_Restore_Restart", "")
