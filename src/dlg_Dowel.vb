@@ -32,9 +32,9 @@ Public Class dlg_Dowel
                 Select Case e.Tag_S
                     Case "Add", "Del"
                         Dim Name As String = MessageDialog.Text("DW_Name", "", Nothing)
-                        ' Add stores only fields 0 to 3, so fields 4 to 7 of such presets load
-                        ' with the fallback 0.
-                        If e.Tag_S = "Add" AndAlso Name <> "" Then Append_Textdatei(AppPaths.Datei.Dowels, Name & ";" & DW_UD_D_Base.Value & ";" & DW_UD_Depth.Value & ";" & DW_UD_Width.Value, False, True)
+                        ' Add stores fields 0 to 7, matching the fields read when a preset is
+                        ' selected.
+                        If e.Tag_S = "Add" AndAlso Name <> "" Then Append_Textdatei(AppPaths.Datei.Dowels, Name & ";" & DW_UD_D_Base.Value & ";" & DW_UD_Depth.Value & ";" & DW_UD_Width.Value & ";" & DowelSettings.PocketLength & ";" & DowelSettings.PocketDepth & ";" & DowelSettings.DrillPosition & ";" & DowelSettings.DrillDiameter, False, True)
                         ' The trailing ";" ties the match to the whole name field.
                         If e.Tag_S = "Del" AndAlso Name <> "" Then Remove_Textdateiline(AppPaths.Datei.Dowels, Name & ";")
                         Update_Presets()
