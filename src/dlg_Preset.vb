@@ -5,6 +5,9 @@ Public Class dlg_Preset
         RemoveHandler Global_Events.Change, AddressOf _C
         AddHandler Global_Events.Change, AddressOf _C
     End Sub
+    Private Sub _D() Handles Me.Disposed
+        RemoveHandler Global_Events.Change, AddressOf _C
+    End Sub
     ''' <summary>
     ''' The bundle: the texts of the CAM, CNC and post-processor settings files as the editors show
     ''' them, and whether the tool lists go with them. It is saved as a ZIP under the settings
