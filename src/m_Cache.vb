@@ -8,18 +8,23 @@ Module m_Cache
     ''' </summary>
     Public Function Get_Cache_Kontur(ByVal H As _Hash) As Contour
         Dim UUID As ULong = H.To_U64()
+        SyncLock File_Access_Lock
         If Kontur_Cache.ContainsKey(UUID) Then
             ' Returns a copy, so callers cannot change the cached contour.
             Return Kontur_Cache(UUID).Copy(False, False)
         End If
+        End SyncLock
         Dim K As New Contour
         SyncLock File_Access_Lock
 
             ' With no memory entry and no file, an empty contour is returned.
             If File_Exists(H.Cachefile()) Then
                 Dim BF As New BinaryFile(H.Cachefile(), True, False, False, True)
-                BF.IOContour(K)
-                BF.Close()
+                Try
+                    BF.IOContour(K)
+                Finally
+                    BF.Close()
+                End Try
                 Set_Cache_Kontur(H, K)
             End If
 
@@ -32,10 +37,10 @@ Module m_Cache
     ''' </summary>
     Sub Set_Cache_Kontur(ByVal H As _Hash, ByVal K As Contour)
         Dim UUID As ULong = H.To_U64()
+        SyncLock File_Access_Lock
         If Kontur_Cache.ContainsKey(UUID) Then
             Return
         End If
-        SyncLock File_Access_Lock
 
             ' Stores a copy, so later edits by the caller do not reach the cache.
             K = K.Copy(False, False)
