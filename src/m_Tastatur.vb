@@ -91,7 +91,7 @@ Module m_Tastatur
 
             Else
                 ' Both keys must be held.
-                If Not KEY_P(H.PrimaryKey, , Once) OrElse Not KEY_P(H.SecondaryKey, , Once) Then GoTo FALSE2
+                If Not KEY_P(H.PrimaryKey) OrElse Not KEY_P(H.SecondaryKey, , Once) Then GoTo FALSE2
             End If
 
             If Not CNC.Prog_Running AndAlso CNC_Only Then CncWindow.Focus_Anzeige()
