@@ -369,7 +369,7 @@ Friend Module mathematik
         ' The step is shrunk so that a whole number of steps spans D, and its sign follows D. The
         ' added 0.001 stops a step that divides D exactly from gaining an extra step. Example:
         ' Von=0, Bis=10, STP=3 gives STP=2.5 and the values 0, 2.5, 5, 7.5, 10.
-        STP = D / Math.Abs(Math.Ceiling(D / (STP + 0.001)))
+        STP = D / Math.Abs(Math.Ceiling(Math.Abs(D) / (Math.Abs(STP) + 0.001)))
 
         ' Von & bis
         If Inc_Von Then ret.Add(Von)
