@@ -571,15 +571,21 @@ Friend Module modul_paint
                 If Dick Then
                     If I.Carve_Paint.Count > 0 Then
                         For Each Kon2 In I.Carve_Paint
-                            G.FillPolygon(New SolidBrush(Create_Color(I, True)), Kon2.To_Scr_Polygon())
+                            Using Br As New SolidBrush(Create_Color(I, True))
+                                G.FillPolygon(Br, Kon2.To_Scr_Polygon())
+                            End Using
                         Next
                     Else
                         ' The finishing allowance is subtracted only when no finishing tool is
                         ' set.
-                        Fill_Carvekontur(G, New SolidBrush(Create_Color(I, True)), Kon, PickDouble(I.FinishTool <> "", 0, I.Schlichtzugabe_Ist), TR)
+                        Using Br As New SolidBrush(Create_Color(I, True))
+                            Fill_Carvekontur(G, Br, Kon, PickDouble(I.FinishTool <> "", 0, I.Schlichtzugabe_Ist), TR)
+                        End Using
                     End If
                 ElseIf I.Selected Then
-                    Fill_Carvekontur(G, New HatchBrush(HatchStyle.ForwardDiagonal, Color.Gray, Create_Color(I, True)), Kon, T_Z2R(I.RoughTool, I.Carve_Tiefe), TR)
+                    Using Br As New HatchBrush(HatchStyle.ForwardDiagonal, Color.Gray, Create_Color(I, True))
+                        Fill_Carvekontur(G, Br, Kon, T_Z2R(I.RoughTool, I.Carve_Tiefe), TR)
+                    End Using
                 End If
             End If
         End If
@@ -590,9 +596,11 @@ Friend Module modul_paint
             Dim Pen As System.Drawing.Pen = New System.Drawing.Pen(Color.DimGray, 4)
             ' Tag_I = 1 gets a lighter centre line.
             If I.OffsetOutline.Tag_I = 1 Then
+                Pen.Dispose()
                 Pen = New Pen(Color.LightGray, 4)
             End If
             I.OffsetOutline.Paint(G, Pen, False)
+            Pen.Dispose()
         End If
     End Sub
 
