@@ -43,7 +43,7 @@ Module offsetberechnung
     Private Function Schnittpunkt(ByVal L As _Linie.Segment2, ByVal M As _Linie.Segment2) As _Punkt.Point4D
         Dim Zähler As Double = Determinante(M.StartPoint - L.StartPoint, M.EndPoint)
         Dim Nenner As Double = Determinante(L.EndPoint, M.EndPoint)
-        If Zähler = 0 OrElse Nenner = 0 Then Return New _Punkt.Point4D(L.EndPoint.X + L.StartPoint.X, L.EndPoint.Y + L.StartPoint.Y, 0, 0)
+        If Zähler = 0 OrElse Nenner = 0 Then Return New _Punkt.Point4D(L.StartPoint.X, L.StartPoint.Y, 0, 0)
         Return L.StartPoint + L.EndPoint * (Zähler / Nenner)
     End Function
 End Module
