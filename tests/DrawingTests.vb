@@ -113,6 +113,17 @@ Public Class DrawingTests
         Assert.Single(SVG.Render_Items)
     End Sub
 
+    <Fact> Public Sub SmoothQuadraticMirrorsTheLastControlPoint()
+        ProgramStart.Ensure()
+        Dim D As String = Path.Combine(ProgramStart.Temp_Dir(), "wave.svg")
+        ' The T curve's control point is (10, 10) mirrored about (20, 0): (30, -10), so it reaches Y -5.
+        File.WriteAllText(D, "<svg xmlns=""http://www.w3.org/2000/svg""><path fill=""none"" stroke=""black"" d=""M 0 0 Q 10 10 20 0 T 40 0""/></svg>")
+        Dim SVG As New DxfDocument(Nothing)
+        SVG.SVG_Import(D, True)
+        Assert.Equal(-5, SVG.Bereich.MinCorner.Y, 2)
+        Assert.Equal(5, SVG.Bereich.MaxCorner.Y, 2)
+    End Sub
+
     <Fact> Public Sub DxfEditorIsHandedAPathItCanOpen()
         Dim DXF As DxfDocument = Imported()
         Dim Keep As String = DXF_Editor
