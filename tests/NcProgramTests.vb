@@ -68,6 +68,22 @@ Public Class NcProgramTests
         End Try
     End Sub
 
+    <Fact> Public Sub VhfOutputSendsTheSpeedOnceBeforeTheFirstMove()
+        ProgramStart.Ensure()
+        Dim Keep As SerialFormat = PP.Special_Formatter
+        Try
+            PP.Special_Formatter = SerialFormat.VHF
+            Simulating = False
+            Gcode = New c_Gcode(True)
+            Gcode.Code = New List(Of String) From {"G;X10;Y0;S12000", "G;X20;Y0;S12000", "G;X30;Y5;S12000"}
+            Gcode.Special_Formatter()
+            Assert.Single(Gcode.Code, Function(L) L.Contains("RVS"))
+            Assert.EndsWith("RVS12000;", Gcode.Code.First)
+        Finally
+            PP.Special_Formatter = Keep
+        End Try
+    End Sub
+
     <Fact> Public Sub AProgramWithoutItemsIsRefused()
         Fresh()
         Dim Before As c_Gcode = Gcode
