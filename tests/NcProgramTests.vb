@@ -47,6 +47,11 @@ Public Class NcProgramTests
         Assert.Equal(20 + R, Cut.Max(Function(P) P.X), 2)
         Assert.Equal(10 + R, Cut.Max(Function(P) P.Y), 2)
         Assert.True(Cut.Min(Function(P) P.Z) < 0)
+        ' Each move is in the preview once, and the program time adds up.
+        For I As Integer = 1 To Gcode.Sim.Count - 1
+            Assert.NotSame(Gcode.Sim(I - 1), Gcode.Sim(I))
+        Next
+        Assert.True(Gcode.Prog_Time > 0)
     End Sub
 
     <Fact> Public Sub AnotherPostProcessorPresetChangesTheWords()
