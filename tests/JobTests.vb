@@ -539,6 +539,23 @@ Public Class JobTests
         Assert.Equal(0, DXF.C_Lines)
     End Sub
 
+    <Fact> Public Sub HalfpipeOnAnOutlineWithoutAxisCutsNothingAndDoesNotFail()
+        Fresh()
+        Dim K As New Contour
+        K.Add(New Point4D(0, 0, 0, 0)) : K.Add(New Point4D(47, 0, 0, 0)) : K.Add(New Point4D(13, 29, 0, 0))
+        K.Close()
+        DXF.Add_Kontur(K, DXF.Add_Layer("0", Nothing, 0))
+        Drawing_Done()
+        Dim Item As MachiningItem = OBJ.Neu(K, ContourKind.Hole)
+        Item.Change_Räumstatus(True)
+        Item.Räumstrategie = PocketKind.Halfpipe
+        Item.Neuberechnen(True, True, True, True)
+        Assert.Equal(0, Item.HalfpipeAxis.Count)
+        Gcode = New c_Gcode(True)
+        Item.Prog_Räumen()
+        Assert.DoesNotContain(Gcode.Sim, Function(P) Not P.IsRapid AndAlso P.Point.Z < 0)
+    End Sub
+
     <Fact> Public Sub HoleSmallerThanTheToolIsMarkedTooTight()
         Fresh()
         DXF.Create_Rectangle(0, 0, 0, 2, 2)
