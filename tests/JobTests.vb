@@ -180,6 +180,13 @@ Public Class JobTests
         Assert.Equal(Box(Item.Outline).MaxCorner.Y, Box(Back.Outline).MaxCorner.Y, 6)
     End Sub
 
+    <Fact> Public Sub ProjectSavedOntoAFullDiskIsNotTakenAsSaved()
+        Fresh()
+        OBJ.Neu(Rectangle(0, 0, 40, 20), ContourKind.Part)
+        ' /dev/full takes the open, then refuses every byte, as a full disk does.
+        Assert.ThrowsAny(Of IOException)(Sub() Projekt_Speichern("/dev/full", False))
+    End Sub
+
     <Fact> Public Sub SelectedItemShiftsAndTurnsAsAWhole()
         Fresh()
         OBJ.Neu(Rectangle(0, 0, 40, 20), ContourKind.Part)
