@@ -60,6 +60,33 @@ Public Class ModelTests
         Assert.True(Cut.Min(Function(Q) Q.Z) < -18)
     End Sub
 
+    <Fact> Public Sub CancelOnTheSecondSideTurnsTheModelBack()
+        Fresh()
+        Dim Top As Point4D = Pt(20, 20, 20)
+        Open_Stl(Stl_File({Pt(0, 0, 0), Pt(40, 40, 0), Pt(40, 0, 0)}, {Pt(0, 0, 0), Pt(0, 40, 0), Pt(40, 40, 0)},
+                     {Pt(0, 0, 0), Pt(40, 0, 0), Top}, {Pt(40, 0, 0), Pt(40, 40, 0), Top}, {Pt(40, 40, 0), Pt(0, 40, 0), Top}, {Pt(0, 40, 0), Pt(0, 0, 0), Top}))
+        ' A block machined from both sides, roughing only.
+        STL.Blockbearbeitung = True : STL.Beidseitig = True : STL.Block = Pt(50, 50, 25)
+        W.PM_Start(PathMode.STL_BLOCK)
+        STL.Schlichten.Exec = False
+        D_Save.FileName = Path.Combine(ProgramStart.Temp_Dir(), "block.nc")
+        Dim Erste As String = Path.ChangeExtension(D_Save.FileName, Nothing) & "_1." & PP.Endung
+        ' Escape is pressed once the first side is written, while the second side runs.
+        Using T As New Timer With {.Interval = 10}
+            AddHandler T.Tick, Sub() If File.Exists(Erste) Then ESC = True
+            T.Start()
+            Try
+                Simulated_Cuts()
+            Finally
+                T.Stop() : ESC = False
+            End Try
+        End Using
+        Assert.True(File.Exists(Erste))
+        ' Upright the pyramid's corners lie low on average: base 0, apex 20.
+        Dim Mitte As Double = STL.Vertices.Average(Function(V) (V.First.Z + V.Second.Z + V.Third.Z) / 3)
+        Assert.InRange(Mitte, 0, 10)
+    End Sub
+
     <Fact> Public Sub StlWithoutTrianglesIsRefused()
         Fresh()
         Open_Stl(Stl_File())
