@@ -112,6 +112,23 @@ Public Class PictureTests
         End Using
     End Sub
 
+    <Fact> Public Sub HalftoneCancelledRightAfterAnEditStaysClosed()
+        Fresh()
+        Halftoner = New c_Halftoner(Black_Rectangle(50, 50, New Rectangle(0, 0, 25, 50)))
+        W.PM_Start(PathMode.PIC)
+        Dim F As DLG_Halftoner = DefaultForms.Form(Of DLG_Halftoner)()
+        ' A width stepped, then Cancel within the half second before the picture is scaled.
+        GetType(NumericUpDownControl).GetMethod("User_Value", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.HT_UD_Width, {80.0, ""})
+        Press(F.HT_BTN_Cancel)
+        ' A tick left pending would scale the cleared halftoner and throw out of the message loop.
+        Dim T As Stopwatch = Stopwatch.StartNew()
+        While T.ElapsedMilliseconds < 800
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Assert.Null(Halftoner)
+    End Sub
+
     <Fact> Public Sub LaserBurnsTheRowsOfTheDarkSquare()
         Fresh()
         ' 40 × 40 px with a black square from pixel 10 to 29, engraved 20 mm wide at 0.5 mm a
