@@ -118,4 +118,35 @@ Public Class SettingsTests
             DowelSettings.Tool_Top = "" : DowelSettings.PocketLength = 0
         End Try
     End Sub
+
+    <Fact> Public Sub DowelPresetAddedAndChosenAgainKeepsPocketAndDrill()
+        Fresh()
+        Dim F As dlg_Dowel = DefaultForms.Form(Of dlg_Dowel)()
+        Dim Info As DLG_Info = DefaultForms.Form(Of DLG_Info)()
+        ' The name asked for by Add, answered from inside the modal loop as OK does.
+        Dim Answer As New Timer With {.Interval = 100}
+        AddHandler Answer.Tick, Sub()
+                                    If Info.Visible Then Info.IN_EDT.Text = "Test preset" : Info.Schließen(True)
+                                End Sub
+        Try
+            Command(W.MW_MNU_Dowel)
+            Updating = False
+            DowelSettings.PocketLength = 12 : DowelSettings.PocketDepth = 3 : DowelSettings.DrillPosition = 5 : DowelSettings.DrillDiameter = 8
+            Answer.Start()
+            Global_Events.Send_Change(New eInfo(F.DW_LST_Preset) With {.Tag_S = "Add"})
+            Answer.Stop()
+            Dim Line As String = File.ReadAllLines(AppPaths.Datei.Dowels).Last(Function(L) L.StartsWith("Test preset;"))
+            ' Chosen from the list again.
+            Global_Events.Send_Change(New eInfo(F.DW_LST_Preset) With {.Tag_S = Line})
+            Assert.Equal(12.0, DowelSettings.PocketLength)
+            Assert.Equal(3.0, DowelSettings.PocketDepth)
+            Assert.Equal(5.0, DowelSettings.DrillPosition)
+            Assert.Equal(8.0, DowelSettings.DrillDiameter)
+        Finally
+            Answer.Dispose()
+            Remove_Textdateiline(AppPaths.Datei.Dowels, "Test preset;")
+            F.Visible = False
+            DowelSettings.PocketLength = 0 : DowelSettings.PocketDepth = 0 : DowelSettings.DrillPosition = 0 : DowelSettings.DrillDiameter = 0
+        End Try
+    End Sub
 End Class
