@@ -180,6 +180,13 @@ Public Class JobTests
         Assert.Equal(Box(Item.Outline).MaxCorner.Y, Box(Back.Outline).MaxCorner.Y, 6)
     End Sub
 
+    <Fact> Public Sub ProjectSavedOntoAFullDiskIsNotTakenAsSaved()
+        Fresh()
+        OBJ.Neu(Rectangle(0, 0, 40, 20), ContourKind.Part)
+        ' /dev/full takes the open, then refuses every byte, as a full disk does.
+        Assert.ThrowsAny(Of IOException)(Sub() Projekt_Speichern("/dev/full", False))
+    End Sub
+
     <Fact> Public Sub SelectedItemShiftsAndTurnsAsAWhole()
         Fresh()
         OBJ.Neu(Rectangle(0, 0, 40, 20), ContourKind.Part)
@@ -537,6 +544,23 @@ Public Class JobTests
         Command(W.MW_MNU_OBJ_2_DRW)
         Assert.Equal("MSG_Nothing_Selected", Pending_Message())
         Assert.Equal(0, DXF.C_Lines)
+    End Sub
+
+    <Fact> Public Sub HalfpipeOnAnOutlineWithoutAxisCutsNothingAndDoesNotFail()
+        Fresh()
+        Dim K As New Contour
+        K.Add(New Point4D(0, 0, 0, 0)) : K.Add(New Point4D(47, 0, 0, 0)) : K.Add(New Point4D(13, 29, 0, 0))
+        K.Close()
+        DXF.Add_Kontur(K, DXF.Add_Layer("0", Nothing, 0))
+        Drawing_Done()
+        Dim Item As MachiningItem = OBJ.Neu(K, ContourKind.Hole)
+        Item.Change_Räumstatus(True)
+        Item.Räumstrategie = PocketKind.Halfpipe
+        Item.Neuberechnen(True, True, True, True)
+        Assert.Equal(0, Item.HalfpipeAxis.Count)
+        Gcode = New c_Gcode(True)
+        Item.Prog_Räumen()
+        Assert.DoesNotContain(Gcode.Sim, Function(P) Not P.IsRapid AndAlso P.Point.Z < 0)
     End Sub
 
     <Fact> Public Sub HoleSmallerThanTheToolIsMarkedTooTight()

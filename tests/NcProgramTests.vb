@@ -47,6 +47,11 @@ Public Class NcProgramTests
         Assert.Equal(20 + R, Cut.Max(Function(P) P.X), 2)
         Assert.Equal(10 + R, Cut.Max(Function(P) P.Y), 2)
         Assert.True(Cut.Min(Function(P) P.Z) < 0)
+        ' Each move is in the preview once, and the program time adds up.
+        For I As Integer = 1 To Gcode.Sim.Count - 1
+            Assert.NotSame(Gcode.Sim(I - 1), Gcode.Sim(I))
+        Next
+        Assert.True(Gcode.Prog_Time > 0)
     End Sub
 
     <Fact> Public Sub AnotherPostProcessorPresetChangesTheWords()
@@ -65,6 +70,22 @@ Public Class NcProgramTests
             Assert.Contains("G00 A10.00 B20.00 Z-5.0000", String.Join(vbLf, Gcode.Code))
         Finally
             PP.SyncSettings(Backup, True)
+        End Try
+    End Sub
+
+    <Fact> Public Sub VhfOutputSendsTheSpeedOnceBeforeTheFirstMove()
+        ProgramStart.Ensure()
+        Dim Keep As SerialFormat = PP.Special_Formatter
+        Try
+            PP.Special_Formatter = SerialFormat.VHF
+            Simulating = False
+            Gcode = New c_Gcode(True)
+            Gcode.Code = New List(Of String) From {"G;X10;Y0;S12000", "G;X20;Y0;S12000", "G;X30;Y5;S12000"}
+            Gcode.Special_Formatter()
+            Assert.Single(Gcode.Code, Function(L) L.Contains("RVS"))
+            Assert.EndsWith("RVS12000;", Gcode.Code.First)
+        Finally
+            PP.Special_Formatter = Keep
         End Try
     End Sub
 
