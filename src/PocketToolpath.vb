@@ -167,15 +167,7 @@ Public Class PocketToolpath
             If RK.Lanes.Count > 0 OrElse RK.Walls.Count > 0 Then Contours.Add(RK)
         End If
 
-        SyncLock File_Access_Lock
-            Try
-                Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
-                Serialize(BW)
-                BW.Close()
-            Catch
-                File_Delete(H.Cachefile)
-            End Try
-        End SyncLock
+        Save_Cache(H)
     End Sub
 
 #End Region
@@ -292,6 +284,13 @@ Public Class PocketToolpath
                 Loop
             Next
         End If
+        Save_Cache(H)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the paths to the cache file of H. A file not written whole is removed, so it is never read back.
+    ''' </summary>
+    Private Sub Save_Cache(H As _Hash)
         SyncLock File_Access_Lock
             Try
                 Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
