@@ -264,7 +264,7 @@ Partial Public Class CncDialog
         ' These cases match the ControlText of this window's controls. Renaming a control stops
         ' its case from running. The drag knife cycle is not started here; the hot-wire cuts and the webcam are in
         ' CncDialog.Extras.vb.
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "Play"
                 If CNC.Prog_Running Then
                     Prog_Pause = Not Prog_Pause
@@ -277,7 +277,7 @@ Partial Public Class CncDialog
                 If DLG_Open(FileFormat.CNC, Dir_NC, "", Me) Then Open_File(D_Open.FileName)
             Case "AT" : Set_Modus(PickEnum(Is_AT(Modus), CalibrationAction.CNC, CalibrationAction.AT_XYZ))
             Case "AT_XYZ", "AT_EA", "AT_IS", "AT_CR", "AT_CRA", "AT_CC", "AT_DC", "AT_Auto"
-                Modus = To_E(e.ContourType, Modus)
+                Modus = To_E(e.ControlText, Modus)
                 Layout_CNC()
             Case "Surfacescan" : Set_Modus(CalibrationAction.Surfacescan) : Scan_Info()
             Case "TLM" : Set_Modus(CalibrationAction.TLM)
@@ -292,7 +292,7 @@ Partial Public Class CncDialog
             Case "Spindle" : CNC.Spindle_SET(Not CNC.SPINDLE_ON, -1, False, True)
             Case "Setup" : CncSettingsDialog.Anzeigen(Me, False, False)
             Case "Webcam" : Webcam_Toggle()
-            Case "RG20", "RG30", "RG45", "RG60" : EPP_Schneiden(e.ContourType)
+            Case "RG20", "RG30", "RG45", "RG60" : EPP_Schneiden(e.ControlText)
             Case "EPP Blöcke" : CNC.EDM.Plattendicke(CNC_EDT_EPP_Blöcke.Text)
             Case "Touch"
                 CNC.MKB.T_Active = Not CNC.MKB.T_Active
@@ -321,7 +321,7 @@ Partial Public Class CncDialog
             Case "AT_Z" : CNC.Antasten(Axis.Z, False, True, True)
             Case "AT_XY;0;-1", "AT_XY;0;1", "AT_XY;1;-1", "AT_XY;1;1"
                 ' Axis (0 X, 1 Y) and direction.
-                Dim T() As String = e.ContourType.Split(";"c)
+                Dim T() As String = e.ControlText.Split(";"c)
                 CNC.Antasten(CType(CInt(T(1)), Axis), CInt(T(2)) > 0, True, True)
             Case "AT_P"
                 ' The same ControlText adds a point for surfacing in the LVL panel.
@@ -330,7 +330,7 @@ Partial Public Class CncDialog
                 Else
                     AT_Info(CNC.AT_Point(Modus, Wheel_Dir, True))
                 End If
-            Case "Autotouch XYZ", "Autotouch XYZA" : AT_Info(CNC.Autotouch(e.ContourType = "Autotouch XYZA", True))
+            Case "Autotouch XYZ", "Autotouch XYZA" : AT_Info(CNC.Autotouch(e.ControlText = "Autotouch XYZA", True))
             Case "Scan" : AT_Info(CNC.Scan(CNC_UD_Grid.Value, CNC_UD_Retract.Value, CNC_UD_Tasttiefe.Value, True))
             Case "Scan_Gridchange" : Scan_Info()
             Case "LVL R" : CNC.LVL_Rect(0, 0, CNC_UD_LVL_X.Value, CNC_UD_LVL_Y.Value, CNC_UD_LVL_Z.Value, CNC_UD_LVL_DPP.Value, CNC_UD_LVL_XY.Value, True)

@@ -15,7 +15,7 @@ Public Class CncPresetDialog : Inherits DialogBase
         If EV_Filter(e, "PPP_") Then Exit Sub
         ' These cases match the ControlText of this dialog's controls ("Preset", "L", "F", "OK").
         ' Renaming a control stops its case from running.
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "Preset" : PP.Preset(e.Text, e.Tag_S)
             Case "L" : Einstellungen.Length_CNC = e.Tag_I
             Case "F" : Einstellungen.Feed_CNC = e.Tag_I

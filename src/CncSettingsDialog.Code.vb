@@ -339,7 +339,7 @@ Partial Public Class CncSettingsDialog
         CNC.Save_Settings = True
         If e.Name = CS_CHK_Tooltips.Name Then CAM_Changed = True
 
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "TAB"
                 Update_Layout()
             Case "TAB_M"
@@ -408,7 +408,7 @@ Partial Public Class CncSettingsDialog
                 Update_Layout()
                 If Scale_Restart_Tip.ReadAndClearFlag() Then MessageDialog.MSG("MSG_Scale_Restart")
             Case "Pos_ATC", "Pos_TC", "Pos_TLS", "Pos_Park"
-                Teach_Pos(e.ContourType)
+                Teach_Pos(e.ControlText)
             Case "FS_Cal"
                 Poti_Calibration()
             Case "Joy_Cal"
@@ -423,7 +423,7 @@ Partial Public Class CncSettingsDialog
             Case "KEY_STD_NEW", "KEY_STD_OLD"
                 ' The standard keys of the resource CNC_Keyboard_STD_NEW or _OLD; keys it does not
                 ' name stay as they are.
-                OS_Hotkeys(New c_Setting("", True, Get_Res_Str("CNC_Keyboard_" & e.ContourType.Substring(4)), "", False))
+                OS_Hotkeys(New c_Setting("", True, Get_Res_Str("CNC_Keyboard_" & e.ControlText.Substring(4)), "", False))
                 ReadWriteMouseKeyboardSettings(False)
 
             Case "Save"

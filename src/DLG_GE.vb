@@ -71,7 +71,7 @@ Public Class DLG_GE
         RW_Config(True)
         ' Cases match the ControlText set in the designer; both Calleza unit lists send "Unit
         ' Change".
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "Sprache" : LNG_Change(e.Tag_S)
             Case "Basissprache" : LNG_Change(e.Tag_S, True)
             Case "Scale"

@@ -29,9 +29,9 @@ Partial Public Class DLG_Halftoner
                                         HT_UD_R_Diffusion.Changed, HT_UD_Skip.Changed, HT_UD_Angle.Changed, HT_UD_Frequency.Changed, HT_UD_Amplitude.Changed
         ' The edited field sets the scale and the other is recomputed, so the picture's aspect
         ' ratio is kept.
-        If e.ContourType = "W" OrElse e.ContourType = "L" Then
+        If e.ControlText = "W" OrElse e.ControlText = "L" Then
             Dim _Skalieren As Double = HT_UD_Width.Value / Halftoner.Original.Width
-            If e.ContourType = "L" Then _Skalieren = HT_UD_Length.Value / Halftoner.Original.Height
+            If e.ControlText = "L" Then _Skalieren = HT_UD_Length.Value / Halftoner.Original.Height
             HT_UD_Width.Value = Halftoner.Original.Width * _Skalieren
             HT_UD_Length.Value = Halftoner.Original.Height * _Skalieren
             Check_Autoraster(_Skalieren)
@@ -41,15 +41,15 @@ Partial Public Class DLG_Halftoner
     End Sub
 
     Private Sub _C2(e As eInfo) Handles HT_BTN_Points.Changed, HT_BTN_Interlaced.Changed, HT_BTN_Lines.Changed, HT_BTN_ZigZag.Changed, HT_BTN_Waves.Changed
-        Halftoner.Mode = To_E(e.ContourType, HatchType.Points)
+        Halftoner.Mode = To_E(e.ControlText, HatchType.Points)
         Update_Steuerelemente()
         Halftoner.Update()
     End Sub
 
     Private Sub _C3(e As eInfo) Handles HT_BTN_Prog.Changed, HT_BTN_Cancel.Changed
-        If e.ContourType = "Prog" Then Programming.Programmieren(False, False, False)
+        If e.ControlText = "Prog" Then Programming.Programmieren(False, False, False)
         ' Closes before clearing Halftoner, then returns to DXF mode.
-        If e.ContourType = "Cancel" Then t_Update.Stop() : Me.Close() : Halftoner = Nothing : My.Forms.mw.PM_Start(PathMode.DXF)
+        If e.ControlText = "Cancel" Then t_Update.Stop() : Me.Close() : Halftoner = Nothing : My.Forms.mw.PM_Start(PathMode.DXF)
     End Sub
 
     Private Sub Update_Steuerelemente()

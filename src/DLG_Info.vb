@@ -95,11 +95,11 @@ Public Class DLG_Info
     End Sub
 
     ''' <summary>
-    ''' The answer comes from the ContourType text of the button pressed.
+    ''' The answer comes from the ControlText of the button pressed.
     ''' </summary>
     Private Sub _C(e As eInfo) Handles IN_Cancel.Changed, IN_No.Changed, IN_OK.Changed, IN_Yes.Changed
-        If ContainsAnyOf(e.ContourType, "OK", "Yes") Then Schließen(True)
-        If ContainsAnyOf(e.ContourType, "Cancel", "No") Then Schließen(False)
+        If ContainsAnyOf(e.ControlText, "OK", "Yes") Then Schließen(True)
+        If ContainsAnyOf(e.ControlText, "Cancel", "No") Then Schließen(False)
     End Sub
     Private Sub _F(e As eInfo)
         If e.EVNT = UiEvent.Key_Enter AndAlso DialogType <> InputDialogType.TXT_Multiline Then

@@ -113,11 +113,11 @@ Partial Public Class DLG_TE
             Fill_TE(False)
             Exit Sub
         ElseIf e.Name.Begins_With("TE_B_T_") Then
-            TLS.Upd_From_S(ToolProperty.Type, e.ContourType)
+            TLS.Upd_From_S(ToolProperty.Type, e.ControlText)
         ElseIf e.Name.Begins_With("TE_SDR_") Then
             SDR_Set(e)
         ElseIf e.Name.Begins_With({"TE_V_", "TE_C_", "TE_B_Cool_", "TE_E_Comment"}) Then
-            Dim P As ToolProperty = To_E(Alt(e.ContourType, Ab_First(Ab_First(e.Name, "_"c), "_"c)), ToolProperty.None)
+            Dim P As ToolProperty = To_E(Alt(e.ControlText, Ab_First(Ab_First(e.Name, "_"c), "_"c)), ToolProperty.None)
             Select Case P
                 Case ToolProperty.Comment : TLS.Upd_From_S(P, e.Text)
                 ' A button sends its state before the click, a check box the state after it.
@@ -281,9 +281,9 @@ Partial Public Class DLG_TE
     ''' A typed cutting speed sets the speed n of its column, a typed chip thickness the feed.
     ''' </summary>
     Private Sub SDR_Set(e As eInfo)
-        Dim X As String = Mid(e.ContourType, 3)
+        Dim X As String = Mid(e.ControlText, 3)
         Dim N As ToolProperty = To_E("Rpm" & X, ToolProperty.Rpm)
-        If e.ContourType.Begins_With("VC") Then
+        If e.ControlText.Begins_With("VC") Then
             TLS.Upd_From_D(N, e.Value * 60 / (Math.PI * T_D("")))
         Else
             TLS.Upd_From_D(To_E(PickString(X = "_D", "Fz_D", "F" & X), ToolProperty.F), e.Value * TLS.GetValue(N) * TLS.GetValue(ToolProperty.Flutes) / 60)

@@ -161,9 +161,9 @@ Public Class DropDown2 : Inherits cB_USER
     Sub LST_Changed(e As eInfo)
         ' Text is set before Drop_Up and Send_Change so listeners read the new value.
         Me.Text = e.Text
-        ' Name, ContourType and Sender are overwritten so listeners see this control as the
+        ' Name, ControlText and Sender are overwritten so listeners see this control as the
         ' source, not the inner list.
-        e.Name = Me.Name : e.ContourType = Me.ControlText : e.Sender = Me
+        e.Name = Me.Name : e.ControlText = Me.ControlText : e.Sender = Me
         Call Drop_Up() : Call Send_Change(e)
         Me.Refresh() : Me.Focus()
     End Sub

@@ -104,7 +104,7 @@ Public Module Einstellungen
     ''' <summary>
     ''' Moves D to the front of File_List, keeps 10 entries and rebuilds the menu under
     ''' MW_MNU_Last_Files. D "" only rebuilds the menu. Each item carries its list index as
-    ''' CaptionText, which comes back as ContourType when it is clicked.
+    ''' CaptionText, which comes back as ControlText when it is clicked.
     ''' </summary>
     Public Sub Update_Recent_File_List(D As String)
         If D <> "" Then

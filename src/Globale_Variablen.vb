@@ -178,7 +178,7 @@ Module Globale_Variablen
         SyncLock EventLock
             ' Event IDs must rise. An ID equal to or below the last accepted one counts as a
             ' duplicate. Example: IDs 7, 7, 8 give pass, drop, pass.
-            If LastEventId >= E.ID Then Debugging.DebugPrint("Double Event", E.ContourType, ID, "", "", "", "", "", "", "", "", "") : Return True
+            If LastEventId >= E.ID Then Debugging.DebugPrint("Double Event", E.ControlText, ID, "", "", "", "", "", "", "", "", "") : Return True
             LastEventId = E.ID : Return False
         End SyncLock
     End Function

@@ -4,7 +4,7 @@ Partial Public Class mw
 
     ''' <summary>
     ''' The checks are separate Ifs, not ElseIf, so one event can run several branches. A control
-    ''' name and a ContourType test can both match the same event.
+    ''' name and a ControlText test can both match the same event.
     ''' </summary>
     Public Sub HandleCommand(ByVal e As eInfo)
         If EV_Filter(e, "MW_") Then Exit Sub
@@ -34,10 +34,10 @@ Partial Public Class mw
                 End If
 
                 If Strings.Gleich(.Name, "MW_MNU_Recent_File") Then
-                    ' The recent file index comes from ContourType and falls back to 0 if it does
+                    ' The recent file index comes from ControlText and falls back to 0 if it does
                     ' not parse.
-                    Open_File(File_List(ParseInteger(e.ContourType, 0)), False, False, False, False)
-                    Update_Recent_File_List(File_List(ParseInteger(e.ContourType, 0)))
+                    Open_File(File_List(ParseInteger(e.ControlText, 0)), False, False, False, False)
+                    Update_Recent_File_List(File_List(ParseInteger(e.ControlText, 0)))
                 End If
 
                 If Strings.Gleich(.Name, "MW_MNU_DXF_Edit") Then
@@ -55,16 +55,16 @@ Partial Public Class mw
                 If Strings.Gleich(.Name, "MW_MNU_Machine") Then
                     Programmieren(True, True, False)
                 End If
-                ' These three test ContourType, not Name, so any control whose ContourType is
+                ' These three test ControlText, not Name, so any control whose ControlText is
                 ' Copy, Paste or Delete triggers them, whatever its name.
-                If Strings.Gleich(.ContourType, "Copy") Then Open_Save.Copy()
-                If Strings.Gleich(.ContourType, "Paste") Then Paste()
-                If Strings.Gleich(.ContourType, "Delete") Then Delete_Selected()
+                If Strings.Gleich(.ControlText, "Copy") Then Open_Save.Copy()
+                If Strings.Gleich(.ControlText, "Paste") Then Paste()
+                If Strings.Gleich(.ControlText, "Delete") Then Delete_Selected()
 
-                If Strings.Gleich(.ContourType, "Group") Then
+                If Strings.Gleich(.ControlText, "Group") Then
                     If Check_Markiert() Then GRP_Selected()
                 End If
-                If Strings.Gleich(.ContourType, "Ungroup") Then
+                If Strings.Gleich(.ControlText, "Ungroup") Then
                     ' In text mode, Ungroup ends text editing and returns without ungrouping the
                     ' selection.
                     If WorkMode = MachiningMode.Text Then Text_Beenden(True, True) : Exit Sub
@@ -182,7 +182,7 @@ Partial Public Class mw
                     TLS.ActiveParamSet = .Tag_S
                 End If
 
-                If Strings.Enthält(.Name, "MW_BTN_AM_") Then AM_Start(CType(To_E(.ContourType, MachiningMode.Selektieren), MachiningMode))
+                If Strings.Enthält(.Name, "MW_BTN_AM_") Then AM_Start(CType(To_E(.ControlText, MachiningMode.Selektieren), MachiningMode))
                 ' Only the change is applied. A value going from 10 to 12 shifts by 2, not to 12.
                 If Strings.Gleich(.Name, "MW_UD_T_Move_X") Then Shift(.Value - .Value_Old, 0, 0, False)
                 If Strings.Gleich(.Name, "MW_UD_T_Move_Y") Then Shift(0, .Value - .Value_Old, 0, False)
@@ -193,13 +193,13 @@ Partial Public Class mw
                 ' scales by 1.5.
                 If ContainsAnyOf(.Name, "MW_UD_T_Scale_Width", "MW_UD_T_Scale_Height", "MW_UD_T_Scale_Faktor") Then T_Scale(.Value / .Value_Old, CType(.Sender, NumericUpDownControl))
 
-                If ContainsAnyOf(.Name, "MW_BTN_T_Tile_XY", "MW_BTN_T_Tile_R") Then Set_T_Tile_Zwischenschritt(To_E(.ContourType, ZeroStrategy.Tile_XY))
+                If ContainsAnyOf(.Name, "MW_BTN_T_Tile_XY", "MW_BTN_T_Tile_R") Then Set_T_Tile_Zwischenschritt(To_E(.ControlText, ZeroStrategy.Tile_XY))
                 If Strings.Gleich(.Name, "MW_BTN_T_Tile_Confirm") Then T_Tile_Finish()
                 If ContainsAnyOf(.Name, "MW_UD_T_Tile_AX", "MW_UD_T_Tile_AY", "MW_UD_T_Tile_AA", "MW_UD_T_Tile_X", "MW_UD_T_Tile_Y", "MW_UD_T_Tile_A") Then
                     ' Tile counts AX and AY never rest on zero. Stepping down from 1 lands on -2,
                     ' and stepping up from -1 lands on 2, so the sign flips and 1 or -1 on the far
                     ' side is skipped as well.
-                    If ContainsAnyOf(.ContourType, "AX", "AY") AndAlso Math.Abs(.Value_Old) = 1 AndAlso .Value = 0 Then .Sender.value = -2 * Math.Sign(.Value_Old)
+                    If ContainsAnyOf(.ControlText, "AX", "AY") AndAlso Math.Abs(.Value_Old) = 1 AndAlso .Value = 0 Then .Sender.value = -2 * Math.Sign(.Value_Old)
                     T_Tile(True)
                 End If
                 If Strings.Gleich(.Name, "MW_CHK_T_Tile_Verteilen") Then
@@ -227,7 +227,7 @@ Partial Public Class mw
                 End If
 
                 If Strings.Enthält(.Name, "MW_BTN_GM_") Then
-                    GM = CType(To_E(.ContourType, LeftRight.Direct), LeftRight)
+                    GM = CType(To_E(.ControlText, LeftRight.Direct), LeftRight)
                     OBJ.Set_Gravurrichtung(GM)
                     Update_MW()
                 End If
@@ -235,7 +235,7 @@ Partial Public Class mw
                     ' Point snapping is reset before the operation mode changes, and the snap mode
                     ' is then chosen from whether the new mode is Manual.
                     PS.AM_Reset()
-                    OM = CType(To_E(.ContourType, OperationMode.Auto), OperationMode)
+                    OM = CType(To_E(.ControlText, OperationMode.Auto), OperationMode)
                     PS.Modus = PickEnum(OM = OperationMode.Manual, PointSnap.Auto, PointSnap.None)
                     Update_MW()
                     ' This hint is shown once, because the flag is cleared after the first switch
@@ -246,12 +246,12 @@ Partial Public Class mw
                     End If
                 End If
                 If Strings.Enthält(.Name, "MW_BTN_SM_") Then
-                    SM = CType(To_E(.ContourType, SelectionScope.OBJ), SelectionScope)
+                    SM = CType(To_E(.ControlText, SelectionScope.OBJ), SelectionScope)
                     Update_MW()
                 End If
                 If Strings.Enthält(.Name, "MW_BTN_PS_") Then
                     PS.AM_Reset()
-                    PS.Modus = CType(To_E(.ContourType, PointSnap.None), PointSnap)
+                    PS.Modus = CType(To_E(.ControlText, PointSnap.None), PointSnap)
                     Update_MW()
                 End If
                 If Strings.Gleich(.Name, "MW_BTN_Complete") Then
@@ -269,15 +269,15 @@ Partial Public Class mw
                 End If
 
                 If Strings.Enthält(.Name, "_Text_") Then
-                    Select Case .ContourType
+                    Select Case .ControlText
                         Case "Font" : TXT.Format(.Text, TriState.UseDefault, TriState.UseDefault, -1)
                         ' VB's Not turns a Boolean into 0 or -1, which cast to TriState gives
                         ' False or True.
                         Case "Bold" : TXT.Format("", CType(Not .Aktiv, TriState), TriState.UseDefault, -1)
                         Case "Italic" : TXT.Format("", TriState.UseDefault, CType(Not .Aktiv, TriState), -1)
                         Case "Size" : TXT.Format("", TriState.UseDefault, TriState.UseDefault, .Value)
-                        Case "Left", "Center", "Right", "Justify" : TXT.Ausrichten(To_E(.ContourType, TextAlignment.Left))
-                        Case "Engraving", "Inside", "Outside", "Pocket_Inside", "Pocket_Outside", "Carve_Inside", "Carve_Outside", "Layer" : TXT.Style = CType(To_E(.ContourType, SearchSide.Engraving), SearchSide)
+                        Case "Left", "Center", "Right", "Justify" : TXT.Ausrichten(To_E(.ControlText, TextAlignment.Left))
+                        Case "Engraving", "Inside", "Outside", "Pocket_Inside", "Pocket_Outside", "Carve_Inside", "Carve_Outside", "Layer" : TXT.Style = CType(To_E(.ControlText, SearchSide.Engraving), SearchSide)
                         Case "Line Space" : TXT.Line_Space = .Value
                         Case "Char Width" : TXT.Char_Width = .Value
                         Case "Char Space" : TXT.Char_Space = .Value
@@ -298,9 +298,9 @@ Partial Public Class mw
                 End If
                 If Strings.Enthält(.Name, "_SIM") Then
                     Sim_Maus_Scroll = False
-                    ' ContourType carries a command word and arguments separated by semicolons.
+                    ' ControlText carries a command word and arguments separated by semicolons.
                     ' Only the part before the first semicolon picks the case.
-                    Select Case Bis_First(.ContourType, ";"c, False)
+                    Select Case Bis_First(.ControlText, ";"c, False)
                         Case Is = "Sim"
                             ' IndexOf gives -1 when the item is not in the list, and the range
                             ' check then leaves Sim_Pos where it was.
@@ -309,10 +309,10 @@ Partial Public Class mw
                             Complete_Simrepaint(PreviewOptimization.Complete)
                         Case "G00"
                             Complete_Simrepaint(PreviewOptimization.Complete)
-                        Case Is = "VC" : Gcode.Rotate(SplitPartAsDouble(.ContourType, 1, ";"c, 0), SplitPartAsDouble(.ContourType, 2, ";"c, 0), SplitPartAsDouble(.ContourType, 3, ";"c, 0), False)
+                        Case Is = "VC" : Gcode.Rotate(SplitPartAsDouble(.ControlText, 1, ";"c, 0), SplitPartAsDouble(.ControlText, 2, ";"c, 0), SplitPartAsDouble(.ControlText, 3, ";"c, 0), False)
                         ' The factor multiplies the current speed, so "SF;2" doubles it. A missing
                         ' factor reads as 0.
-                        Case Is = "SF" : Sim_Speed *= SplitPartAsDouble(.ContourType, 1, ";"c, 0)
+                        Case Is = "SF" : Sim_Speed *= SplitPartAsDouble(.ControlText, 1, ";"c, 0)
                         ' Play at or past the program end rewinds to the start first.
                         Case Is = "Play" : If Sim_Pos >= Gcode.Prog_Length Then Sim_Pos = 0
                             ' In this single-line If, the repaint after the colon belongs to the
@@ -373,7 +373,7 @@ Partial Public Class mw
     ''' </summary>
     Private Sub MNU_Tools_View_Change(ByVal e As eInfo)
         Dim MNU As TipMenuItem = e.Sender
-        Dim toolProp As ToolProperty = To_E(e.ContourType, ToolProperty.Number)
+        Dim toolProp As ToolProperty = To_E(e.ControlText, ToolProperty.Number)
         MNU.Checked.Toggle()
         TP(toolProp).Show = MNU.Checked
         MW_LST_Tools.Measure()

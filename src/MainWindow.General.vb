@@ -83,7 +83,7 @@ Partial Public Class mw
     ' Name, order and tab height change no geometry, so these cases skip the repaint.
     Dim _Repaint As Boolean = True
     With OBJ
-      Select Case e.ContourType
+      Select Case e.ControlText
         Case "Name"
           _Repaint = False
           ' If the selection forms one group, the name goes to the group instead of the items.
@@ -159,9 +159,9 @@ Partial Public Class mw
             End With
           Next T
         Case "Tab"
-          AM_Start(Strings.To_E(e.ContourType, MachiningMode.None))
+          AM_Start(Strings.To_E(e.ControlText, MachiningMode.None))
         Case "Start", "Lead_In", "Overcut", "Ref"
-          AM_Start(Strings.To_E(e.ContourType, MachiningMode.None))
+          AM_Start(Strings.To_E(e.ControlText, MachiningMode.None))
 
         Case "Pocket"
           .Räumen()

@@ -80,7 +80,7 @@ Partial Public Class mw
         MW_MNU_Tools_Save.DropDownItems.Add(New TipMenuItem("MW_MNU_Tools_Save_Complete"))
         MW_MNU_Tools_Save.DropDownItems.Add(New TipMenuItem("MW_MNU_Tools_Save_Tool"))
 
-        ' The property travels in ContourType, which MNU_Tools_View_Change reads back; the check
+        ' The property travels in ControlText, which MNU_Tools_View_Change reads back; the check
         ' mark shows whether the column is shown.
         For Each T As TechParameter In Tool_Init.TP
             If T.Can_Hide Then MW_MNU_Tools_View.DropDownItems.Add(New TipMenuItem("MW_MNU_Tools_View_" & T.Kind.ToString, T.Kind.ToString, "TP_" & T.Kind.ToString, T.Show))

@@ -42,7 +42,7 @@ Partial Class PostProcessorDialog : Inherits DialogBase
     Public Overloads Sub OnChange(e As eInfo)
         If EV_Filter(e, "PP_") Then Exit Sub
 
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "TAB"
                 Update_Layout()
             Case "Preset"

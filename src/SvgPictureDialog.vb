@@ -38,7 +38,7 @@ Public Class SvgPictureDialog
     Private Sub _C(E As eInfo)
         ' Only buttons created here carry IdPrefix, so other Change events are ignored.
         If E.Name.StartsWith(IdPrefix) Then
-            SelectedPicture = E.ContourType
+            SelectedPicture = E.ControlText
             ' Hides the dialog instead of closing it, so the caller can still read
             ' SelectedPicture.
             Me.Visible = False

@@ -65,7 +65,7 @@ Public Class TranslationDialog
         If Updating OrElse EV_Filter(e, "TR_") Then Exit Sub
 
         'Execute window code
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "BOOKMARK"
                 If e.Button = Windows.Forms.MouseButtons.Right Then
                     ' A right click clears all bookmarks.

@@ -95,7 +95,7 @@ Partial Public Class dlg_3D
 
         ' The first field of the control text picks the action, e.g. "B;Diagonal135;F" gives "B", with
         ' strategy "Diagonal135" and pass "F" in the later fields.
-        Select Case Bis_First(E.ContourType, ";"c, False)
+        Select Case Bis_First(E.ControlText, ";"c, False)
 
             ' Start
             Case "Prog"
@@ -118,15 +118,15 @@ Partial Public Class dlg_3D
             ' Strategie für roughing/finishing setzen
             Case "B"
                 ' Only "R" selects roughing; any other or missing third field changes finishing.
-                If SplitPart(E.ContourType, 2, ";"c, "") = "R" Then
-                    STL.Schruppen.Strategie = To_E(SplitPart(E.ContourType, 1, ";"c, ""), ToolOrientation.XY_0)
+                If SplitPart(E.ControlText, 2, ";"c, "") = "R" Then
+                    STL.Schruppen.Strategie = To_E(SplitPart(E.ControlText, 1, ";"c, ""), ToolOrientation.XY_0)
                 Else
-                    STL.Schlichten.Strategie = To_E(SplitPart(E.ContourType, 1, ";"c, ""), ToolOrientation.XY_0)
+                    STL.Schlichten.Strategie = To_E(SplitPart(E.ControlText, 1, ";"c, ""), ToolOrientation.XY_0)
                 End If
 
             ' Nullpunkt
             Case "N"
-                STL.OriginPosition = To_E(SplitPart(E.ContourType, 1, ";"c, ""), LeftCenterRight.Left2)
+                STL.OriginPosition = To_E(SplitPart(E.ControlText, 1, ";"c, ""), LeftCenterRight.Left2)
                 STL.Create_Preview(True, True)
 
             ' Border setzen

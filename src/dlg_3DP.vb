@@ -27,7 +27,7 @@ Public Class dlg_3DP
 		If EV_Filter(e, "P3_") Then Exit Sub
 
 		' The command is the text before the first ";", e.g. "R;0;90;0" gives "R".
-		Dim cmd As String = Bis_First(e.ContourType, ";"c, False)
+		Dim cmd As String = Bis_First(e.ControlText, ";"c, False)
 		With STL
 			Select Case cmd
 				Case "X", "Y", "Z"
@@ -39,11 +39,11 @@ Public Class dlg_3DP
 						.Scale(PickDouble(cmd = "X", s, 1), PickDouble(cmd = "Y", s, 1), PickDouble(cmd = "Z", s, 1))
 					End If
 				Case "R"
-					.Rotate(SplitPartAsDouble(e.ContourType, 1, ";"c, 0), SplitPartAsDouble(e.ContourType, 2, ";"c, 0), SplitPartAsDouble(e.ContourType, 3, ";"c, 0))
+					.Rotate(SplitPartAsDouble(e.ControlText, 1, ";"c, 0), SplitPartAsDouble(e.ControlText, 2, ";"c, 0), SplitPartAsDouble(e.ControlText, 3, ";"c, 0))
 
 				Case "M"
 					' Mirroring is a scale by -1 on one axis, e.g. "M;-1;1" flips X; Z stays.
-					.Scale(SplitPartAsDouble(e.ContourType, 1, ";"c, 0), SplitPartAsDouble(e.ContourType, 2, ";"c, 0), 1)
+					.Scale(SplitPartAsDouble(e.ControlText, 1, ";"c, 0), SplitPartAsDouble(e.ControlText, 2, ";"c, 0), 1)
 				Case "Frei"
 					Me.Visible = False
 					.Blockbearbeitung = False

@@ -21,7 +21,7 @@ Public Class dlg_Auto
 
     Private Sub _C(e As eInfo)
         If Updating OrElse EV_Filter(e, "AU_") Then Exit Sub
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "OK" : OK()
             Case "Cancel" : Me.Close()
             ' Editing one end of a range adjusts the other end of the same range.
@@ -30,7 +30,7 @@ Public Class dlg_Auto
             Case "PA" : RaiseToAtLeast(AU_UD_CP_B.Value, e.Value)
             Case "PB" : LowerToAtMost(AU_UD_CP_A.Value, e.Value)
             Case "C", "O"
-                Dim iAr() As Control = ControlFactory.Find_GRP(AU_PNL_2, e.ContourType)
+                Dim iAr() As Control = ControlFactory.Find_GRP(AU_PNL_2, e.ControlText)
                 For Each d As ImageCheckBox In iAr
                     ' Only the sender stays checked, and only if now active, so unchecking it
                     ' leaves the group empty.

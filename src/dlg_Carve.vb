@@ -31,7 +31,7 @@ Public Class dlg_Carve
 	End Sub
 
 	Private Sub _C(ByVal e As eInfo) Handles CA_BTN_OK.Changed, CA_BTN_Cancel.Changed, CA_UD_W.Changed, CA_UD_L.Changed
-		Select Case e.ContourType
+		Select Case e.ControlText
 			Case "OK" : OK()
 			Case "Cancel" : Me.Close()
 			Case "W" : CA_UD_L.Value = CA_UD_W.Value * (H / W)

@@ -24,7 +24,7 @@ Public Class dlg_Dowel
     Private Sub _C(e As eInfo)
         If Updating Then Return
         If EV_Filter(e, "DW_") Then Return
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "Cancel"
                 Close() 'Bei Cancel: Abbrechen
 

@@ -10,7 +10,7 @@ Public Class dlg_Gehrung
     Private Sub Global_Change(ByVal e As eInfo)
         If Updating Then Exit Sub
         If EV_Filter(e, "MI_") Then Exit Sub
-        Select Case e.ContourType
+        Select Case e.ControlText
 
             Case "Delete"
                 Delete()

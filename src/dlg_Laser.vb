@@ -35,7 +35,7 @@ Public Class dlg_Laser
 	''' those breaks this dispatch.
 	''' </summary>
 	Private Sub _C(e As eInfo) Handles LA_UD_Length.Changed, LA_btn_Prog.Changed, LA_btn_Cancel.Changed, LA_ud_Width.Changed
-		Select Case e.ContourType
+		Select Case e.ControlText
 			Case "Prog"
 				OK()
 			Case "Cancel"

@@ -33,15 +33,15 @@ Public Class dlg_Order
 	
     Private Sub _C1(e As eInfo) Handles OR_BTN_To_Start.Changed, OR_BTN_From_Start.Changed, OR_BTN_Auto.Changed, OR_BTN_Fom_End.Changed, OR_BTN_To_End.Changed
 
-        ' The pressed button's ContourType text becomes the new mode.
-        Modus = e.ContourType.To_E(ReferenceFrom.Von_Start)
+        ' The pressed button's ControlText becomes the new mode.
+        Modus = e.ControlText.To_E(ReferenceFrom.Von_Start)
         Nr = Erste_Nr()
         Update_Btns()
     End Sub
 	
     Private Sub _C2(e As eInfo) Handles OR_BTN_Reset.Changed, OR_BTN_As_Created.Changed, OR_BTN_Optimize.Changed, OR_BTN_OK.Changed
 
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "Reset"
                 For Each O In OBJ.Items
                     ' Double.MinValue is written to every object's order.

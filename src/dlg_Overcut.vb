@@ -15,7 +15,7 @@ Partial Public Class dlg_Overcut : Inherits DialogBase
 	End Sub
 
 	Private Sub _C(ByVal e As eInfo) Handles OC_UD_Min_Angle.Changed, OC_UD_Max_Angle.Changed, OC_BTN_Cancel.Changed, OC_BTN_OK.Changed
-		Select Case e.ContourType
+		Select Case e.ControlText
 
 			Case "OK"
 				Call OK()

@@ -6,7 +6,7 @@ Public Class dlg_Pic_Select
     Public Modus As String = ""
 
     Private Sub _C(ByVal e As eInfo) Handles PS_BTN_Carve.Changed, PS_BTN_Halftoner.Changed, PS_BTN_Laser.Changed, PS_BTN_QR.Changed
-        Modus = e.ContourType
+        Modus = e.ControlText
         Close()
     End Sub
 

@@ -11,7 +11,7 @@ Public Class dlg_QR
 
     Private Sub _C1(e As eInfo) Handles QR_BTN_Drill.Changed, QR_BTN_Engrave.Changed, QR_BTN_Pocket.Changed, QR_BTN_Carve.Changed
         ' ControlText of the buttons is the name of the mode.
-        QR.Mode = CType(To_E(e.ContourType, e_QR_Mode.Drill), e_QR_Mode)
+        QR.Mode = CType(To_E(e.ControlText, e_QR_Mode.Drill), e_QR_Mode)
         UPD({QR_BTN_Drill, QR_BTN_Engrave, QR_BTN_Pocket, QR_BTN_Carve}, QR.Mode)
         Aktualisieren()
     End Sub

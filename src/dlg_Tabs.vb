@@ -10,7 +10,7 @@ Public Class dlg_Tabs
     End Sub
 
     Private Sub _C(e As eInfo) Handles AB_UD_Distance.Changed, AB_UD_Min.Changed, AB_UD_Max.Changed
-        Select Case e.ContourType
+        Select Case e.ControlText
             ' Editing one limit pushes the other, so Min never exceeds Max.
             Case "Min" : mathematik.RaiseToAtLeast(AB_UD_Max.Value, AB_UD_Min.Value)
             Case "Max" : mathematik.LowerToAtMost(AB_UD_Min.Value, AB_UD_Max.Value)
@@ -19,7 +19,7 @@ Public Class dlg_Tabs
     End Sub
 
     Private Sub Buttons(e As eInfo) Handles AB_BTN_OK.Changed, AB_BTN_Cancel.Changed
-        Select Case e.ContourType
+        Select Case e.ControlText
             Case "OK" : OK()
             Case Else : Abbrechen()
         End Select

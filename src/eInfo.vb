@@ -5,7 +5,7 @@ Public Class eInfo
     Public ID As Integer = 0
     Public Sender As Object = Nothing
     Public Name As String = ""
-    Public ContourType As String = ""
+    Public ControlText As String = ""
     Public SubType As String = ""
     Public Value As Double = 0.0
     Public Value_Old As Double = 0.0
@@ -28,7 +28,7 @@ Public Class eInfo
         ID = IntHelpers.Post_Inc(EVID.Event_Counter, 1, Integer.MaxValue)
         Sender = O
         Name = O.Name
-        ContourType = O.CT
+        ControlText = O.CT
         SubType = O.ST
         Me.Value = Value
         Value_Old = Old_Value
@@ -45,7 +45,7 @@ Public Class eInfo
     End Sub
 
     Public Overrides Function ToString() As String
-        Return Stringfunktionen.Verketten({"EVENT:", Name, ContourType, EVNT.ToString, Stringfunktionen.FormatValue(Value, Unit2.Float_4, "", True, -1, False, False, ""), Index, Text}, ";", True, 0, -1)
+        Return Stringfunktionen.Verketten({"EVENT:", Name, ControlText, EVNT.ToString, Stringfunktionen.FormatValue(Value, Unit2.Float_4, "", True, -1, False, False, ""), Index, Text}, ";", True, 0, -1)
     End Function
 
 End Class
