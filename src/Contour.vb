@@ -585,7 +585,7 @@ Passt:
     ' Only results that took more than 0.1 s are written to the disk cache, which is keyed by the
     ' point hash.
     If Sekunden(S) > 0.1 Then
-      SyncLock File_Access_Lock : Try : ERG.Serialize(New BinaryFile(Hash.Cachefile, False, False, False, True), True, False) : Catch : File_Delete(Hash.Cachefile) : End Try : End SyncLock
+      Write_Cachefile(Hash.Cachefile, Sub(F) ERG.Serialize(F))
     End If
     Return ERG
   End Function
@@ -1077,7 +1077,7 @@ Erneut:
     Loop
 
     If Sekunden(S) > 0.1 Then
-      SyncLock File_Access_Lock : Try : Dim F As New BinaryFile(Hash.Cachefile, False, False, False, True) : F.IOContours(ERG) : F.Close() : Catch : File_Delete(Hash.Cachefile) : End Try : End SyncLock
+      Write_Cachefile(Hash.Cachefile, Sub(F) F.IOContours(ERG))
     End If
     Return (ERG)
   End Function

@@ -167,7 +167,7 @@ Public Class PocketToolpath
             If RK.Lanes.Count > 0 OrElse RK.Walls.Count > 0 Then Contours.Add(RK)
         End If
 
-        Save_Cache(H)
+        Write_Cachefile(H.Cachefile, AddressOf Serialize)
     End Sub
 
 #End Region
@@ -284,22 +284,7 @@ Public Class PocketToolpath
                 Loop
             Next
         End If
-        Save_Cache(H)
-    End Sub
-
-    ''' <summary>
-    ''' Writes the paths to the cache file of H. A file not written whole is removed, so it is never read back.
-    ''' </summary>
-    Private Sub Save_Cache(H As _Hash)
-        SyncLock File_Access_Lock
-            Try
-                Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
-                Serialize(BW)
-                BW.Close()
-            Catch
-                File_Delete(H.Cachefile)
-            End Try
-        End SyncLock
+        Write_Cachefile(H.Cachefile, AddressOf Serialize)
     End Sub
 #End Region
 
@@ -610,15 +595,7 @@ Public Class PocketToolpath
                 ' Restores the counts for the next depth level.
                 .K_Hits = CType(HS.Clone(), Integer())
 
-                SyncLock File_Access_Lock
-                    Try
-                        Dim BW As New BinaryFile(H.Cachefile, False, False, False, True)
-                        BW.IOArcContours(L, False)
-                        BW.Close()
-                    Catch
-                        File_Delete(H.Cachefile)
-                    End Try
-                End SyncLock
+                Write_Cachefile(H.Cachefile, Sub(BW) BW.IOArcContours(L, False))
 
 
                 ' Erzeugung des G-CODE

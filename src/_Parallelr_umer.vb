@@ -48,8 +48,6 @@ Public Class _Parallelräumer
 
     Private Sub Calc()
         Dim I = Item
-        ' Set once the paths are complete; a failure to write the cache file then keeps them.
-        Dim Berechnet As Boolean = False
         Try
             ' A hole with no islands whose outline is a full circle within tolerance becomes a
             ' circular pocket and is not cleared, so all output lists stay empty.
@@ -88,18 +86,10 @@ Public Class _Parallelräumer
                 Umdrehen_Me(ClearingContours)
                 Umdrehen_Me(Boundaysegments)
             End If
-            Berechnet = True
 
-            SyncLock File_Access_Lock
-                Try
-                    Transfer(New BinaryFile(H.Cachefile, False, False, False, True))
-                Catch
-                    ' A failed cache write keeps the paths; the partial file is removed.
-                    File_Delete(H.Cachefile)
-                End Try
-            End SyncLock
+            ' A failed cache write keeps the paths.
+            Write_Cachefile(H.Cachefile, AddressOf Transfer)
         Catch ex As Exception
-            If Berechnet Then Exit Try
             ClearingContours.Clear()
             ArcClearingContours.Clear()
             Boundaries.Clear()

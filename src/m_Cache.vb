@@ -51,15 +51,24 @@ Module m_Cache
                 Return
             End If
 
-            Try
-                Dim BF_neu As New BinaryFile(H.Cachefile(), False, False, False, True)
-                BF_neu.IOContour(K)
-                BF_neu.Close()
-            Catch
-                ' A cache file not written whole is removed, so it is never read back.
-                File_Delete(H.Cachefile())
-            End Try
+            Write_Cachefile(H.Cachefile(), Sub(BF_neu) BF_neu.IOContour(K))
 
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Writes a cache file through Write and closes it. A file not written whole is removed, so it
+    ''' is never read back.
+    ''' </summary>
+    Sub Write_Cachefile(Datei As String, Write As Action(Of BinaryFile))
+        SyncLock File_Access_Lock
+            Try
+                Dim BF As New BinaryFile(Datei, False, False, False, True)
+                Write(BF)
+                BF.Close()
+            Catch
+                File_Delete(Datei)
+            End Try
         End SyncLock
     End Sub
 
