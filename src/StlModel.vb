@@ -165,24 +165,24 @@ Public Class StlModel
                 Gcode = New c_Gcode(True)
                 If Z0_Unten Then Nullpunkt.Z = Gesamthöhe
                 ' The model is flipped and the tabs mirrored so the second pass machines the
-                ' underside. Both steps are undone after the second file is written.
+                ' underside. Both steps are undone after the second file is written, or when the
+                ' second side is cancelled or fails.
                 Rotate(0, 180, 0)
                 Mirror_Tabs()
                 Try
                     Fred = New Exec_Fred(Me, Schruppen, Z_Minus_Max_Diam, Border_Rough, False)
                     Threads.Run_Escapable(New System.Threading.Thread(AddressOf Fred.Run))
-                    If ESC Then Rotate(0, 180, 0) : Mirror_Tabs() : Exit Sub
+                    If ESC Then Exit Sub
                     Fred = New Exec_Fred(Me, Schlichten, Z_Minus_Max_Diam, Border_Finish, True)
                     Threads.Run_Escapable(New System.Threading.Thread(AddressOf Fred.Run))
-                    If ESC Then Rotate(0, 180, 0) : Mirror_Tabs() : Exit Sub
-                Catch ex As Exception
-                    Rotate(0, 180, 0) : Mirror_Tabs() : Throw
+                    If ESC Then Exit Sub
+                    Gcode.Prog_End()
+                    Write_Textdatei(Block_Filename(2), Gcode.Code, PP.Encoder)
+                    MessageDialog.MSG("MSG_3D_Beidseitig", {Block_Filename(1), Block_Filename(2)}, True)
+                Finally
+                    Rotate(0, 180, 0)
+                    Mirror_Tabs()
                 End Try
-                Gcode.Prog_End()
-                Write_Textdatei(Block_Filename(2), Gcode.Code, PP.Encoder)
-                MessageDialog.MSG("MSG_3D_Beidseitig", {Block_Filename(1), Block_Filename(2)}, True)
-                Rotate(0, 180, 0)
-                Mirror_Tabs()
             End If
             CAM_MSG_CLR("", RunState.All)
         End If
