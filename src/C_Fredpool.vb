@@ -54,7 +54,7 @@ w:
 
     Public Function Object_Running(O As Object) As Boolean
         For I As Integer = 0 To Max - 1
-            If Pool(I) IsNot Nothing AndAlso Pool(I).ThreadState = Threading.ThreadState.Running AndAlso Objects(I) Is O Then Return True
+            If Pool(I) IsNot Nothing AndAlso Pool(I).IsAlive AndAlso Objects(I) Is O Then Return True
         Next
     End Function
 

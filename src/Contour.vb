@@ -549,7 +549,7 @@ Passt:
     Seg_Trennen(Segment.SubRange(Index_Out, Segment.Count - 1), Neu, Max_Abweichung, Kreise)
   End Sub
   Public Function Simplify_2_Bogen(Optional Toleranz As Double = 0.01) As c_Bogenkontur
-    Dim Hash As New _Hash : Me.Hash(Hash)
+    Dim Hash As New _Hash : Me.Hash(Hash) : Hash.H(Toleranz)
     SyncLock File_Access_Lock
       If File_Exists(Hash.Cachefile) Then Return New c_Bogenkontur(New BinaryFile(Hash.Cachefile, True, False, False, True), True, False)
     End SyncLock
@@ -583,7 +583,7 @@ Passt:
       ERG.Add(LOKAL.Last, Kreismitte(LOKAL.First, LOKAL.Mitte, LOKAL.Last), LOKAL.Segment_Uhrzeigersinn)
     End If
     ' Only results that took more than 0.1 s are written to the disk cache, which is keyed by the
-    ' point hash.
+    ' point hash and the tolerance.
     If Sekunden(S) > 0.1 Then
       Write_Cachefile(Hash.Cachefile, Sub(F) ERG.Serialize(F))
     End If
@@ -1051,7 +1051,7 @@ Erneut:
     If Count <= 0 Then Return ERG
     Resize()
 
-    Dim S As System.DateTime = Now : Dim Hash As New _Hash : Me.Hash(Hash)
+    Dim S As System.DateTime = Now : Dim Hash As New _Hash : Me.Hash(Hash) : Hash.H(Resolution)
     SyncLock File_Access_Lock
       If File_Exists(Hash.Cachefile) Then
         Dim F As New BinaryFile(Hash.Cachefile, True, False, False, True) : F.IOContours(ERG) : F.Close() : Return ERG

@@ -62,9 +62,9 @@ Public Class DrawContext
     End Sub
     Public Sub Str_R(ByVal S As String, ByVal X As Integer, ByVal Y As Integer, ByVal H As Integer, Optional ByVal BR As Brush = Nothing)
         If S Is Nothing OrElse S = "" Then Exit Sub
-        ' Unlike Str, the default brush is Brush, not TextBrush. The 1000-pixel layout box ends at
+        ' As in Str, the default brush is TextBrush. The 1000-pixel layout box ends at
         ' X, so right-aligned text ends there.
-        Me.Graphics.DrawString(S, Me.Font, BrushOrDefault(Me.Brush, BR), New RectangleF(X - 1000, Y, 1000, H), Rightalign)
+        Me.Graphics.DrawString(S, Me.Font, BrushOrDefault(Me.TextBrush, BR), New RectangleF(X - 1000, Y, 1000, H), Rightalign)
     End Sub
     Public Sub Img(ByVal B As Bitmap, ByVal X As Integer, ByVal Y As Integer)
         If B Is Nothing Then Exit Sub

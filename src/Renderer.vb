@@ -96,7 +96,7 @@ Module Renderer
                             Case "[ORANGE]"
                                 CBG = Brushes.Orange
                             Case "[MONO]"
-                                MonoMode = Y_Pos <> 0
+                                MonoMode = True
                                 FSF = "Courier New"
                             Case "[REG]"
                                 MonoMode = False
@@ -116,7 +116,7 @@ Module Renderer
                         End Select
 
                         'Bilder 
-                        If Wort.Enthält("[LINK") Then FSS = FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline : CBG = Brushes.Green : R.Links.Add(New LinkEntry(Remove(SplitPart(Wort, 1, ","c, ""), "]"))) : LinkMode = Y_Pos <> 0
+                        If Wort.Enthält("[LINK") Then FSS = FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline : CBG = Brushes.Green : R.Links.Add(New LinkEntry(Remove(SplitPart(Wort, 1, ","c, ""), "]"))) : LinkMode = True
                         If Wort.Enthält("[IMG", "[PNG", "[JPG") AndAlso Not Wort.Enthält("END]") Then
                             'S(Wort, 0),[JPG],S(Wort, 1, D(Wort, 2),Breite, D(Wort, 3)Höhe, D(Wort, 4            S( 5 ),   Rotation
                             Dim Typ As String = Remove(SplitPart(Wort, 0, ","c, ""), "[")
@@ -130,15 +130,20 @@ Module Renderer
                             ' IMG comes from resources through the vector renderer, PNG and JPG
                             ' from the image folder with the type as extension. A missing file is
                             ' skipped, but the position still advances.
-                            If Not Measureonly AndAlso Strings.Gleich(Typ, "IMG") Then G.DrawImage(New c_Vektorrenderer(IO_funktionen.Get_Res_Img(Pfad)).Render_BMP(Breite, Höhe, False, Rot, 1000, 1000), X_Pos + X_Shift, Y_Pos + Y_Shift, Breite, Höhe)
+                            If Not Measureonly AndAlso Strings.Gleich(Typ, "IMG") Then
+                                Using B As Bitmap = New c_Vektorrenderer(IO_funktionen.Get_Res_Img(Pfad)).Render_BMP(Breite, Höhe, False, Rot, 1000, 1000)
+                                    G.DrawImage(B, X_Pos + X_Shift, Y_Pos + Y_Shift, Breite, Höhe)
+                                End Using
+                            End If
                             If Not Measureonly AndAlso Typ.ContainsAnyOf("PNG", "JPG") AndAlso IO_funktionen.File_Exists(AppPaths.Dir.BMP & Pfad & "." & Typ) Then
-                                Dim B As New Bitmap(AppPaths.Dir.BMP & Pfad & "." & Typ)
+                                Using B As New Bitmap(AppPaths.Dir.BMP & Pfad & "." & Typ)
                                 ' A missing side follows the aspect ratio: width 200 of a 400×300
                                 ' image gives height 150.
                                 If Höhe < 0 Then Höhe = CInt(Breite * (B.Height / B.Width))
                                 If Breite < 0 Then Breite = CInt(Höhe * (B.Width / B.Height))
 
                                 G.DrawImage(B, X_Pos + X_Shift, Y_Pos + Y_Shift, Breite, Höhe)
+                                End Using
                             End If
 
 

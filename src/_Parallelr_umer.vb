@@ -247,7 +247,7 @@ Public Class _Parallelräumer
                             If N > -1 Then
                                 Taschenanfahrt_LL(K.First, A, Order, I)
                             Else
-                                Taschenanfahrt_LL(Find_Eintauchpunkt_LL(Order(I), Zustellung).Nearest_Coordinate(Order(I).First), A, Order, I)
+                                Taschenanfahrt_LL(If(Find_Eintauchpunkt_LL(Order(I), Zustellung), Order(I)).Nearest_Coordinate(Order(I).First), A, Order, I)
                             End If
                             If N > -1 Then Prog_Räumkontur(K, A.ZPosition)
                             Prog_Räumkontur(Order(I), A.ZPosition)

@@ -156,6 +156,16 @@ Public Class DialogTests
         End Try
     End Sub
 
+    <Fact> Public Sub ALinkOnTheFirstLineTakesThePointer()
+        ProgramStart.Ensure()
+        Using V As New LinkedTextView With {.Width = 400, .Height = 100}, B As New Bitmap(400, 100)
+            V.DocumentText = "[LINK,https://example.com/] Manual"
+            V.DrawToBitmap(B, New Rectangle(0, 0, 400, 100))
+            DefaultForms.Raise(V, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 10, 10, 0))
+            Assert.Equal(Cursors.Hand, V.Cursor)
+        End Using
+    End Sub
+
     <Fact> Public Sub ZoomMenuCommandReachesTheMainWindow()
         ProgramStart.Ensure()
         Dim W As mw = DefaultForms.Form(Of mw)()

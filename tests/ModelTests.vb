@@ -137,4 +137,15 @@ Public Class ModelTests
         Next
         W.PM_Start(PathMode.DXF)
     End Sub
+
+    <Fact> Public Sub ThePoolCountsAWaitingThreadAsRunning()
+        ' The model's slices are computed by threads of such a pool (StlBitmap.Freds).
+        Dim Pool As New C_Fredpool(2), O As New Object, Go As New Threading.ManualResetEvent(False)
+        Pool.Add(New Threading.Thread(Sub() Go.WaitOne()), O)
+        Do While (Pool.Pool(0).ThreadState And Threading.ThreadState.WaitSleepJoin) = 0 : Threading.Thread.Sleep(1) : Loop
+        Assert.True(Pool.Object_Running(O))
+        Go.Set()
+        Pool.Wait(False)
+        Assert.False(Pool.Object_Running(O))
+    End Sub
 End Class

@@ -96,4 +96,13 @@ Public Class NcProgramTests
         Assert.Equal("MSG_No_Toolpaths", Pending_Message())
         Assert.Same(Before, Gcode)
     End Sub
+
+    <Fact> Public Sub ArcsOfACoarserToleranceAreNotTakenFromTheCache()
+        ' A wave of many points takes long enough to be kept in the disk cache.
+        ProgramStart.Ensure()
+        Dim K As New Contour
+        For I As Integer = 0 To 40000 : K.Add(New Point4D(I * 0.01, Math.Sin(I * 0.01) * 20 + I * 0.00001, 0, 0)) : Next
+        Dim Fine As Integer = K.Simplify_2_Bogen(0.001).Count
+        Assert.True(K.Simplify_2_Bogen(1).Count < Fine)
+    End Sub
 End Class
